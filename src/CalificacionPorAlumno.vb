@@ -3,7 +3,7 @@
 ''' test has no field to go in.
 ''' </summary>
 Public Class CalificacionPorAlumno
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Public Property Alumno As alumnos
     Public Property idAlumnoClase As Integer

@@ -1,4 +1,4 @@
-Imports System.Data.EntityClient
+Imports System.Data.Entity.Core.EntityClient
 Imports tsl5
 Public Class Utilidades
     ''' <summary>
@@ -112,7 +112,7 @@ Public Class Utilidades
             calnoriaEntities.bdga.Usuario = cs.Usuario
             calnoriaEntities.bdga.Password = cs.Contraseña
             calnoriaEntities.bdga.DataBase = cs.Database
-            calnoriaEntities.bdga.Tipo = Enumeraciones.TipoBD.MySql
+            calnoriaEntities.bdga.Tipo = tsl5.Enumeraciones.TipoBD.MySql
             ' Only the "Producción" entry, and only when running on that machine, connects to
             ' localhost. Every other entry on that machine still goes through the address
             ' lookup.
@@ -160,7 +160,7 @@ Public Class Utilidades
             calnoriaEntities.bdga.Usuario = cs.Usuario
             calnoriaEntities.bdga.Password = cs.Contraseña
             calnoriaEntities.bdga.DataBase = cs.Database
-            calnoriaEntities.bdga.Tipo = Enumeraciones.TipoBD.MySql
+            calnoriaEntities.bdga.Tipo = tsl5.Enumeraciones.TipoBD.MySql
             ' Here the machine check applies to whichever entry was chosen, not just
             ' "Producción".
             If Environment.MachineName.ToUpper = "SERVIDOR-ES" Then

@@ -5,9 +5,9 @@ Imports System
 Imports System.ComponentModel
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
-Imports System.Data.EntityClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
 
 
 ''' <summary>

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 Imports tsl5.Extensiones
@@ -12,7 +12,7 @@ Imports tsl5.Extensiones
 <EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="alumnos")>
 <DataContractAttribute(IsReference:=True)>
 Public Class alumnos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 
 #Region "Primitive Properties"
@@ -1448,7 +1448,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "alumnosclases_alumnos", "alumnosclases")>
-    Public Property alumnosclases As Data.Objects.DataClasses.EntityCollection(Of alumnosclases)
+    Public Property alumnosclases As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnosclases)
         Get
             ' ClaseActual reads this collection, and each entry must reach matriculas, cursos and
             ' clases.
@@ -1466,7 +1466,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "alumnosdegrupos_alumnos", "alumnosdegrupos")>
-    Public Property alumnosdegrupos As Data.Objects.DataClasses.EntityCollection(Of alumnosdegrupos)
+    Public Property alumnosdegrupos As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnosdegrupos)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnosdegrupos)("calnoriaModel.alumnosdegrupos_alumnos", "alumnosdegrupos")
         End Get
@@ -1481,7 +1481,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "alumnosgruporefuerzo_alumnos", "alumnosgruporefuerzo")>
-    Public Property alumnosgruporefuerzo As Data.Objects.DataClasses.EntityCollection(Of alumnosgruporefuerzo)
+    Public Property alumnosgruporefuerzo As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnosgruporefuerzo)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnosgruporefuerzo)("calnoriaModel.alumnosgruporefuerzo_alumnos", "alumnosgruporefuerzo")
         End Get
@@ -1496,7 +1496,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "alumnosrefuerzos_alumnos", "alumnosrefuerzos")>
-    Public Property alumnosrefuerzos As Data.Objects.DataClasses.EntityCollection(Of alumnosrefuerzos)
+    Public Property alumnosrefuerzos As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnosrefuerzos)
         Get
             ' RefuerzosPendientes filters this collection on every read.
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnosrefuerzos)("calnoriaModel.alumnosrefuerzos_alumnos", "alumnosrefuerzos")
@@ -1512,7 +1512,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "APE_alumnos", "alumnospreparacionesexamenes")>
-    Public Property alumnospreparacionesexamenes As Data.Objects.DataClasses.EntityCollection(Of alumnospreparacionesexamenes)
+    Public Property alumnospreparacionesexamenes As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnospreparacionesexamenes)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnospreparacionesexamenes)("calnoriaModel.APE_alumnos", "alumnospreparacionesexamenes")
         End Get
@@ -1527,7 +1527,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "calificacionesobjetivosporalumno_alumnos", "calificacionesobjetivosporalumno")>
-    Public Property calificacionesobjetivosporalumno As Data.Objects.DataClasses.EntityCollection(Of calificacionesobjetivosporalumno)
+    Public Property calificacionesobjetivosporalumno As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of calificacionesobjetivosporalumno)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of calificacionesobjetivosporalumno)("calnoriaModel.calificacionesobjetivosporalumno_alumnos", "calificacionesobjetivosporalumno")
         End Get
@@ -1542,7 +1542,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "correos_alumnos", "correos")>
-    Public Property correos As Data.Objects.DataClasses.EntityCollection(Of correos)
+    Public Property correos As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of correos)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of correos)("calnoriaModel.correos_alumnos", "correos")
         End Get
@@ -1557,7 +1557,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "expedientes_alumnos", "expedientes")>
-    Public Property expedientes As Data.Objects.DataClasses.EntityCollection(Of expedientes)
+    Public Property expedientes As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of expedientes)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of expedientes)("calnoriaModel.expedientes_alumnos", "expedientes")
         End Get
@@ -1572,7 +1572,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "facturas_alumnos", "facturas")>
-    Public Property facturas As Data.Objects.DataClasses.EntityCollection(Of facturas)
+    Public Property facturas As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of facturas)
         Get
             ' ImportePendiente sums this collection once and then caches the result.
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of facturas)("calnoriaModel.facturas_alumnos", "facturas")
@@ -1588,7 +1588,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "informesacademicos_alumnos", "informesacademicos")>
-    Public Property informesacademicos As Data.Objects.DataClasses.EntityCollection(Of informesacademicos)
+    Public Property informesacademicos As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of informesacademicos)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of informesacademicos)("calnoriaModel.informesacademicos_alumnos", "informesacademicos")
         End Get
@@ -1603,7 +1603,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "matriculas_alumnos", "matriculas")>
-    Public Property matriculas As Data.Objects.DataClasses.EntityCollection(Of matriculas)
+    Public Property matriculas As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of matriculas)
         Get
             ' ClaseActual falls back to this collection when no class row gives a current
             ' enrolment.
@@ -1620,7 +1620,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "mensajes_alumnos", "mensajes")>
-    Public Property mensajes As Data.Objects.DataClasses.EntityCollection(Of mensajes)
+    Public Property mensajes As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of mensajes)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of mensajes)("calnoriaModel.mensajes_alumnos", "mensajes")
         End Get
@@ -1635,7 +1635,7 @@ Public Class alumnos
     ''' There are no comments for Relationship in the schema.
     ''' </summary>
     <XmlIgnoreAttribute(), SoapIgnoreAttribute(), DataMemberAttribute(), EdmRelationshipNavigationProperty("calnoriaModel", "objetivosporalumno_alumnos", "objetivosporalumno_obsoleto")>
-    Public Property objetivosporalumno_obsoleto As Data.Objects.DataClasses.EntityCollection(Of objetivosporalumno_obsoleto)
+    Public Property objetivosporalumno_obsoleto As Data.Entity.Core.Objects.DataClasses.EntityCollection(Of objetivosporalumno_obsoleto)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of objetivosporalumno_obsoleto)("calnoriaModel.objetivosporalumno_alumnos", "objetivosporalumno_obsoleto")
         End Get

@@ -2,8 +2,8 @@ Imports System
 Imports System.Collections.Generic
 Imports System.Linq
 Imports System.Runtime.Serialization
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.ComponentModel
 Imports System.Xml.Serialization
 

@@ -2,7 +2,7 @@ Imports System
 Imports System.ComponentModel
 Imports DevExpress.Xpf.Grid
 Imports System.Data.Entity
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Data.SqlClient
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization

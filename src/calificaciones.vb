@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -51,7 +51,7 @@ Public Class calificaciones
                 ReportPropertyChanging("idcalificacion")
                 ' For a non-nullable Int32, SetValidValue returns the value unchanged and applies
                 ' no range check, so 0 and negative keys are accepted here.
-                _idcalificacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idcalificacion")
+                _idcalificacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idcalificacion")
                 ReportPropertyChanged("idcalificacion")
             End If
         End Set
@@ -72,7 +72,7 @@ Public Class calificaciones
             ' The non-key setters have no equality check. Reassigning the same value still raises
             ' both events and reaches the change tracker.
             ReportPropertyChanging("Fecha")
-            _Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            _Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             ReportPropertyChanged("Fecha")
         End Set
     End Property
@@ -90,7 +90,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             ReportPropertyChanging("idAlumnosClases")
-            _idAlumnosClases = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnosClases")
+            _idAlumnosClases = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnosClases")
             ReportPropertyChanged("idAlumnosClases")
         End Set
     End Property
@@ -108,7 +108,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.Int32)
             ReportPropertyChanging("idEvaluacion")
-            _idEvaluacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idEvaluacion")
+            _idEvaluacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idEvaluacion")
             ReportPropertyChanged("idEvaluacion")
         End Set
     End Property
@@ -130,7 +130,7 @@ Public Class calificaciones
             ' Passing True as isNullable lets Nothing through, to be stored as NULL. With False,
             ' SetValidValue would throw a ConstraintException on Nothing. Neither form checks
             ' length or content.
-            _NotaAttitude = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaAttitude")
+            _NotaAttitude = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaAttitude")
             ReportPropertyChanged("NotaAttitude")
         End Set
     End Property
@@ -146,7 +146,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaGrammar")
-            _NotaGrammar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaGrammar")
+            _NotaGrammar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaGrammar")
             ReportPropertyChanged("NotaGrammar")
         End Set
     End Property
@@ -162,7 +162,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaListening")
-            _NotaListening = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaListening")
+            _NotaListening = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaListening")
             ReportPropertyChanged("NotaListening")
         End Set
     End Property
@@ -178,7 +178,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaReading")
-            _NotaReading = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaReading")
+            _NotaReading = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaReading")
             ReportPropertyChanged("NotaReading")
         End Set
     End Property
@@ -194,7 +194,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaSpeaking")
-            _NotaSpeaking = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSpeaking")
+            _NotaSpeaking = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSpeaking")
             ReportPropertyChanged("NotaSpeaking")
         End Set
     End Property
@@ -210,7 +210,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaWriting")
-            _NotaWriting = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaWriting")
+            _NotaWriting = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaWriting")
             ReportPropertyChanged("NotaWriting")
         End Set
     End Property
@@ -226,7 +226,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaLanguageFunctions")
-            _NotaLanguageFunctions = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaLanguageFunctions")
+            _NotaLanguageFunctions = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaLanguageFunctions")
             ReportPropertyChanged("NotaLanguageFunctions")
         End Set
     End Property
@@ -245,7 +245,7 @@ Public Class calificaciones
             ' The name string must match this property's name exactly as written, including its
             ' spelling, as must the model's member. A mismatch between the string, the property
             ' and the model breaks change tracking for this member.
-            _NotaVocavulary = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaVocavulary")
+            _NotaVocavulary = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaVocavulary")
             ReportPropertyChanged("NotaVocavulary")
         End Set
     End Property
@@ -261,7 +261,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPronunciation")
-            _NotaPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPronunciation")
+            _NotaPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPronunciation")
             ReportPropertyChanged("NotaPronunciation")
         End Set
     End Property
@@ -277,7 +277,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaConversation")
-            _NotaConversation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaConversation")
+            _NotaConversation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaConversation")
             ReportPropertyChanged("NotaConversation")
         End Set
     End Property
@@ -293,7 +293,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaTopic")
-            _NotaTopic = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaTopic")
+            _NotaTopic = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaTopic")
             ReportPropertyChanged("NotaTopic")
         End Set
     End Property
@@ -309,7 +309,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPortfolio")
-            _NotaPortfolio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPortfolio")
+            _NotaPortfolio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPortfolio")
             ReportPropertyChanged("NotaPortfolio")
         End Set
     End Property
@@ -325,7 +325,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaCommands")
-            _NotaCommands = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaCommands")
+            _NotaCommands = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaCommands")
             ReportPropertyChanged("NotaCommands")
         End Set
     End Property
@@ -341,7 +341,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaSongs")
-            _NotaSongs = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSongs")
+            _NotaSongs = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSongs")
             ReportPropertyChanged("NotaSongs")
         End Set
     End Property
@@ -357,7 +357,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaDrama")
-            _NotaDrama = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaDrama")
+            _NotaDrama = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaDrama")
             ReportPropertyChanged("NotaDrama")
         End Set
     End Property
@@ -373,7 +373,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPoems")
-            _NotaPoems = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPoems")
+            _NotaPoems = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPoems")
             ReportPropertyChanged("NotaPoems")
         End Set
     End Property
@@ -389,7 +389,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaInteractiveTasks")
-            _NotaInteractiveTasks = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaInteractiveTasks")
+            _NotaInteractiveTasks = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaInteractiveTasks")
             ReportPropertyChanged("NotaInteractiveTasks")
         End Set
     End Property
@@ -405,7 +405,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("Observaciones")
-            _Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
+            _Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
             ReportPropertyChanged("Observaciones")
         End Set
     End Property
@@ -424,7 +424,7 @@ Public Class calificaciones
             ' Each Asistente member is the assistant's counterpart of the teacher member without
             ' the suffix. The two are stored and changed independently, and nothing in this class
             ' copies, merges or compares them.
-            _NotaAttitudeAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaAttitudeAsistente")
+            _NotaAttitudeAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaAttitudeAsistente")
             ReportPropertyChanged("NotaAttitudeAsistente")
         End Set
     End Property
@@ -440,7 +440,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaGrammarAsistente")
-            _NotaGrammarAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaGrammarAsistente")
+            _NotaGrammarAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaGrammarAsistente")
             ReportPropertyChanged("NotaGrammarAsistente")
         End Set
     End Property
@@ -456,7 +456,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaListeningAsistente")
-            _NotaListeningAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaListeningAsistente")
+            _NotaListeningAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaListeningAsistente")
             ReportPropertyChanged("NotaListeningAsistente")
         End Set
     End Property
@@ -472,7 +472,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaReadingAsistente")
-            _NotaReadingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaReadingAsistente")
+            _NotaReadingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaReadingAsistente")
             ReportPropertyChanged("NotaReadingAsistente")
         End Set
     End Property
@@ -488,7 +488,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaSpeakingAsistente")
-            _NotaSpeakingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSpeakingAsistente")
+            _NotaSpeakingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSpeakingAsistente")
             ReportPropertyChanged("NotaSpeakingAsistente")
         End Set
     End Property
@@ -504,7 +504,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaWritingAsistente")
-            _NotaWritingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaWritingAsistente")
+            _NotaWritingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaWritingAsistente")
             ReportPropertyChanged("NotaWritingAsistente")
         End Set
     End Property
@@ -520,7 +520,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaLanguageFunctionsAsistente")
-            _NotaLanguageFunctionsAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaLanguageFunctionsAsistente")
+            _NotaLanguageFunctionsAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaLanguageFunctionsAsistente")
             ReportPropertyChanged("NotaLanguageFunctionsAsistente")
         End Set
     End Property
@@ -536,7 +536,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaVocavularyAsistente")
-            _NotaVocavularyAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaVocavularyAsistente")
+            _NotaVocavularyAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaVocavularyAsistente")
             ReportPropertyChanged("NotaVocavularyAsistente")
         End Set
     End Property
@@ -552,7 +552,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPronunciationAsistente")
-            _NotaPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPronunciationAsistente")
+            _NotaPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPronunciationAsistente")
             ReportPropertyChanged("NotaPronunciationAsistente")
         End Set
     End Property
@@ -568,7 +568,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaConversationAsistente")
-            _NotaConversationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaConversationAsistente")
+            _NotaConversationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaConversationAsistente")
             ReportPropertyChanged("NotaConversationAsistente")
         End Set
     End Property
@@ -584,7 +584,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaTopicAsistente")
-            _NotaTopicAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaTopicAsistente")
+            _NotaTopicAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaTopicAsistente")
             ReportPropertyChanged("NotaTopicAsistente")
         End Set
     End Property
@@ -600,7 +600,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPortfolioAsistente")
-            _NotaPortfolioAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPortfolioAsistente")
+            _NotaPortfolioAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPortfolioAsistente")
             ReportPropertyChanged("NotaPortfolioAsistente")
         End Set
     End Property
@@ -616,7 +616,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaCommandsAsistente")
-            _NotaCommandsAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaCommandsAsistente")
+            _NotaCommandsAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaCommandsAsistente")
             ReportPropertyChanged("NotaCommandsAsistente")
         End Set
     End Property
@@ -632,7 +632,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaSongsAsistente")
-            _NotaSongsAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSongsAsistente")
+            _NotaSongsAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaSongsAsistente")
             ReportPropertyChanged("NotaSongsAsistente")
         End Set
     End Property
@@ -648,7 +648,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaDramaAsistente")
-            _NotaDramaAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaDramaAsistente")
+            _NotaDramaAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaDramaAsistente")
             ReportPropertyChanged("NotaDramaAsistente")
         End Set
     End Property
@@ -664,7 +664,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaPoemsAsistente")
-            _NotaPoemsAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPoemsAsistente")
+            _NotaPoemsAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaPoemsAsistente")
             ReportPropertyChanged("NotaPoemsAsistente")
         End Set
     End Property
@@ -680,7 +680,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("NotaInteractiveTasksAsistente")
-            _NotaInteractiveTasksAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaInteractiveTasksAsistente")
+            _NotaInteractiveTasksAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "NotaInteractiveTasksAsistente")
             ReportPropertyChanged("NotaInteractiveTasksAsistente")
         End Set
     End Property
@@ -696,7 +696,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ObservacionesAsistente")
-            _ObservacionesAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ObservacionesAsistente")
+            _ObservacionesAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ObservacionesAsistente")
             ReportPropertyChanged("ObservacionesAsistente")
         End Set
     End Property
@@ -714,7 +714,7 @@ Public Class calificaciones
             ReportPropertyChanging("FechaEvaluacionAsistente")
             ' The assistant's evaluation date is kept apart from Fecha. FaltasTrimestrales reads
             ' neither of them.
-            _FechaEvaluacionAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaEvaluacionAsistente")
+            _FechaEvaluacionAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaEvaluacionAsistente")
             ReportPropertyChanged("FechaEvaluacionAsistente")
         End Set
     End Property
@@ -732,7 +732,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocabularyPronunciation")
-            _ExVocabularyPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocabularyPronunciation")
+            _ExVocabularyPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocabularyPronunciation")
             ReportPropertyChanged("ExVocabularyPronunciation")
         End Set
     End Property
@@ -748,7 +748,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocabularyPronunciationAsistente")
-            _ExVocabularyPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocabularyPronunciationAsistente")
+            _ExVocabularyPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocabularyPronunciationAsistente")
             ReportPropertyChanged("ExVocabularyPronunciationAsistente")
         End Set
     End Property
@@ -764,7 +764,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocavularySpelling")
-            _ExVocavularySpelling = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularySpelling")
+            _ExVocavularySpelling = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularySpelling")
             ReportPropertyChanged("ExVocavularySpelling")
         End Set
     End Property
@@ -780,7 +780,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocavularySpellingAsistente")
-            _ExVocavularySpellingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularySpellingAsistente")
+            _ExVocavularySpellingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularySpellingAsistente")
             ReportPropertyChanged("ExVocavularySpellingAsistente")
         End Set
     End Property
@@ -796,7 +796,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocavularyMemory")
-            _ExVocavularyMemory = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularyMemory")
+            _ExVocavularyMemory = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularyMemory")
             ReportPropertyChanged("ExVocavularyMemory")
         End Set
     End Property
@@ -812,7 +812,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExVocavularyMemoryAsistente")
-            _ExVocavularyMemoryAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularyMemoryAsistente")
+            _ExVocavularyMemoryAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExVocavularyMemoryAsistente")
             ReportPropertyChanged("ExVocavularyMemoryAsistente")
         End Set
     End Property
@@ -828,7 +828,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExGrammarRule")
-            _ExGrammarRule = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarRule")
+            _ExGrammarRule = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarRule")
             ReportPropertyChanged("ExGrammarRule")
         End Set
     End Property
@@ -844,7 +844,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExGrammarRuleAsistente")
-            _ExGrammarRuleAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarRuleAsistente")
+            _ExGrammarRuleAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarRuleAsistente")
             ReportPropertyChanged("ExGrammarRuleAsistente")
         End Set
     End Property
@@ -860,7 +860,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExGrammarUseOfRule")
-            _ExGrammarUseOfRule = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUseOfRule")
+            _ExGrammarUseOfRule = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUseOfRule")
             ReportPropertyChanged("ExGrammarUseOfRule")
         End Set
     End Property
@@ -876,7 +876,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExGrammarUseOfRuleAsistente")
-            _ExGrammarUseOfRuleAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUseOfRuleAsistente")
+            _ExGrammarUseOfRuleAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUseOfRuleAsistente")
             ReportPropertyChanged("ExGrammarUseOfRuleAsistente")
         End Set
     End Property
@@ -892,7 +892,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExPhonicsSound")
-            _ExPhonicsSound = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPhonicsSound")
+            _ExPhonicsSound = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPhonicsSound")
             ReportPropertyChanged("ExPhonicsSound")
         End Set
     End Property
@@ -908,7 +908,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExPhonicsSoundAsistente")
-            _ExPhonicsSoundAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPhonicsSoundAsistente")
+            _ExPhonicsSoundAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPhonicsSoundAsistente")
             ReportPropertyChanged("ExPhonicsSoundAsistente")
         End Set
     End Property
@@ -924,7 +924,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsListening")
-            _ExSkillsListening = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsListening")
+            _ExSkillsListening = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsListening")
             ReportPropertyChanged("ExSkillsListening")
         End Set
     End Property
@@ -940,7 +940,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsListeningAsistente")
-            _ExSkillsListeningAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsListeningAsistente")
+            _ExSkillsListeningAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsListeningAsistente")
             ReportPropertyChanged("ExSkillsListeningAsistente")
         End Set
     End Property
@@ -956,7 +956,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsSpeaking")
-            _ExSkillsSpeaking = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsSpeaking")
+            _ExSkillsSpeaking = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsSpeaking")
             ReportPropertyChanged("ExSkillsSpeaking")
         End Set
     End Property
@@ -972,7 +972,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsSpeakingAsistente")
-            _ExSkillsSpeakingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsSpeakingAsistente")
+            _ExSkillsSpeakingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsSpeakingAsistente")
             ReportPropertyChanged("ExSkillsSpeakingAsistente")
         End Set
     End Property
@@ -988,7 +988,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsReading")
-            _ExSkillsReading = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsReading")
+            _ExSkillsReading = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsReading")
             ReportPropertyChanged("ExSkillsReading")
         End Set
     End Property
@@ -1004,7 +1004,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsReadingAsistente")
-            _ExSkillsReadingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsReadingAsistente")
+            _ExSkillsReadingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsReadingAsistente")
             ReportPropertyChanged("ExSkillsReadingAsistente")
         End Set
     End Property
@@ -1020,7 +1020,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsWriting")
-            _ExSkillsWriting = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsWriting")
+            _ExSkillsWriting = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsWriting")
             ReportPropertyChanged("ExSkillsWriting")
         End Set
     End Property
@@ -1036,7 +1036,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSkillsWritingAsistente")
-            _ExSkillsWritingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsWritingAsistente")
+            _ExSkillsWritingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSkillsWritingAsistente")
             ReportPropertyChanged("ExSkillsWritingAsistente")
         End Set
     End Property
@@ -1052,7 +1052,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryPronunciation")
-            _ExStoryPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryPronunciation")
+            _ExStoryPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryPronunciation")
             ReportPropertyChanged("ExStoryPronunciation")
         End Set
     End Property
@@ -1068,7 +1068,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryPronunciationAsistente")
-            _ExStoryPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryPronunciationAsistente")
+            _ExStoryPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryPronunciationAsistente")
             ReportPropertyChanged("ExStoryPronunciationAsistente")
         End Set
     End Property
@@ -1084,7 +1084,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryNewVocabulary")
-            _ExStoryNewVocabulary = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryNewVocabulary")
+            _ExStoryNewVocabulary = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryNewVocabulary")
             ReportPropertyChanged("ExStoryNewVocabulary")
         End Set
     End Property
@@ -1100,7 +1100,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryNewVocabularyAsistente")
-            _ExStoryNewVocabularyAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryNewVocabularyAsistente")
+            _ExStoryNewVocabularyAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryNewVocabularyAsistente")
             ReportPropertyChanged("ExStoryNewVocabularyAsistente")
         End Set
     End Property
@@ -1116,7 +1116,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryUseOfStructures")
-            _ExStoryUseOfStructures = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryUseOfStructures")
+            _ExStoryUseOfStructures = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryUseOfStructures")
             ReportPropertyChanged("ExStoryUseOfStructures")
         End Set
     End Property
@@ -1132,7 +1132,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExStoryUseOfStructuresAsistente")
-            _ExStoryUseOfStructuresAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryUseOfStructuresAsistente")
+            _ExStoryUseOfStructuresAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExStoryUseOfStructuresAsistente")
             ReportPropertyChanged("ExStoryUseOfStructuresAsistente")
         End Set
     End Property
@@ -1148,7 +1148,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSongPronunciation")
-            _ExSongPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongPronunciation")
+            _ExSongPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongPronunciation")
             ReportPropertyChanged("ExSongPronunciation")
         End Set
     End Property
@@ -1164,7 +1164,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSongPronunciationAsistente")
-            _ExSongPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongPronunciationAsistente")
+            _ExSongPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongPronunciationAsistente")
             ReportPropertyChanged("ExSongPronunciationAsistente")
         End Set
     End Property
@@ -1180,7 +1180,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSongMemory")
-            _ExSongMemory = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongMemory")
+            _ExSongMemory = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongMemory")
             ReportPropertyChanged("ExSongMemory")
         End Set
     End Property
@@ -1196,7 +1196,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSongMemoryAsistente")
-            _ExSongMemoryAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongMemoryAsistente")
+            _ExSongMemoryAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSongMemoryAsistente")
             ReportPropertyChanged("ExSongMemoryAsistente")
         End Set
     End Property
@@ -1212,7 +1212,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExChantPronunciation")
-            _ExChantPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantPronunciation")
+            _ExChantPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantPronunciation")
             ReportPropertyChanged("ExChantPronunciation")
         End Set
     End Property
@@ -1228,7 +1228,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExChantPronunciationAsistente")
-            _ExChantPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantPronunciationAsistente")
+            _ExChantPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantPronunciationAsistente")
             ReportPropertyChanged("ExChantPronunciationAsistente")
         End Set
     End Property
@@ -1244,7 +1244,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExChantMemory")
-            _ExChantMemory = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantMemory")
+            _ExChantMemory = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantMemory")
             ReportPropertyChanged("ExChantMemory")
         End Set
     End Property
@@ -1260,7 +1260,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExChantMemoryAsistente")
-            _ExChantMemoryAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantMemoryAsistente")
+            _ExChantMemoryAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExChantMemoryAsistente")
             ReportPropertyChanged("ExChantMemoryAsistente")
         End Set
     End Property
@@ -1276,7 +1276,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUnderstandingDVDBook")
-            _ExUnderstandingDVDBook = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUnderstandingDVDBook")
+            _ExUnderstandingDVDBook = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUnderstandingDVDBook")
             ReportPropertyChanged("ExUnderstandingDVDBook")
         End Set
     End Property
@@ -1292,7 +1292,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUnderstandingDVDBookAsistente")
-            _ExUnderstandingDVDBookAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUnderstandingDVDBookAsistente")
+            _ExUnderstandingDVDBookAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUnderstandingDVDBookAsistente")
             ReportPropertyChanged("ExUnderstandingDVDBookAsistente")
         End Set
     End Property
@@ -1308,7 +1308,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUseLanguageRealisticSituation")
-            _ExUseLanguageRealisticSituation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseLanguageRealisticSituation")
+            _ExUseLanguageRealisticSituation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseLanguageRealisticSituation")
             ReportPropertyChanged("ExUseLanguageRealisticSituation")
         End Set
     End Property
@@ -1324,7 +1324,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUseLanguageRealisticSituationAsistente")
-            _ExUseLanguageRealisticSituationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseLanguageRealisticSituationAsistente")
+            _ExUseLanguageRealisticSituationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseLanguageRealisticSituationAsistente")
             ReportPropertyChanged("ExUseLanguageRealisticSituationAsistente")
         End Set
     End Property
@@ -1340,7 +1340,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExReadingBooks")
-            _ExReadingBooks = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingBooks")
+            _ExReadingBooks = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingBooks")
             ReportPropertyChanged("ExReadingBooks")
         End Set
     End Property
@@ -1356,7 +1356,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExReadingBooksAsistente")
-            _ExReadingBooksAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingBooksAsistente")
+            _ExReadingBooksAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingBooksAsistente")
             ReportPropertyChanged("ExReadingBooksAsistente")
         End Set
     End Property
@@ -1372,7 +1372,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExNewVocabulary")
-            _ExNewVocabulary = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExNewVocabulary")
+            _ExNewVocabulary = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExNewVocabulary")
             ReportPropertyChanged("ExNewVocabulary")
         End Set
     End Property
@@ -1388,7 +1388,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExNewVocabularyAsistente")
-            _ExNewVocabularyAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExNewVocabularyAsistente")
+            _ExNewVocabularyAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExNewVocabularyAsistente")
             ReportPropertyChanged("ExNewVocabularyAsistente")
         End Set
     End Property
@@ -1404,7 +1404,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExPronunciation")
-            _ExPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPronunciation")
+            _ExPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPronunciation")
             ReportPropertyChanged("ExPronunciation")
         End Set
     End Property
@@ -1420,7 +1420,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExPronunciationAsistente")
-            _ExPronunciationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPronunciationAsistente")
+            _ExPronunciationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExPronunciationAsistente")
             ReportPropertyChanged("ExPronunciationAsistente")
         End Set
     End Property
@@ -1436,7 +1436,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUseOfGrammar")
-            _ExUseOfGrammar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfGrammar")
+            _ExUseOfGrammar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfGrammar")
             ReportPropertyChanged("ExUseOfGrammar")
         End Set
     End Property
@@ -1452,7 +1452,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUseOfGrammarAsistente")
-            _ExUseOfGrammarAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfGrammarAsistente")
+            _ExUseOfGrammarAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfGrammarAsistente")
             ReportPropertyChanged("ExUseOfGrammarAsistente")
         End Set
     End Property
@@ -1468,7 +1468,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExComprehension")
-            _ExComprehension = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExComprehension")
+            _ExComprehension = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExComprehension")
             ReportPropertyChanged("ExComprehension")
         End Set
     End Property
@@ -1484,7 +1484,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExComprehensionAsistente")
-            _ExComprehensionAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExComprehensionAsistente")
+            _ExComprehensionAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExComprehensionAsistente")
             ReportPropertyChanged("ExComprehensionAsistente")
         End Set
     End Property
@@ -1502,7 +1502,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExTopicTask")
-            _ExTopicTask = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExTopicTask")
+            _ExTopicTask = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExTopicTask")
             ReportPropertyChanged("ExTopicTask")
         End Set
     End Property
@@ -1518,7 +1518,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSubjectTask")
-            _ExSubjectTask = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSubjectTask")
+            _ExSubjectTask = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSubjectTask")
             ReportPropertyChanged("ExSubjectTask")
         End Set
     End Property
@@ -1534,7 +1534,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExListening1")
-            _ExListening1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExListening1")
+            _ExListening1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExListening1")
             ReportPropertyChanged("ExListening1")
         End Set
     End Property
@@ -1550,7 +1550,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExListening2")
-            _ExListening2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExListening2")
+            _ExListening2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExListening2")
             ReportPropertyChanged("ExListening2")
         End Set
     End Property
@@ -1566,7 +1566,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExReading1")
-            _ExReading1 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReading1")
+            _ExReading1 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReading1")
             ReportPropertyChanged("ExReading1")
         End Set
     End Property
@@ -1582,7 +1582,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExReading2")
-            _ExReading2 = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReading2")
+            _ExReading2 = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReading2")
             ReportPropertyChanged("ExReading2")
         End Set
     End Property
@@ -1598,7 +1598,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExReadingIntoWriting")
-            _ExReadingIntoWriting = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingIntoWriting")
+            _ExReadingIntoWriting = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExReadingIntoWriting")
             ReportPropertyChanged("ExReadingIntoWriting")
         End Set
     End Property
@@ -1614,7 +1614,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExExtendedWriting")
-            _ExExtendedWriting = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExExtendedWriting")
+            _ExExtendedWriting = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExExtendedWriting")
             ReportPropertyChanged("ExExtendedWriting")
         End Set
     End Property
@@ -1630,7 +1630,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUseOfVocabulary")
-            _ExUseOfVocabulary = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfVocabulary")
+            _ExUseOfVocabulary = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUseOfVocabulary")
             ReportPropertyChanged("ExUseOfVocabulary")
         End Set
     End Property
@@ -1646,7 +1646,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExGrammarUnderstandingOfTheRule")
-            _ExGrammarUnderstandingOfTheRule = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUnderstandingOfTheRule")
+            _ExGrammarUnderstandingOfTheRule = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExGrammarUnderstandingOfTheRule")
             ReportPropertyChanged("ExGrammarUnderstandingOfTheRule")
         End Set
     End Property
@@ -1662,7 +1662,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSpeakingPronunciation")
-            _ExSpeakingPronunciation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingPronunciation")
+            _ExSpeakingPronunciation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingPronunciation")
             ReportPropertyChanged("ExSpeakingPronunciation")
         End Set
     End Property
@@ -1678,7 +1678,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSpeakingFluency")
-            _ExSpeakingFluency = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingFluency")
+            _ExSpeakingFluency = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingFluency")
             ReportPropertyChanged("ExSpeakingFluency")
         End Set
     End Property
@@ -1694,7 +1694,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSpeakingGrammar")
-            _ExSpeakingGrammar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingGrammar")
+            _ExSpeakingGrammar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingGrammar")
             ReportPropertyChanged("ExSpeakingGrammar")
         End Set
     End Property
@@ -1710,7 +1710,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExSpeakingUnderstanding")
-            _ExSpeakingUnderstanding = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingUnderstanding")
+            _ExSpeakingUnderstanding = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExSpeakingUnderstanding")
             ReportPropertyChanged("ExSpeakingUnderstanding")
         End Set
     End Property
@@ -1726,7 +1726,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExWritingTaskFulfillment")
-            _ExWritingTaskFulfillment = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExWritingTaskFulfillment")
+            _ExWritingTaskFulfillment = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExWritingTaskFulfillment")
             ReportPropertyChanged("ExWritingTaskFulfillment")
         End Set
     End Property
@@ -1742,7 +1742,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExWritingOrganisationAndStructure")
-            _ExWritingOrganisationAndStructure = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExWritingOrganisationAndStructure")
+            _ExWritingOrganisationAndStructure = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExWritingOrganisationAndStructure")
             ReportPropertyChanged("ExWritingOrganisationAndStructure")
         End Set
     End Property
@@ -1758,7 +1758,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExCollaborativeTask")
-            _ExCollaborativeTask = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExCollaborativeTask")
+            _ExCollaborativeTask = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExCollaborativeTask")
             ReportPropertyChanged("ExCollaborativeTask")
         End Set
     End Property
@@ -1774,7 +1774,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExLanguageFunction")
-            _ExLanguageFunction = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLanguageFunction")
+            _ExLanguageFunction = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLanguageFunction")
             ReportPropertyChanged("ExLanguageFunction")
         End Set
     End Property
@@ -1790,7 +1790,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExLexi")
-            _ExLexi = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLexi")
+            _ExLexi = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLexi")
             ReportPropertyChanged("ExLexi")
         End Set
     End Property
@@ -1806,7 +1806,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExIntonation")
-            _ExIntonation = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExIntonation")
+            _ExIntonation = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExIntonation")
             ReportPropertyChanged("ExIntonation")
         End Set
     End Property
@@ -1822,7 +1822,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUndestanding")
-            _ExUndestanding = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUndestanding")
+            _ExUndestanding = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUndestanding")
             ReportPropertyChanged("ExUndestanding")
         End Set
     End Property
@@ -1840,7 +1840,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExLanguageFunctionAsistente")
-            _ExLanguageFunctionAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLanguageFunctionAsistente")
+            _ExLanguageFunctionAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLanguageFunctionAsistente")
             ReportPropertyChanged("ExLanguageFunctionAsistente")
         End Set
     End Property
@@ -1856,7 +1856,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExLexiAsistente")
-            _ExLexiAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLexiAsistente")
+            _ExLexiAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExLexiAsistente")
             ReportPropertyChanged("ExLexiAsistente")
         End Set
     End Property
@@ -1872,7 +1872,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExIntonationAsistente")
-            _ExIntonationAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExIntonationAsistente")
+            _ExIntonationAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExIntonationAsistente")
             ReportPropertyChanged("ExIntonationAsistente")
         End Set
     End Property
@@ -1888,7 +1888,7 @@ Public Class calificaciones
         End Get
         Set(ByVal value As Global.System.String)
             ReportPropertyChanging("ExUndestandingAsistente")
-            _ExUndestandingAsistente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUndestandingAsistente")
+            _ExUndestandingAsistente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "ExUndestandingAsistente")
             ReportPropertyChanged("ExUndestandingAsistente")
         End Set
     End Property

@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.Objects
+Imports System.Data.Entity.Core.Objects
 
 Public Class calnoriaEntities
-    Inherits System.Data.Objects.ObjectContext
+    Inherits System.Data.Entity.Core.Objects.ObjectContext
 
     #Region "Constructores"
 
@@ -27,7 +27,7 @@ Public Class calnoriaEntities
     '''<summary>
     '''Inicializar una nueva instancia de calnoriaEntities.
     '''</summary>
-    Public Sub New(ByVal connection As System.Data.EntityClient.EntityConnection)
+    Public Sub New(ByVal connection As System.Data.Entity.Core.EntityClient.EntityConnection)
         MyBase.New(connection, "calnoriaEntities")
         Me.ContextOptions.LazyLoadingEnabled = True
     End Sub
@@ -37,7 +37,7 @@ Public Class calnoriaEntities
 
     #Region "Propiedades ObjectSet"
 
-    Public ReadOnly Property acciones() As System.Data.Objects.ObjectSet(Of acciones)
+    Public ReadOnly Property acciones() As System.Data.Entity.Core.Objects.ObjectSet(Of acciones)
         Get
             If (Me._acciones Is Nothing) Then
                 Me._acciones = MyBase.CreateObjectSet(Of acciones)("acciones")
@@ -45,9 +45,9 @@ Public Class calnoriaEntities
             Return Me._acciones
         End Get
     End Property
-    Private _acciones As System.Data.Objects.ObjectSet(Of acciones)
+    Private _acciones As System.Data.Entity.Core.Objects.ObjectSet(Of acciones)
 
-    Public ReadOnly Property actividadesclasesrefuerzo_obsoleto() As System.Data.Objects.ObjectSet(Of actividadesclasesrefuerzo_obsoleto)
+    Public ReadOnly Property actividadesclasesrefuerzo_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of actividadesclasesrefuerzo_obsoleto)
         Get
             If (Me._actividadesclasesrefuerzo_obsoleto Is Nothing) Then
                 Me._actividadesclasesrefuerzo_obsoleto = MyBase.CreateObjectSet(Of actividadesclasesrefuerzo_obsoleto)("actividadesclasesrefuerzo_obsoleto")
@@ -55,9 +55,9 @@ Public Class calnoriaEntities
             Return Me._actividadesclasesrefuerzo_obsoleto
         End Get
     End Property
-    Private _actividadesclasesrefuerzo_obsoleto As System.Data.Objects.ObjectSet(Of actividadesclasesrefuerzo_obsoleto)
+    Private _actividadesclasesrefuerzo_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of actividadesclasesrefuerzo_obsoleto)
 
-    Public ReadOnly Property actividadessesiones_obsoleto() As System.Data.Objects.ObjectSet(Of actividadessesiones_obsoleto)
+    Public ReadOnly Property actividadessesiones_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of actividadessesiones_obsoleto)
         Get
             If (Me._actividadessesiones_obsoleto Is Nothing) Then
                 Me._actividadessesiones_obsoleto = MyBase.CreateObjectSet(Of actividadessesiones_obsoleto)("actividadessesiones_obsoleto")
@@ -65,9 +65,9 @@ Public Class calnoriaEntities
             Return Me._actividadessesiones_obsoleto
         End Get
     End Property
-    Private _actividadessesiones_obsoleto As System.Data.Objects.ObjectSet(Of actividadessesiones_obsoleto)
+    Private _actividadessesiones_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of actividadessesiones_obsoleto)
 
-    Public ReadOnly Property agenda() As System.Data.Objects.ObjectSet(Of agenda)
+    Public ReadOnly Property agenda() As System.Data.Entity.Core.Objects.ObjectSet(Of agenda)
         Get
             If (Me._agenda Is Nothing) Then
                 Me._agenda = MyBase.CreateObjectSet(Of agenda)("agenda")
@@ -75,9 +75,9 @@ Public Class calnoriaEntities
             Return Me._agenda
         End Get
     End Property
-    Private _agenda As System.Data.Objects.ObjectSet(Of agenda)
+    Private _agenda As System.Data.Entity.Core.Objects.ObjectSet(Of agenda)
 
-    Public ReadOnly Property agendagruposalumnos() As System.Data.Objects.ObjectSet(Of agendagruposalumnos)
+    Public ReadOnly Property agendagruposalumnos() As System.Data.Entity.Core.Objects.ObjectSet(Of agendagruposalumnos)
         Get
             If (Me._agendagruposalumnos Is Nothing) Then
                 Me._agendagruposalumnos = MyBase.CreateObjectSet(Of agendagruposalumnos)("agendagruposalumnos")
@@ -85,9 +85,9 @@ Public Class calnoriaEntities
             Return Me._agendagruposalumnos
         End Get
     End Property
-    Private _agendagruposalumnos As System.Data.Objects.ObjectSet(Of agendagruposalumnos)
+    Private _agendagruposalumnos As System.Data.Entity.Core.Objects.ObjectSet(Of agendagruposalumnos)
 
-    Public ReadOnly Property albaranestrabajo() As System.Data.Objects.ObjectSet(Of albaranestrabajo)
+    Public ReadOnly Property albaranestrabajo() As System.Data.Entity.Core.Objects.ObjectSet(Of albaranestrabajo)
         Get
             If (Me._albaranestrabajo Is Nothing) Then
                 Me._albaranestrabajo = MyBase.CreateObjectSet(Of albaranestrabajo)("albaranestrabajo")
@@ -95,9 +95,9 @@ Public Class calnoriaEntities
             Return Me._albaranestrabajo
         End Get
     End Property
-    Private _albaranestrabajo As System.Data.Objects.ObjectSet(Of albaranestrabajo)
+    Private _albaranestrabajo As System.Data.Entity.Core.Objects.ObjectSet(Of albaranestrabajo)
 
-    Public ReadOnly Property alumnos() As System.Data.Objects.ObjectSet(Of alumnos)
+    Public ReadOnly Property alumnos() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnos)
         Get
             If (Me._alumnos Is Nothing) Then
                 Me._alumnos = MyBase.CreateObjectSet(Of alumnos)("alumnos")
@@ -105,9 +105,9 @@ Public Class calnoriaEntities
             Return Me._alumnos
         End Get
     End Property
-    Private _alumnos As System.Data.Objects.ObjectSet(Of alumnos)
+    Private _alumnos As System.Data.Entity.Core.Objects.ObjectSet(Of alumnos)
 
-    Public ReadOnly Property alumnosclases() As System.Data.Objects.ObjectSet(Of alumnosclases)
+    Public ReadOnly Property alumnosclases() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosclases)
         Get
             If (Me._alumnosclases Is Nothing) Then
                 Me._alumnosclases = MyBase.CreateObjectSet(Of alumnosclases)("alumnosclases")
@@ -115,9 +115,9 @@ Public Class calnoriaEntities
             Return Me._alumnosclases
         End Get
     End Property
-    Private _alumnosclases As System.Data.Objects.ObjectSet(Of alumnosclases)
+    Private _alumnosclases As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosclases)
 
-    Public ReadOnly Property alumnosdegrupos() As System.Data.Objects.ObjectSet(Of alumnosdegrupos)
+    Public ReadOnly Property alumnosdegrupos() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosdegrupos)
         Get
             If (Me._alumnosdegrupos Is Nothing) Then
                 Me._alumnosdegrupos = MyBase.CreateObjectSet(Of alumnosdegrupos)("alumnosdegrupos")
@@ -125,9 +125,9 @@ Public Class calnoriaEntities
             Return Me._alumnosdegrupos
         End Get
     End Property
-    Private _alumnosdegrupos As System.Data.Objects.ObjectSet(Of alumnosdegrupos)
+    Private _alumnosdegrupos As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosdegrupos)
 
-    Public ReadOnly Property alumnosgruporefuerzo() As System.Data.Objects.ObjectSet(Of alumnosgruporefuerzo)
+    Public ReadOnly Property alumnosgruporefuerzo() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosgruporefuerzo)
         Get
             If (Me._alumnosgruporefuerzo Is Nothing) Then
                 Me._alumnosgruporefuerzo = MyBase.CreateObjectSet(Of alumnosgruporefuerzo)("alumnosgruporefuerzo")
@@ -135,9 +135,9 @@ Public Class calnoriaEntities
             Return Me._alumnosgruporefuerzo
         End Get
     End Property
-    Private _alumnosgruporefuerzo As System.Data.Objects.ObjectSet(Of alumnosgruporefuerzo)
+    Private _alumnosgruporefuerzo As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosgruporefuerzo)
 
-    Public ReadOnly Property alumnoslistaespera() As System.Data.Objects.ObjectSet(Of alumnoslistaespera)
+    Public ReadOnly Property alumnoslistaespera() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnoslistaespera)
         Get
             If (Me._alumnoslistaespera Is Nothing) Then
                 Me._alumnoslistaespera = MyBase.CreateObjectSet(Of alumnoslistaespera)("alumnoslistaespera")
@@ -145,9 +145,9 @@ Public Class calnoriaEntities
             Return Me._alumnoslistaespera
         End Get
     End Property
-    Private _alumnoslistaespera As System.Data.Objects.ObjectSet(Of alumnoslistaespera)
+    Private _alumnoslistaespera As System.Data.Entity.Core.Objects.ObjectSet(Of alumnoslistaespera)
 
-    Public ReadOnly Property alumnospreparacionesexamenes() As System.Data.Objects.ObjectSet(Of alumnospreparacionesexamenes)
+    Public ReadOnly Property alumnospreparacionesexamenes() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnospreparacionesexamenes)
         Get
             If (Me._alumnospreparacionesexamenes Is Nothing) Then
                 Me._alumnospreparacionesexamenes = MyBase.CreateObjectSet(Of alumnospreparacionesexamenes)("alumnospreparacionesexamenes")
@@ -155,9 +155,9 @@ Public Class calnoriaEntities
             Return Me._alumnospreparacionesexamenes
         End Get
     End Property
-    Private _alumnospreparacionesexamenes As System.Data.Objects.ObjectSet(Of alumnospreparacionesexamenes)
+    Private _alumnospreparacionesexamenes As System.Data.Entity.Core.Objects.ObjectSet(Of alumnospreparacionesexamenes)
 
-    Public ReadOnly Property alumnosrefuerzos() As System.Data.Objects.ObjectSet(Of alumnosrefuerzos)
+    Public ReadOnly Property alumnosrefuerzos() As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosrefuerzos)
         Get
             If (Me._alumnosrefuerzos Is Nothing) Then
                 Me._alumnosrefuerzos = MyBase.CreateObjectSet(Of alumnosrefuerzos)("alumnosrefuerzos")
@@ -165,9 +165,9 @@ Public Class calnoriaEntities
             Return Me._alumnosrefuerzos
         End Get
     End Property
-    Private _alumnosrefuerzos As System.Data.Objects.ObjectSet(Of alumnosrefuerzos)
+    Private _alumnosrefuerzos As System.Data.Entity.Core.Objects.ObjectSet(Of alumnosrefuerzos)
 
-    Public ReadOnly Property asistenciassinmatricula() As System.Data.Objects.ObjectSet(Of asistenciassinmatricula)
+    Public ReadOnly Property asistenciassinmatricula() As System.Data.Entity.Core.Objects.ObjectSet(Of asistenciassinmatricula)
         Get
             If (Me._asistenciassinmatricula Is Nothing) Then
                 Me._asistenciassinmatricula = MyBase.CreateObjectSet(Of asistenciassinmatricula)("asistenciassinmatricula")
@@ -175,9 +175,9 @@ Public Class calnoriaEntities
             Return Me._asistenciassinmatricula
         End Get
     End Property
-    Private _asistenciassinmatricula As System.Data.Objects.ObjectSet(Of asistenciassinmatricula)
+    Private _asistenciassinmatricula As System.Data.Entity.Core.Objects.ObjectSet(Of asistenciassinmatricula)
 
-    Public ReadOnly Property aulas() As System.Data.Objects.ObjectSet(Of aulas)
+    Public ReadOnly Property aulas() As System.Data.Entity.Core.Objects.ObjectSet(Of aulas)
         Get
             If (Me._aulas Is Nothing) Then
                 Me._aulas = MyBase.CreateObjectSet(Of aulas)("aulas")
@@ -185,9 +185,9 @@ Public Class calnoriaEntities
             Return Me._aulas
         End Get
     End Property
-    Private _aulas As System.Data.Objects.ObjectSet(Of aulas)
+    Private _aulas As System.Data.Entity.Core.Objects.ObjectSet(Of aulas)
 
-    Public ReadOnly Property autorizacionesgrupos() As System.Data.Objects.ObjectSet(Of autorizacionesgrupos)
+    Public ReadOnly Property autorizacionesgrupos() As System.Data.Entity.Core.Objects.ObjectSet(Of autorizacionesgrupos)
         Get
             If (Me._autorizacionesgrupos Is Nothing) Then
                 Me._autorizacionesgrupos = MyBase.CreateObjectSet(Of autorizacionesgrupos)("autorizacionesgrupos")
@@ -195,9 +195,9 @@ Public Class calnoriaEntities
             Return Me._autorizacionesgrupos
         End Get
     End Property
-    Private _autorizacionesgrupos As System.Data.Objects.ObjectSet(Of autorizacionesgrupos)
+    Private _autorizacionesgrupos As System.Data.Entity.Core.Objects.ObjectSet(Of autorizacionesgrupos)
 
-    Public ReadOnly Property autorizacionesusuarios() As System.Data.Objects.ObjectSet(Of autorizacionesusuarios)
+    Public ReadOnly Property autorizacionesusuarios() As System.Data.Entity.Core.Objects.ObjectSet(Of autorizacionesusuarios)
         Get
             If (Me._autorizacionesusuarios Is Nothing) Then
                 Me._autorizacionesusuarios = MyBase.CreateObjectSet(Of autorizacionesusuarios)("autorizacionesusuarios")
@@ -205,9 +205,9 @@ Public Class calnoriaEntities
             Return Me._autorizacionesusuarios
         End Get
     End Property
-    Private _autorizacionesusuarios As System.Data.Objects.ObjectSet(Of autorizacionesusuarios)
+    Private _autorizacionesusuarios As System.Data.Entity.Core.Objects.ObjectSet(Of autorizacionesusuarios)
 
-    Public ReadOnly Property avisos() As System.Data.Objects.ObjectSet(Of avisos)
+    Public ReadOnly Property avisos() As System.Data.Entity.Core.Objects.ObjectSet(Of avisos)
         Get
             If (Me._avisos Is Nothing) Then
                 Me._avisos = MyBase.CreateObjectSet(Of avisos)("avisos")
@@ -215,9 +215,9 @@ Public Class calnoriaEntities
             Return Me._avisos
         End Get
     End Property
-    Private _avisos As System.Data.Objects.ObjectSet(Of avisos)
+    Private _avisos As System.Data.Entity.Core.Objects.ObjectSet(Of avisos)
 
-    Public ReadOnly Property bancos() As System.Data.Objects.ObjectSet(Of bancos)
+    Public ReadOnly Property bancos() As System.Data.Entity.Core.Objects.ObjectSet(Of bancos)
         Get
             If (Me._bancos Is Nothing) Then
                 Me._bancos = MyBase.CreateObjectSet(Of bancos)("bancos")
@@ -225,9 +225,9 @@ Public Class calnoriaEntities
             Return Me._bancos
         End Get
     End Property
-    Private _bancos As System.Data.Objects.ObjectSet(Of bancos)
+    Private _bancos As System.Data.Entity.Core.Objects.ObjectSet(Of bancos)
 
-    Public ReadOnly Property cajas() As System.Data.Objects.ObjectSet(Of cajas)
+    Public ReadOnly Property cajas() As System.Data.Entity.Core.Objects.ObjectSet(Of cajas)
         Get
             If (Me._cajas Is Nothing) Then
                 Me._cajas = MyBase.CreateObjectSet(Of cajas)("cajas")
@@ -235,9 +235,9 @@ Public Class calnoriaEntities
             Return Me._cajas
         End Get
     End Property
-    Private _cajas As System.Data.Objects.ObjectSet(Of cajas)
+    Private _cajas As System.Data.Entity.Core.Objects.ObjectSet(Of cajas)
 
-    Public ReadOnly Property calificaciones() As System.Data.Objects.ObjectSet(Of calificaciones)
+    Public ReadOnly Property calificaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of calificaciones)
         Get
             If (Me._calificaciones Is Nothing) Then
                 Me._calificaciones = MyBase.CreateObjectSet(Of calificaciones)("calificaciones")
@@ -245,9 +245,9 @@ Public Class calnoriaEntities
             Return Me._calificaciones
         End Get
     End Property
-    Private _calificaciones As System.Data.Objects.ObjectSet(Of calificaciones)
+    Private _calificaciones As System.Data.Entity.Core.Objects.ObjectSet(Of calificaciones)
 
-    Public ReadOnly Property calificacionesobjetivosporalumno() As System.Data.Objects.ObjectSet(Of calificacionesobjetivosporalumno)
+    Public ReadOnly Property calificacionesobjetivosporalumno() As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesobjetivosporalumno)
         Get
             If (Me._calificacionesobjetivosporalumno Is Nothing) Then
                 Me._calificacionesobjetivosporalumno = MyBase.CreateObjectSet(Of calificacionesobjetivosporalumno)("calificacionesobjetivosporalumno")
@@ -255,9 +255,9 @@ Public Class calnoriaEntities
             Return Me._calificacionesobjetivosporalumno
         End Get
     End Property
-    Private _calificacionesobjetivosporalumno As System.Data.Objects.ObjectSet(Of calificacionesobjetivosporalumno)
+    Private _calificacionesobjetivosporalumno As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesobjetivosporalumno)
 
-    Public ReadOnly Property calificacionesporalumnoyconcepto() As System.Data.Objects.ObjectSet(Of calificacionesporalumnoyconcepto)
+    Public ReadOnly Property calificacionesporalumnoyconcepto() As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesporalumnoyconcepto)
         Get
             If (Me._calificacionesporalumnoyconcepto Is Nothing) Then
                 Me._calificacionesporalumnoyconcepto = MyBase.CreateObjectSet(Of calificacionesporalumnoyconcepto)("calificacionesporalumnoyconcepto")
@@ -265,9 +265,9 @@ Public Class calnoriaEntities
             Return Me._calificacionesporalumnoyconcepto
         End Get
     End Property
-    Private _calificacionesporalumnoyconcepto As System.Data.Objects.ObjectSet(Of calificacionesporalumnoyconcepto)
+    Private _calificacionesporalumnoyconcepto As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesporalumnoyconcepto)
 
-    Public ReadOnly Property calificacionesporunidad() As System.Data.Objects.ObjectSet(Of calificacionesporunidad)
+    Public ReadOnly Property calificacionesporunidad() As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesporunidad)
         Get
             If (Me._calificacionesporunidad Is Nothing) Then
                 Me._calificacionesporunidad = MyBase.CreateObjectSet(Of calificacionesporunidad)("calificacionesporunidad")
@@ -275,9 +275,9 @@ Public Class calnoriaEntities
             Return Me._calificacionesporunidad
         End Get
     End Property
-    Private _calificacionesporunidad As System.Data.Objects.ObjectSet(Of calificacionesporunidad)
+    Private _calificacionesporunidad As System.Data.Entity.Core.Objects.ObjectSet(Of calificacionesporunidad)
 
-    Public ReadOnly Property centrosacademicos() As System.Data.Objects.ObjectSet(Of centrosacademicos)
+    Public ReadOnly Property centrosacademicos() As System.Data.Entity.Core.Objects.ObjectSet(Of centrosacademicos)
         Get
             If (Me._centrosacademicos Is Nothing) Then
                 Me._centrosacademicos = MyBase.CreateObjectSet(Of centrosacademicos)("centrosacademicos")
@@ -285,9 +285,9 @@ Public Class calnoriaEntities
             Return Me._centrosacademicos
         End Get
     End Property
-    Private _centrosacademicos As System.Data.Objects.ObjectSet(Of centrosacademicos)
+    Private _centrosacademicos As System.Data.Entity.Core.Objects.ObjectSet(Of centrosacademicos)
 
-    Public ReadOnly Property centrosacademicosautorizados() As System.Data.Objects.ObjectSet(Of centrosacademicosautorizados)
+    Public ReadOnly Property centrosacademicosautorizados() As System.Data.Entity.Core.Objects.ObjectSet(Of centrosacademicosautorizados)
         Get
             If (Me._centrosacademicosautorizados Is Nothing) Then
                 Me._centrosacademicosautorizados = MyBase.CreateObjectSet(Of centrosacademicosautorizados)("centrosacademicosautorizados")
@@ -295,9 +295,9 @@ Public Class calnoriaEntities
             Return Me._centrosacademicosautorizados
         End Get
     End Property
-    Private _centrosacademicosautorizados As System.Data.Objects.ObjectSet(Of centrosacademicosautorizados)
+    Private _centrosacademicosautorizados As System.Data.Entity.Core.Objects.ObjectSet(Of centrosacademicosautorizados)
 
-    Public ReadOnly Property centrosescolares() As System.Data.Objects.ObjectSet(Of centrosescolares)
+    Public ReadOnly Property centrosescolares() As System.Data.Entity.Core.Objects.ObjectSet(Of centrosescolares)
         Get
             If (Me._centrosescolares Is Nothing) Then
                 Me._centrosescolares = MyBase.CreateObjectSet(Of centrosescolares)("centrosescolares")
@@ -305,9 +305,9 @@ Public Class calnoriaEntities
             Return Me._centrosescolares
         End Get
     End Property
-    Private _centrosescolares As System.Data.Objects.ObjectSet(Of centrosescolares)
+    Private _centrosescolares As System.Data.Entity.Core.Objects.ObjectSet(Of centrosescolares)
 
-    Public ReadOnly Property clases() As System.Data.Objects.ObjectSet(Of clases)
+    Public ReadOnly Property clases() As System.Data.Entity.Core.Objects.ObjectSet(Of clases)
         Get
             If (Me._clases Is Nothing) Then
                 Me._clases = MyBase.CreateObjectSet(Of clases)("clases")
@@ -315,9 +315,9 @@ Public Class calnoriaEntities
             Return Me._clases
         End Get
     End Property
-    Private _clases As System.Data.Objects.ObjectSet(Of clases)
+    Private _clases As System.Data.Entity.Core.Objects.ObjectSet(Of clases)
 
-    Public ReadOnly Property clasesrefuerzo() As System.Data.Objects.ObjectSet(Of clasesrefuerzo)
+    Public ReadOnly Property clasesrefuerzo() As System.Data.Entity.Core.Objects.ObjectSet(Of clasesrefuerzo)
         Get
             If (Me._clasesrefuerzo Is Nothing) Then
                 Me._clasesrefuerzo = MyBase.CreateObjectSet(Of clasesrefuerzo)("clasesrefuerzo")
@@ -325,9 +325,9 @@ Public Class calnoriaEntities
             Return Me._clasesrefuerzo
         End Get
     End Property
-    Private _clasesrefuerzo As System.Data.Objects.ObjectSet(Of clasesrefuerzo)
+    Private _clasesrefuerzo As System.Data.Entity.Core.Objects.ObjectSet(Of clasesrefuerzo)
 
-    Public ReadOnly Property clientes() As System.Data.Objects.ObjectSet(Of clientes)
+    Public ReadOnly Property clientes() As System.Data.Entity.Core.Objects.ObjectSet(Of clientes)
         Get
             If (Me._clientes Is Nothing) Then
                 Me._clientes = MyBase.CreateObjectSet(Of clientes)("clientes")
@@ -335,9 +335,9 @@ Public Class calnoriaEntities
             Return Me._clientes
         End Get
     End Property
-    Private _clientes As System.Data.Objects.ObjectSet(Of clientes)
+    Private _clientes As System.Data.Entity.Core.Objects.ObjectSet(Of clientes)
 
-    Public ReadOnly Property codigospostales() As System.Data.Objects.ObjectSet(Of codigospostales)
+    Public ReadOnly Property codigospostales() As System.Data.Entity.Core.Objects.ObjectSet(Of codigospostales)
         Get
             If (Me._codigospostales Is Nothing) Then
                 Me._codigospostales = MyBase.CreateObjectSet(Of codigospostales)("codigospostales")
@@ -345,9 +345,9 @@ Public Class calnoriaEntities
             Return Me._codigospostales
         End Get
     End Property
-    Private _codigospostales As System.Data.Objects.ObjectSet(Of codigospostales)
+    Private _codigospostales As System.Data.Entity.Core.Objects.ObjectSet(Of codigospostales)
 
-    Public ReadOnly Property comarcas() As System.Data.Objects.ObjectSet(Of comarcas)
+    Public ReadOnly Property comarcas() As System.Data.Entity.Core.Objects.ObjectSet(Of comarcas)
         Get
             If (Me._comarcas Is Nothing) Then
                 Me._comarcas = MyBase.CreateObjectSet(Of comarcas)("comarcas")
@@ -355,9 +355,9 @@ Public Class calnoriaEntities
             Return Me._comarcas
         End Get
     End Property
-    Private _comarcas As System.Data.Objects.ObjectSet(Of comarcas)
+    Private _comarcas As System.Data.Entity.Core.Objects.ObjectSet(Of comarcas)
 
-    Public ReadOnly Property conceptosaevaluar() As System.Data.Objects.ObjectSet(Of conceptosaevaluar)
+    Public ReadOnly Property conceptosaevaluar() As System.Data.Entity.Core.Objects.ObjectSet(Of conceptosaevaluar)
         Get
             If (Me._conceptosaevaluar Is Nothing) Then
                 Me._conceptosaevaluar = MyBase.CreateObjectSet(Of conceptosaevaluar)("conceptosaevaluar")
@@ -365,9 +365,9 @@ Public Class calnoriaEntities
             Return Me._conceptosaevaluar
         End Get
     End Property
-    Private _conceptosaevaluar As System.Data.Objects.ObjectSet(Of conceptosaevaluar)
+    Private _conceptosaevaluar As System.Data.Entity.Core.Objects.ObjectSet(Of conceptosaevaluar)
 
-    Public ReadOnly Property conexionesbd() As System.Data.Objects.ObjectSet(Of conexionesbd)
+    Public ReadOnly Property conexionesbd() As System.Data.Entity.Core.Objects.ObjectSet(Of conexionesbd)
         Get
             If (Me._conexionesbd Is Nothing) Then
                 Me._conexionesbd = MyBase.CreateObjectSet(Of conexionesbd)("conexionesbd")
@@ -375,9 +375,9 @@ Public Class calnoriaEntities
             Return Me._conexionesbd
         End Get
     End Property
-    Private _conexionesbd As System.Data.Objects.ObjectSet(Of conexionesbd)
+    Private _conexionesbd As System.Data.Entity.Core.Objects.ObjectSet(Of conexionesbd)
 
-    Public ReadOnly Property convocatoriastrinity() As System.Data.Objects.ObjectSet(Of convocatoriastrinity)
+    Public ReadOnly Property convocatoriastrinity() As System.Data.Entity.Core.Objects.ObjectSet(Of convocatoriastrinity)
         Get
             If (Me._convocatoriastrinity Is Nothing) Then
                 Me._convocatoriastrinity = MyBase.CreateObjectSet(Of convocatoriastrinity)("convocatoriastrinity")
@@ -385,9 +385,9 @@ Public Class calnoriaEntities
             Return Me._convocatoriastrinity
         End Get
     End Property
-    Private _convocatoriastrinity As System.Data.Objects.ObjectSet(Of convocatoriastrinity)
+    Private _convocatoriastrinity As System.Data.Entity.Core.Objects.ObjectSet(Of convocatoriastrinity)
 
-    Public ReadOnly Property correos() As System.Data.Objects.ObjectSet(Of correos)
+    Public ReadOnly Property correos() As System.Data.Entity.Core.Objects.ObjectSet(Of correos)
         Get
             If (Me._correos Is Nothing) Then
                 Me._correos = MyBase.CreateObjectSet(Of correos)("correos")
@@ -395,9 +395,9 @@ Public Class calnoriaEntities
             Return Me._correos
         End Get
     End Property
-    Private _correos As System.Data.Objects.ObjectSet(Of correos)
+    Private _correos As System.Data.Entity.Core.Objects.ObjectSet(Of correos)
 
-    Public ReadOnly Property cuentascorreo() As System.Data.Objects.ObjectSet(Of cuentascorreo)
+    Public ReadOnly Property cuentascorreo() As System.Data.Entity.Core.Objects.ObjectSet(Of cuentascorreo)
         Get
             If (Me._cuentascorreo Is Nothing) Then
                 Me._cuentascorreo = MyBase.CreateObjectSet(Of cuentascorreo)("cuentascorreo")
@@ -405,9 +405,9 @@ Public Class calnoriaEntities
             Return Me._cuentascorreo
         End Get
     End Property
-    Private _cuentascorreo As System.Data.Objects.ObjectSet(Of cuentascorreo)
+    Private _cuentascorreo As System.Data.Entity.Core.Objects.ObjectSet(Of cuentascorreo)
 
-    Public ReadOnly Property cursos() As System.Data.Objects.ObjectSet(Of cursos)
+    Public ReadOnly Property cursos() As System.Data.Entity.Core.Objects.ObjectSet(Of cursos)
         Get
             If (Me._cursos Is Nothing) Then
                 Me._cursos = MyBase.CreateObjectSet(Of cursos)("cursos")
@@ -415,9 +415,9 @@ Public Class calnoriaEntities
             Return Me._cursos
         End Get
     End Property
-    Private _cursos As System.Data.Objects.ObjectSet(Of cursos)
+    Private _cursos As System.Data.Entity.Core.Objects.ObjectSet(Of cursos)
 
-    Public ReadOnly Property detallesfacturas() As System.Data.Objects.ObjectSet(Of detallesfacturas)
+    Public ReadOnly Property detallesfacturas() As System.Data.Entity.Core.Objects.ObjectSet(Of detallesfacturas)
         Get
             If (Me._detallesfacturas Is Nothing) Then
                 Me._detallesfacturas = MyBase.CreateObjectSet(Of detallesfacturas)("detallesfacturas")
@@ -425,9 +425,9 @@ Public Class calnoriaEntities
             Return Me._detallesfacturas
         End Get
     End Property
-    Private _detallesfacturas As System.Data.Objects.ObjectSet(Of detallesfacturas)
+    Private _detallesfacturas As System.Data.Entity.Core.Objects.ObjectSet(Of detallesfacturas)
 
-    Public ReadOnly Property documentacioninternaviajes() As System.Data.Objects.ObjectSet(Of documentacioninternaviajes)
+    Public ReadOnly Property documentacioninternaviajes() As System.Data.Entity.Core.Objects.ObjectSet(Of documentacioninternaviajes)
         Get
             If (Me._documentacioninternaviajes Is Nothing) Then
                 Me._documentacioninternaviajes = MyBase.CreateObjectSet(Of documentacioninternaviajes)("documentacioninternaviajes")
@@ -435,9 +435,9 @@ Public Class calnoriaEntities
             Return Me._documentacioninternaviajes
         End Get
     End Property
-    Private _documentacioninternaviajes As System.Data.Objects.ObjectSet(Of documentacioninternaviajes)
+    Private _documentacioninternaviajes As System.Data.Entity.Core.Objects.ObjectSet(Of documentacioninternaviajes)
 
-    Public ReadOnly Property documentosgruposalumnos() As System.Data.Objects.ObjectSet(Of documentosgruposalumnos)
+    Public ReadOnly Property documentosgruposalumnos() As System.Data.Entity.Core.Objects.ObjectSet(Of documentosgruposalumnos)
         Get
             If (Me._documentosgruposalumnos Is Nothing) Then
                 Me._documentosgruposalumnos = MyBase.CreateObjectSet(Of documentosgruposalumnos)("documentosgruposalumnos")
@@ -445,9 +445,9 @@ Public Class calnoriaEntities
             Return Me._documentosgruposalumnos
         End Get
     End Property
-    Private _documentosgruposalumnos As System.Data.Objects.ObjectSet(Of documentosgruposalumnos)
+    Private _documentosgruposalumnos As System.Data.Entity.Core.Objects.ObjectSet(Of documentosgruposalumnos)
 
-    Public ReadOnly Property documentoslistaespera() As System.Data.Objects.ObjectSet(Of documentoslistaespera)
+    Public ReadOnly Property documentoslistaespera() As System.Data.Entity.Core.Objects.ObjectSet(Of documentoslistaespera)
         Get
             If (Me._documentoslistaespera Is Nothing) Then
                 Me._documentoslistaespera = MyBase.CreateObjectSet(Of documentoslistaespera)("documentoslistaespera")
@@ -455,9 +455,9 @@ Public Class calnoriaEntities
             Return Me._documentoslistaespera
         End Get
     End Property
-    Private _documentoslistaespera As System.Data.Objects.ObjectSet(Of documentoslistaespera)
+    Private _documentoslistaespera As System.Data.Entity.Core.Objects.ObjectSet(Of documentoslistaespera)
 
-    Public ReadOnly Property documentosporalumno() As System.Data.Objects.ObjectSet(Of documentosporalumno)
+    Public ReadOnly Property documentosporalumno() As System.Data.Entity.Core.Objects.ObjectSet(Of documentosporalumno)
         Get
             If (Me._documentosporalumno Is Nothing) Then
                 Me._documentosporalumno = MyBase.CreateObjectSet(Of documentosporalumno)("documentosporalumno")
@@ -465,9 +465,9 @@ Public Class calnoriaEntities
             Return Me._documentosporalumno
         End Get
     End Property
-    Private _documentosporalumno As System.Data.Objects.ObjectSet(Of documentosporalumno)
+    Private _documentosporalumno As System.Data.Entity.Core.Objects.ObjectSet(Of documentosporalumno)
 
-    Public ReadOnly Property documentospreparacionesexamenes() As System.Data.Objects.ObjectSet(Of documentospreparacionesexamenes)
+    Public ReadOnly Property documentospreparacionesexamenes() As System.Data.Entity.Core.Objects.ObjectSet(Of documentospreparacionesexamenes)
         Get
             If (Me._documentospreparacionesexamenes Is Nothing) Then
                 Me._documentospreparacionesexamenes = MyBase.CreateObjectSet(Of documentospreparacionesexamenes)("documentospreparacionesexamenes")
@@ -475,9 +475,9 @@ Public Class calnoriaEntities
             Return Me._documentospreparacionesexamenes
         End Get
     End Property
-    Private _documentospreparacionesexamenes As System.Data.Objects.ObjectSet(Of documentospreparacionesexamenes)
+    Private _documentospreparacionesexamenes As System.Data.Entity.Core.Objects.ObjectSet(Of documentospreparacionesexamenes)
 
-    Public ReadOnly Property documentosrefuerzo_obsoleto() As System.Data.Objects.ObjectSet(Of documentosrefuerzo_obsoleto)
+    Public ReadOnly Property documentosrefuerzo_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of documentosrefuerzo_obsoleto)
         Get
             If (Me._documentosrefuerzo_obsoleto Is Nothing) Then
                 Me._documentosrefuerzo_obsoleto = MyBase.CreateObjectSet(Of documentosrefuerzo_obsoleto)("documentosrefuerzo_obsoleto")
@@ -485,9 +485,9 @@ Public Class calnoriaEntities
             Return Me._documentosrefuerzo_obsoleto
         End Get
     End Property
-    Private _documentosrefuerzo_obsoleto As System.Data.Objects.ObjectSet(Of documentosrefuerzo_obsoleto)
+    Private _documentosrefuerzo_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of documentosrefuerzo_obsoleto)
 
-    Public ReadOnly Property enumeraciones() As System.Data.Objects.ObjectSet(Of enumeraciones)
+    Public ReadOnly Property enumeraciones() As System.Data.Entity.Core.Objects.ObjectSet(Of enumeraciones)
         Get
             If (Me._enumeraciones Is Nothing) Then
                 Me._enumeraciones = MyBase.CreateObjectSet(Of enumeraciones)("enumeraciones")
@@ -495,9 +495,9 @@ Public Class calnoriaEntities
             Return Me._enumeraciones
         End Get
     End Property
-    Private _enumeraciones As System.Data.Objects.ObjectSet(Of enumeraciones)
+    Private _enumeraciones As System.Data.Entity.Core.Objects.ObjectSet(Of enumeraciones)
 
-    Public ReadOnly Property evaluaciones() As System.Data.Objects.ObjectSet(Of evaluaciones)
+    Public ReadOnly Property evaluaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of evaluaciones)
         Get
             If (Me._evaluaciones Is Nothing) Then
                 Me._evaluaciones = MyBase.CreateObjectSet(Of evaluaciones)("evaluaciones")
@@ -505,9 +505,9 @@ Public Class calnoriaEntities
             Return Me._evaluaciones
         End Get
     End Property
-    Private _evaluaciones As System.Data.Objects.ObjectSet(Of evaluaciones)
+    Private _evaluaciones As System.Data.Entity.Core.Objects.ObjectSet(Of evaluaciones)
 
-    Public ReadOnly Property evaluacionespersonalizadas() As System.Data.Objects.ObjectSet(Of evaluacionespersonalizadas)
+    Public ReadOnly Property evaluacionespersonalizadas() As System.Data.Entity.Core.Objects.ObjectSet(Of evaluacionespersonalizadas)
         Get
             If (Me._evaluacionespersonalizadas Is Nothing) Then
                 Me._evaluacionespersonalizadas = MyBase.CreateObjectSet(Of evaluacionespersonalizadas)("evaluacionespersonalizadas")
@@ -515,9 +515,9 @@ Public Class calnoriaEntities
             Return Me._evaluacionespersonalizadas
         End Get
     End Property
-    Private _evaluacionespersonalizadas As System.Data.Objects.ObjectSet(Of evaluacionespersonalizadas)
+    Private _evaluacionespersonalizadas As System.Data.Entity.Core.Objects.ObjectSet(Of evaluacionespersonalizadas)
 
-    Public ReadOnly Property expedientes() As System.Data.Objects.ObjectSet(Of expedientes)
+    Public ReadOnly Property expedientes() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientes)
         Get
             If (Me._expedientes Is Nothing) Then
                 Me._expedientes = MyBase.CreateObjectSet(Of expedientes)("expedientes")
@@ -525,9 +525,9 @@ Public Class calnoriaEntities
             Return Me._expedientes
         End Get
     End Property
-    Private _expedientes As System.Data.Objects.ObjectSet(Of expedientes)
+    Private _expedientes As System.Data.Entity.Core.Objects.ObjectSet(Of expedientes)
 
-    Public ReadOnly Property expedientesclases() As System.Data.Objects.ObjectSet(Of expedientesclases)
+    Public ReadOnly Property expedientesclases() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesclases)
         Get
             If (Me._expedientesclases Is Nothing) Then
                 Me._expedientesclases = MyBase.CreateObjectSet(Of expedientesclases)("expedientesclases")
@@ -535,9 +535,9 @@ Public Class calnoriaEntities
             Return Me._expedientesclases
         End Get
     End Property
-    Private _expedientesclases As System.Data.Objects.ObjectSet(Of expedientesclases)
+    Private _expedientesclases As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesclases)
 
-    Public ReadOnly Property expedientesconvocatorias() As System.Data.Objects.ObjectSet(Of expedientesconvocatorias)
+    Public ReadOnly Property expedientesconvocatorias() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesconvocatorias)
         Get
             If (Me._expedientesconvocatorias Is Nothing) Then
                 Me._expedientesconvocatorias = MyBase.CreateObjectSet(Of expedientesconvocatorias)("expedientesconvocatorias")
@@ -545,9 +545,9 @@ Public Class calnoriaEntities
             Return Me._expedientesconvocatorias
         End Get
     End Property
-    Private _expedientesconvocatorias As System.Data.Objects.ObjectSet(Of expedientesconvocatorias)
+    Private _expedientesconvocatorias As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesconvocatorias)
 
-    Public ReadOnly Property expedientesfamilias() As System.Data.Objects.ObjectSet(Of expedientesfamilias)
+    Public ReadOnly Property expedientesfamilias() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesfamilias)
         Get
             If (Me._expedientesfamilias Is Nothing) Then
                 Me._expedientesfamilias = MyBase.CreateObjectSet(Of expedientesfamilias)("expedientesfamilias")
@@ -555,9 +555,9 @@ Public Class calnoriaEntities
             Return Me._expedientesfamilias
         End Get
     End Property
-    Private _expedientesfamilias As System.Data.Objects.ObjectSet(Of expedientesfamilias)
+    Private _expedientesfamilias As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesfamilias)
 
-    Public ReadOnly Property expedientesprofesores() As System.Data.Objects.ObjectSet(Of expedientesprofesores)
+    Public ReadOnly Property expedientesprofesores() As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesprofesores)
         Get
             If (Me._expedientesprofesores Is Nothing) Then
                 Me._expedientesprofesores = MyBase.CreateObjectSet(Of expedientesprofesores)("expedientesprofesores")
@@ -565,9 +565,9 @@ Public Class calnoriaEntities
             Return Me._expedientesprofesores
         End Get
     End Property
-    Private _expedientesprofesores As System.Data.Objects.ObjectSet(Of expedientesprofesores)
+    Private _expedientesprofesores As System.Data.Entity.Core.Objects.ObjectSet(Of expedientesprofesores)
 
-    Public ReadOnly Property facturas() As System.Data.Objects.ObjectSet(Of facturas)
+    Public ReadOnly Property facturas() As System.Data.Entity.Core.Objects.ObjectSet(Of facturas)
         Get
             If (Me._facturas Is Nothing) Then
                 Me._facturas = MyBase.CreateObjectSet(Of facturas)("facturas")
@@ -575,9 +575,9 @@ Public Class calnoriaEntities
             Return Me._facturas
         End Get
     End Property
-    Private _facturas As System.Data.Objects.ObjectSet(Of facturas)
+    Private _facturas As System.Data.Entity.Core.Objects.ObjectSet(Of facturas)
 
-    Public ReadOnly Property faltasasistenciaprofesores() As System.Data.Objects.ObjectSet(Of faltasasistenciaprofesores)
+    Public ReadOnly Property faltasasistenciaprofesores() As System.Data.Entity.Core.Objects.ObjectSet(Of faltasasistenciaprofesores)
         Get
             If (Me._faltasasistenciaprofesores Is Nothing) Then
                 Me._faltasasistenciaprofesores = MyBase.CreateObjectSet(Of faltasasistenciaprofesores)("faltasasistenciaprofesores")
@@ -585,9 +585,9 @@ Public Class calnoriaEntities
             Return Me._faltasasistenciaprofesores
         End Get
     End Property
-    Private _faltasasistenciaprofesores As System.Data.Objects.ObjectSet(Of faltasasistenciaprofesores)
+    Private _faltasasistenciaprofesores As System.Data.Entity.Core.Objects.ObjectSet(Of faltasasistenciaprofesores)
 
-    Public ReadOnly Property faltasasistencias() As System.Data.Objects.ObjectSet(Of faltasasistencias)
+    Public ReadOnly Property faltasasistencias() As System.Data.Entity.Core.Objects.ObjectSet(Of faltasasistencias)
         Get
             If (Me._faltasasistencias Is Nothing) Then
                 Me._faltasasistencias = MyBase.CreateObjectSet(Of faltasasistencias)("faltasasistencias")
@@ -595,9 +595,9 @@ Public Class calnoriaEntities
             Return Me._faltasasistencias
         End Get
     End Property
-    Private _faltasasistencias As System.Data.Objects.ObjectSet(Of faltasasistencias)
+    Private _faltasasistencias As System.Data.Entity.Core.Objects.ObjectSet(Of faltasasistencias)
 
-    Public ReadOnly Property familias() As System.Data.Objects.ObjectSet(Of familias)
+    Public ReadOnly Property familias() As System.Data.Entity.Core.Objects.ObjectSet(Of familias)
         Get
             If (Me._familias Is Nothing) Then
                 Me._familias = MyBase.CreateObjectSet(Of familias)("familias")
@@ -605,9 +605,9 @@ Public Class calnoriaEntities
             Return Me._familias
         End Get
     End Property
-    Private _familias As System.Data.Objects.ObjectSet(Of familias)
+    Private _familias As System.Data.Entity.Core.Objects.ObjectSet(Of familias)
 
-    Public ReadOnly Property ficheros() As System.Data.Objects.ObjectSet(Of ficheros)
+    Public ReadOnly Property ficheros() As System.Data.Entity.Core.Objects.ObjectSet(Of ficheros)
         Get
             If (Me._ficheros Is Nothing) Then
                 Me._ficheros = MyBase.CreateObjectSet(Of ficheros)("ficheros")
@@ -615,9 +615,9 @@ Public Class calnoriaEntities
             Return Me._ficheros
         End Get
     End Property
-    Private _ficheros As System.Data.Objects.ObjectSet(Of ficheros)
+    Private _ficheros As System.Data.Entity.Core.Objects.ObjectSet(Of ficheros)
 
-    Public ReadOnly Property ficherosconfiguracion() As System.Data.Objects.ObjectSet(Of ficherosconfiguracion)
+    Public ReadOnly Property ficherosconfiguracion() As System.Data.Entity.Core.Objects.ObjectSet(Of ficherosconfiguracion)
         Get
             If (Me._ficherosconfiguracion Is Nothing) Then
                 Me._ficherosconfiguracion = MyBase.CreateObjectSet(Of ficherosconfiguracion)("ficherosconfiguracion")
@@ -625,9 +625,9 @@ Public Class calnoriaEntities
             Return Me._ficherosconfiguracion
         End Get
     End Property
-    Private _ficherosconfiguracion As System.Data.Objects.ObjectSet(Of ficherosconfiguracion)
+    Private _ficherosconfiguracion As System.Data.Entity.Core.Objects.ObjectSet(Of ficherosconfiguracion)
 
-    Public ReadOnly Property grupobd() As System.Data.Objects.ObjectSet(Of grupobd)
+    Public ReadOnly Property grupobd() As System.Data.Entity.Core.Objects.ObjectSet(Of grupobd)
         Get
             If (Me._grupobd Is Nothing) Then
                 Me._grupobd = MyBase.CreateObjectSet(Of grupobd)("grupobd")
@@ -635,9 +635,9 @@ Public Class calnoriaEntities
             Return Me._grupobd
         End Get
     End Property
-    Private _grupobd As System.Data.Objects.ObjectSet(Of grupobd)
+    Private _grupobd As System.Data.Entity.Core.Objects.ObjectSet(Of grupobd)
 
-    Public ReadOnly Property gruporefuerzo() As System.Data.Objects.ObjectSet(Of gruporefuerzo)
+    Public ReadOnly Property gruporefuerzo() As System.Data.Entity.Core.Objects.ObjectSet(Of gruporefuerzo)
         Get
             If (Me._gruporefuerzo Is Nothing) Then
                 Me._gruporefuerzo = MyBase.CreateObjectSet(Of gruporefuerzo)("gruporefuerzo")
@@ -645,9 +645,9 @@ Public Class calnoriaEntities
             Return Me._gruporefuerzo
         End Get
     End Property
-    Private _gruporefuerzo As System.Data.Objects.ObjectSet(Of gruporefuerzo)
+    Private _gruporefuerzo As System.Data.Entity.Core.Objects.ObjectSet(Of gruporefuerzo)
 
-    Public ReadOnly Property gruposalumnos() As System.Data.Objects.ObjectSet(Of gruposalumnos)
+    Public ReadOnly Property gruposalumnos() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposalumnos)
         Get
             If (Me._gruposalumnos Is Nothing) Then
                 Me._gruposalumnos = MyBase.CreateObjectSet(Of gruposalumnos)("gruposalumnos")
@@ -655,9 +655,9 @@ Public Class calnoriaEntities
             Return Me._gruposalumnos
         End Get
     End Property
-    Private _gruposalumnos As System.Data.Objects.ObjectSet(Of gruposalumnos)
+    Private _gruposalumnos As System.Data.Entity.Core.Objects.ObjectSet(Of gruposalumnos)
 
-    Public ReadOnly Property gruposenumeraciones() As System.Data.Objects.ObjectSet(Of gruposenumeraciones)
+    Public ReadOnly Property gruposenumeraciones() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposenumeraciones)
         Get
             If (Me._gruposenumeraciones Is Nothing) Then
                 Me._gruposenumeraciones = MyBase.CreateObjectSet(Of gruposenumeraciones)("gruposenumeraciones")
@@ -665,9 +665,9 @@ Public Class calnoriaEntities
             Return Me._gruposenumeraciones
         End Get
     End Property
-    Private _gruposenumeraciones As System.Data.Objects.ObjectSet(Of gruposenumeraciones)
+    Private _gruposenumeraciones As System.Data.Entity.Core.Objects.ObjectSet(Of gruposenumeraciones)
 
-    Public ReadOnly Property gruposmenus() As System.Data.Objects.ObjectSet(Of gruposmenus)
+    Public ReadOnly Property gruposmenus() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposmenus)
         Get
             If (Me._gruposmenus Is Nothing) Then
                 Me._gruposmenus = MyBase.CreateObjectSet(Of gruposmenus)("gruposmenus")
@@ -675,9 +675,9 @@ Public Class calnoriaEntities
             Return Me._gruposmenus
         End Get
     End Property
-    Private _gruposmenus As System.Data.Objects.ObjectSet(Of gruposmenus)
+    Private _gruposmenus As System.Data.Entity.Core.Objects.ObjectSet(Of gruposmenus)
 
-    Public ReadOnly Property grupostransportes() As System.Data.Objects.ObjectSet(Of grupostransportes)
+    Public ReadOnly Property grupostransportes() As System.Data.Entity.Core.Objects.ObjectSet(Of grupostransportes)
         Get
             If (Me._grupostransportes Is Nothing) Then
                 Me._grupostransportes = MyBase.CreateObjectSet(Of grupostransportes)("grupostransportes")
@@ -685,9 +685,9 @@ Public Class calnoriaEntities
             Return Me._grupostransportes
         End Get
     End Property
-    Private _grupostransportes As System.Data.Objects.ObjectSet(Of grupostransportes)
+    Private _grupostransportes As System.Data.Entity.Core.Objects.ObjectSet(Of grupostransportes)
 
-    Public ReadOnly Property gruposusuarios() As System.Data.Objects.ObjectSet(Of gruposusuarios)
+    Public ReadOnly Property gruposusuarios() As System.Data.Entity.Core.Objects.ObjectSet(Of gruposusuarios)
         Get
             If (Me._gruposusuarios Is Nothing) Then
                 Me._gruposusuarios = MyBase.CreateObjectSet(Of gruposusuarios)("gruposusuarios")
@@ -695,9 +695,9 @@ Public Class calnoriaEntities
             Return Me._gruposusuarios
         End Get
     End Property
-    Private _gruposusuarios As System.Data.Objects.ObjectSet(Of gruposusuarios)
+    Private _gruposusuarios As System.Data.Entity.Core.Objects.ObjectSet(Of gruposusuarios)
 
-    Public ReadOnly Property historialrecibos() As System.Data.Objects.ObjectSet(Of historialrecibos)
+    Public ReadOnly Property historialrecibos() As System.Data.Entity.Core.Objects.ObjectSet(Of historialrecibos)
         Get
             If (Me._historialrecibos Is Nothing) Then
                 Me._historialrecibos = MyBase.CreateObjectSet(Of historialrecibos)("historialrecibos")
@@ -705,9 +705,9 @@ Public Class calnoriaEntities
             Return Me._historialrecibos
         End Get
     End Property
-    Private _historialrecibos As System.Data.Objects.ObjectSet(Of historialrecibos)
+    Private _historialrecibos As System.Data.Entity.Core.Objects.ObjectSet(Of historialrecibos)
 
-    Public ReadOnly Property informaciongeneralviajes() As System.Data.Objects.ObjectSet(Of informaciongeneralviajes)
+    Public ReadOnly Property informaciongeneralviajes() As System.Data.Entity.Core.Objects.ObjectSet(Of informaciongeneralviajes)
         Get
             If (Me._informaciongeneralviajes Is Nothing) Then
                 Me._informaciongeneralviajes = MyBase.CreateObjectSet(Of informaciongeneralviajes)("informaciongeneralviajes")
@@ -715,9 +715,9 @@ Public Class calnoriaEntities
             Return Me._informaciongeneralviajes
         End Get
     End Property
-    Private _informaciongeneralviajes As System.Data.Objects.ObjectSet(Of informaciongeneralviajes)
+    Private _informaciongeneralviajes As System.Data.Entity.Core.Objects.ObjectSet(Of informaciongeneralviajes)
 
-    Public ReadOnly Property informesacademicos() As System.Data.Objects.ObjectSet(Of informesacademicos)
+    Public ReadOnly Property informesacademicos() As System.Data.Entity.Core.Objects.ObjectSet(Of informesacademicos)
         Get
             If (Me._informesacademicos Is Nothing) Then
                 Me._informesacademicos = MyBase.CreateObjectSet(Of informesacademicos)("informesacademicos")
@@ -725,9 +725,9 @@ Public Class calnoriaEntities
             Return Me._informesacademicos
         End Get
     End Property
-    Private _informesacademicos As System.Data.Objects.ObjectSet(Of informesacademicos)
+    Private _informesacademicos As System.Data.Entity.Core.Objects.ObjectSet(Of informesacademicos)
 
-    Public ReadOnly Property lecciones_obsoleto() As System.Data.Objects.ObjectSet(Of lecciones_obsoleto)
+    Public ReadOnly Property lecciones_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of lecciones_obsoleto)
         Get
             If (Me._lecciones_obsoleto Is Nothing) Then
                 Me._lecciones_obsoleto = MyBase.CreateObjectSet(Of lecciones_obsoleto)("lecciones_obsoleto")
@@ -735,9 +735,9 @@ Public Class calnoriaEntities
             Return Me._lecciones_obsoleto
         End Get
     End Property
-    Private _lecciones_obsoleto As System.Data.Objects.ObjectSet(Of lecciones_obsoleto)
+    Private _lecciones_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of lecciones_obsoleto)
 
-    Public ReadOnly Property libros() As System.Data.Objects.ObjectSet(Of libros)
+    Public ReadOnly Property libros() As System.Data.Entity.Core.Objects.ObjectSet(Of libros)
         Get
             If (Me._libros Is Nothing) Then
                 Me._libros = MyBase.CreateObjectSet(Of libros)("libros")
@@ -745,9 +745,9 @@ Public Class calnoriaEntities
             Return Me._libros
         End Get
     End Property
-    Private _libros As System.Data.Objects.ObjectSet(Of libros)
+    Private _libros As System.Data.Entity.Core.Objects.ObjectSet(Of libros)
 
-    Public ReadOnly Property lugaresdeinteresgrupos() As System.Data.Objects.ObjectSet(Of lugaresdeinteresgrupos)
+    Public ReadOnly Property lugaresdeinteresgrupos() As System.Data.Entity.Core.Objects.ObjectSet(Of lugaresdeinteresgrupos)
         Get
             If (Me._lugaresdeinteresgrupos Is Nothing) Then
                 Me._lugaresdeinteresgrupos = MyBase.CreateObjectSet(Of lugaresdeinteresgrupos)("lugaresdeinteresgrupos")
@@ -755,9 +755,9 @@ Public Class calnoriaEntities
             Return Me._lugaresdeinteresgrupos
         End Get
     End Property
-    Private _lugaresdeinteresgrupos As System.Data.Objects.ObjectSet(Of lugaresdeinteresgrupos)
+    Private _lugaresdeinteresgrupos As System.Data.Entity.Core.Objects.ObjectSet(Of lugaresdeinteresgrupos)
 
-    Public ReadOnly Property materialentregado() As System.Data.Objects.ObjectSet(Of materialentregado)
+    Public ReadOnly Property materialentregado() As System.Data.Entity.Core.Objects.ObjectSet(Of materialentregado)
         Get
             If (Me._materialentregado Is Nothing) Then
                 Me._materialentregado = MyBase.CreateObjectSet(Of materialentregado)("materialentregado")
@@ -765,9 +765,9 @@ Public Class calnoriaEntities
             Return Me._materialentregado
         End Get
     End Property
-    Private _materialentregado As System.Data.Objects.ObjectSet(Of materialentregado)
+    Private _materialentregado As System.Data.Entity.Core.Objects.ObjectSet(Of materialentregado)
 
-    Public ReadOnly Property matriculas() As System.Data.Objects.ObjectSet(Of matriculas)
+    Public ReadOnly Property matriculas() As System.Data.Entity.Core.Objects.ObjectSet(Of matriculas)
         Get
             If (Me._matriculas Is Nothing) Then
                 Me._matriculas = MyBase.CreateObjectSet(Of matriculas)("matriculas")
@@ -775,9 +775,9 @@ Public Class calnoriaEntities
             Return Me._matriculas
         End Get
     End Property
-    Private _matriculas As System.Data.Objects.ObjectSet(Of matriculas)
+    Private _matriculas As System.Data.Entity.Core.Objects.ObjectSet(Of matriculas)
 
-    Public ReadOnly Property mensajes() As System.Data.Objects.ObjectSet(Of mensajes)
+    Public ReadOnly Property mensajes() As System.Data.Entity.Core.Objects.ObjectSet(Of mensajes)
         Get
             If (Me._mensajes Is Nothing) Then
                 Me._mensajes = MyBase.CreateObjectSet(Of mensajes)("mensajes")
@@ -785,9 +785,9 @@ Public Class calnoriaEntities
             Return Me._mensajes
         End Get
     End Property
-    Private _mensajes As System.Data.Objects.ObjectSet(Of mensajes)
+    Private _mensajes As System.Data.Entity.Core.Objects.ObjectSet(Of mensajes)
 
-    Public ReadOnly Property mensajesagrupos() As System.Data.Objects.ObjectSet(Of mensajesagrupos)
+    Public ReadOnly Property mensajesagrupos() As System.Data.Entity.Core.Objects.ObjectSet(Of mensajesagrupos)
         Get
             If (Me._mensajesagrupos Is Nothing) Then
                 Me._mensajesagrupos = MyBase.CreateObjectSet(Of mensajesagrupos)("mensajesagrupos")
@@ -795,9 +795,9 @@ Public Class calnoriaEntities
             Return Me._mensajesagrupos
         End Get
     End Property
-    Private _mensajesagrupos As System.Data.Objects.ObjectSet(Of mensajesagrupos)
+    Private _mensajesagrupos As System.Data.Entity.Core.Objects.ObjectSet(Of mensajesagrupos)
 
-    Public ReadOnly Property menus() As System.Data.Objects.ObjectSet(Of menus)
+    Public ReadOnly Property menus() As System.Data.Entity.Core.Objects.ObjectSet(Of menus)
         Get
             If (Me._menus Is Nothing) Then
                 Me._menus = MyBase.CreateObjectSet(Of menus)("menus")
@@ -805,9 +805,9 @@ Public Class calnoriaEntities
             Return Me._menus
         End Get
     End Property
-    Private _menus As System.Data.Objects.ObjectSet(Of menus)
+    Private _menus As System.Data.Entity.Core.Objects.ObjectSet(Of menus)
 
-    Public ReadOnly Property monitoresgrupos_obsoleto() As System.Data.Objects.ObjectSet(Of monitoresgrupos_obsoleto)
+    Public ReadOnly Property monitoresgrupos_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of monitoresgrupos_obsoleto)
         Get
             If (Me._monitoresgrupos_obsoleto Is Nothing) Then
                 Me._monitoresgrupos_obsoleto = MyBase.CreateObjectSet(Of monitoresgrupos_obsoleto)("monitoresgrupos_obsoleto")
@@ -815,9 +815,9 @@ Public Class calnoriaEntities
             Return Me._monitoresgrupos_obsoleto
         End Get
     End Property
-    Private _monitoresgrupos_obsoleto As System.Data.Objects.ObjectSet(Of monitoresgrupos_obsoleto)
+    Private _monitoresgrupos_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of monitoresgrupos_obsoleto)
 
-    Public ReadOnly Property movimientoscaja() As System.Data.Objects.ObjectSet(Of movimientoscaja)
+    Public ReadOnly Property movimientoscaja() As System.Data.Entity.Core.Objects.ObjectSet(Of movimientoscaja)
         Get
             If (Me._movimientoscaja Is Nothing) Then
                 Me._movimientoscaja = MyBase.CreateObjectSet(Of movimientoscaja)("movimientoscaja")
@@ -825,9 +825,9 @@ Public Class calnoriaEntities
             Return Me._movimientoscaja
         End Get
     End Property
-    Private _movimientoscaja As System.Data.Objects.ObjectSet(Of movimientoscaja)
+    Private _movimientoscaja As System.Data.Entity.Core.Objects.ObjectSet(Of movimientoscaja)
 
-    Public ReadOnly Property movimientosproductos() As System.Data.Objects.ObjectSet(Of movimientosproductos)
+    Public ReadOnly Property movimientosproductos() As System.Data.Entity.Core.Objects.ObjectSet(Of movimientosproductos)
         Get
             If (Me._movimientosproductos Is Nothing) Then
                 Me._movimientosproductos = MyBase.CreateObjectSet(Of movimientosproductos)("movimientosproductos")
@@ -835,9 +835,9 @@ Public Class calnoriaEntities
             Return Me._movimientosproductos
         End Get
     End Property
-    Private _movimientosproductos As System.Data.Objects.ObjectSet(Of movimientosproductos)
+    Private _movimientosproductos As System.Data.Entity.Core.Objects.ObjectSet(Of movimientosproductos)
 
-    Public ReadOnly Property municipios() As System.Data.Objects.ObjectSet(Of municipios)
+    Public ReadOnly Property municipios() As System.Data.Entity.Core.Objects.ObjectSet(Of municipios)
         Get
             If (Me._municipios Is Nothing) Then
                 Me._municipios = MyBase.CreateObjectSet(Of municipios)("municipios")
@@ -845,9 +845,9 @@ Public Class calnoriaEntities
             Return Me._municipios
         End Get
     End Property
-    Private _municipios As System.Data.Objects.ObjectSet(Of municipios)
+    Private _municipios As System.Data.Entity.Core.Objects.ObjectSet(Of municipios)
 
-    Public ReadOnly Property nivelestrinity() As System.Data.Objects.ObjectSet(Of nivelestrinity)
+    Public ReadOnly Property nivelestrinity() As System.Data.Entity.Core.Objects.ObjectSet(Of nivelestrinity)
         Get
             If (Me._nivelestrinity Is Nothing) Then
                 Me._nivelestrinity = MyBase.CreateObjectSet(Of nivelestrinity)("nivelestrinity")
@@ -855,9 +855,9 @@ Public Class calnoriaEntities
             Return Me._nivelestrinity
         End Get
     End Property
-    Private _nivelestrinity As System.Data.Objects.ObjectSet(Of nivelestrinity)
+    Private _nivelestrinity As System.Data.Entity.Core.Objects.ObjectSet(Of nivelestrinity)
 
-    Public ReadOnly Property objetivosbase_obsoleto() As System.Data.Objects.ObjectSet(Of objetivosbase_obsoleto)
+    Public ReadOnly Property objetivosbase_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosbase_obsoleto)
         Get
             If (Me._objetivosbase_obsoleto Is Nothing) Then
                 Me._objetivosbase_obsoleto = MyBase.CreateObjectSet(Of objetivosbase_obsoleto)("objetivosbase_obsoleto")
@@ -865,9 +865,9 @@ Public Class calnoriaEntities
             Return Me._objetivosbase_obsoleto
         End Get
     End Property
-    Private _objetivosbase_obsoleto As System.Data.Objects.ObjectSet(Of objetivosbase_obsoleto)
+    Private _objetivosbase_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosbase_obsoleto)
 
-    Public ReadOnly Property objetivosclasesrefuerzo_obsoleto() As System.Data.Objects.ObjectSet(Of objetivosclasesrefuerzo_obsoleto)
+    Public ReadOnly Property objetivosclasesrefuerzo_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosclasesrefuerzo_obsoleto)
         Get
             If (Me._objetivosclasesrefuerzo_obsoleto Is Nothing) Then
                 Me._objetivosclasesrefuerzo_obsoleto = MyBase.CreateObjectSet(Of objetivosclasesrefuerzo_obsoleto)("objetivosclasesrefuerzo_obsoleto")
@@ -875,9 +875,9 @@ Public Class calnoriaEntities
             Return Me._objetivosclasesrefuerzo_obsoleto
         End Get
     End Property
-    Private _objetivosclasesrefuerzo_obsoleto As System.Data.Objects.ObjectSet(Of objetivosclasesrefuerzo_obsoleto)
+    Private _objetivosclasesrefuerzo_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosclasesrefuerzo_obsoleto)
 
-    Public ReadOnly Property objetivosdiarios() As System.Data.Objects.ObjectSet(Of objetivosdiarios)
+    Public ReadOnly Property objetivosdiarios() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosdiarios)
         Get
             If (Me._objetivosdiarios Is Nothing) Then
                 Me._objetivosdiarios = MyBase.CreateObjectSet(Of objetivosdiarios)("objetivosdiarios")
@@ -885,9 +885,9 @@ Public Class calnoriaEntities
             Return Me._objetivosdiarios
         End Get
     End Property
-    Private _objetivosdiarios As System.Data.Objects.ObjectSet(Of objetivosdiarios)
+    Private _objetivosdiarios As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosdiarios)
 
-    Public ReadOnly Property objetivosporalumno_obsoleto() As System.Data.Objects.ObjectSet(Of objetivosporalumno_obsoleto)
+    Public ReadOnly Property objetivosporalumno_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosporalumno_obsoleto)
         Get
             If (Me._objetivosporalumno_obsoleto Is Nothing) Then
                 Me._objetivosporalumno_obsoleto = MyBase.CreateObjectSet(Of objetivosporalumno_obsoleto)("objetivosporalumno_obsoleto")
@@ -895,9 +895,9 @@ Public Class calnoriaEntities
             Return Me._objetivosporalumno_obsoleto
         End Get
     End Property
-    Private _objetivosporalumno_obsoleto As System.Data.Objects.ObjectSet(Of objetivosporalumno_obsoleto)
+    Private _objetivosporalumno_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosporalumno_obsoleto)
 
-    Public ReadOnly Property objetivosporalumnoclaserefuerzo() As System.Data.Objects.ObjectSet(Of objetivosporalumnoclaserefuerzo)
+    Public ReadOnly Property objetivosporalumnoclaserefuerzo() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosporalumnoclaserefuerzo)
         Get
             If (Me._objetivosporalumnoclaserefuerzo Is Nothing) Then
                 Me._objetivosporalumnoclaserefuerzo = MyBase.CreateObjectSet(Of objetivosporalumnoclaserefuerzo)("objetivosporalumnoclaserefuerzo")
@@ -905,9 +905,9 @@ Public Class calnoriaEntities
             Return Me._objetivosporalumnoclaserefuerzo
         End Get
     End Property
-    Private _objetivosporalumnoclaserefuerzo As System.Data.Objects.ObjectSet(Of objetivosporalumnoclaserefuerzo)
+    Private _objetivosporalumnoclaserefuerzo As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosporalumnoclaserefuerzo)
 
-    Public ReadOnly Property objetivossesiones_obsoleto() As System.Data.Objects.ObjectSet(Of objetivossesiones_obsoleto)
+    Public ReadOnly Property objetivossesiones_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivossesiones_obsoleto)
         Get
             If (Me._objetivossesiones_obsoleto Is Nothing) Then
                 Me._objetivossesiones_obsoleto = MyBase.CreateObjectSet(Of objetivossesiones_obsoleto)("objetivossesiones_obsoleto")
@@ -915,9 +915,9 @@ Public Class calnoriaEntities
             Return Me._objetivossesiones_obsoleto
         End Get
     End Property
-    Private _objetivossesiones_obsoleto As System.Data.Objects.ObjectSet(Of objetivossesiones_obsoleto)
+    Private _objetivossesiones_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of objetivossesiones_obsoleto)
 
-    Public ReadOnly Property objetivosunidades() As System.Data.Objects.ObjectSet(Of objetivosunidades)
+    Public ReadOnly Property objetivosunidades() As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosunidades)
         Get
             If (Me._objetivosunidades Is Nothing) Then
                 Me._objetivosunidades = MyBase.CreateObjectSet(Of objetivosunidades)("objetivosunidades")
@@ -925,9 +925,9 @@ Public Class calnoriaEntities
             Return Me._objetivosunidades
         End Get
     End Property
-    Private _objetivosunidades As System.Data.Objects.ObjectSet(Of objetivosunidades)
+    Private _objetivosunidades As System.Data.Entity.Core.Objects.ObjectSet(Of objetivosunidades)
 
-    Public ReadOnly Property observacionesevaluacionespersonalizadas() As System.Data.Objects.ObjectSet(Of observacionesevaluacionespersonalizadas)
+    Public ReadOnly Property observacionesevaluacionespersonalizadas() As System.Data.Entity.Core.Objects.ObjectSet(Of observacionesevaluacionespersonalizadas)
         Get
             If (Me._observacionesevaluacionespersonalizadas Is Nothing) Then
                 Me._observacionesevaluacionespersonalizadas = MyBase.CreateObjectSet(Of observacionesevaluacionespersonalizadas)("observacionesevaluacionespersonalizadas")
@@ -935,9 +935,9 @@ Public Class calnoriaEntities
             Return Me._observacionesevaluacionespersonalizadas
         End Get
     End Property
-    Private _observacionesevaluacionespersonalizadas As System.Data.Objects.ObjectSet(Of observacionesevaluacionespersonalizadas)
+    Private _observacionesevaluacionespersonalizadas As System.Data.Entity.Core.Objects.ObjectSet(Of observacionesevaluacionespersonalizadas)
 
-    Public ReadOnly Property parametrosplantillas() As System.Data.Objects.ObjectSet(Of parametrosplantillas)
+    Public ReadOnly Property parametrosplantillas() As System.Data.Entity.Core.Objects.ObjectSet(Of parametrosplantillas)
         Get
             If (Me._parametrosplantillas Is Nothing) Then
                 Me._parametrosplantillas = MyBase.CreateObjectSet(Of parametrosplantillas)("parametrosplantillas")
@@ -945,9 +945,9 @@ Public Class calnoriaEntities
             Return Me._parametrosplantillas
         End Get
     End Property
-    Private _parametrosplantillas As System.Data.Objects.ObjectSet(Of parametrosplantillas)
+    Private _parametrosplantillas As System.Data.Entity.Core.Objects.ObjectSet(Of parametrosplantillas)
 
-    Public ReadOnly Property permisos() As System.Data.Objects.ObjectSet(Of permisos)
+    Public ReadOnly Property permisos() As System.Data.Entity.Core.Objects.ObjectSet(Of permisos)
         Get
             If (Me._permisos Is Nothing) Then
                 Me._permisos = MyBase.CreateObjectSet(Of permisos)("permisos")
@@ -955,9 +955,9 @@ Public Class calnoriaEntities
             Return Me._permisos
         End Get
     End Property
-    Private _permisos As System.Data.Objects.ObjectSet(Of permisos)
+    Private _permisos As System.Data.Entity.Core.Objects.ObjectSet(Of permisos)
 
-    Public ReadOnly Property plantillas() As System.Data.Objects.ObjectSet(Of plantillas)
+    Public ReadOnly Property plantillas() As System.Data.Entity.Core.Objects.ObjectSet(Of plantillas)
         Get
             If (Me._plantillas Is Nothing) Then
                 Me._plantillas = MyBase.CreateObjectSet(Of plantillas)("plantillas")
@@ -965,9 +965,9 @@ Public Class calnoriaEntities
             Return Me._plantillas
         End Get
     End Property
-    Private _plantillas As System.Data.Objects.ObjectSet(Of plantillas)
+    Private _plantillas As System.Data.Entity.Core.Objects.ObjectSet(Of plantillas)
 
-    Public ReadOnly Property precalificaciones() As System.Data.Objects.ObjectSet(Of precalificaciones)
+    Public ReadOnly Property precalificaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of precalificaciones)
         Get
             If (Me._precalificaciones Is Nothing) Then
                 Me._precalificaciones = MyBase.CreateObjectSet(Of precalificaciones)("precalificaciones")
@@ -975,9 +975,9 @@ Public Class calnoriaEntities
             Return Me._precalificaciones
         End Get
     End Property
-    Private _precalificaciones As System.Data.Objects.ObjectSet(Of precalificaciones)
+    Private _precalificaciones As System.Data.Entity.Core.Objects.ObjectSet(Of precalificaciones)
 
-    Public ReadOnly Property preevaluaciones() As System.Data.Objects.ObjectSet(Of preevaluaciones)
+    Public ReadOnly Property preevaluaciones() As System.Data.Entity.Core.Objects.ObjectSet(Of preevaluaciones)
         Get
             If (Me._preevaluaciones Is Nothing) Then
                 Me._preevaluaciones = MyBase.CreateObjectSet(Of preevaluaciones)("preevaluaciones")
@@ -985,9 +985,9 @@ Public Class calnoriaEntities
             Return Me._preevaluaciones
         End Get
     End Property
-    Private _preevaluaciones As System.Data.Objects.ObjectSet(Of preevaluaciones)
+    Private _preevaluaciones As System.Data.Entity.Core.Objects.ObjectSet(Of preevaluaciones)
 
-    Public ReadOnly Property preparacionesexamenes() As System.Data.Objects.ObjectSet(Of preparacionesexamenes)
+    Public ReadOnly Property preparacionesexamenes() As System.Data.Entity.Core.Objects.ObjectSet(Of preparacionesexamenes)
         Get
             If (Me._preparacionesexamenes Is Nothing) Then
                 Me._preparacionesexamenes = MyBase.CreateObjectSet(Of preparacionesexamenes)("preparacionesexamenes")
@@ -995,9 +995,9 @@ Public Class calnoriaEntities
             Return Me._preparacionesexamenes
         End Get
     End Property
-    Private _preparacionesexamenes As System.Data.Objects.ObjectSet(Of preparacionesexamenes)
+    Private _preparacionesexamenes As System.Data.Entity.Core.Objects.ObjectSet(Of preparacionesexamenes)
 
-    Public ReadOnly Property productos() As System.Data.Objects.ObjectSet(Of productos)
+    Public ReadOnly Property productos() As System.Data.Entity.Core.Objects.ObjectSet(Of productos)
         Get
             If (Me._productos Is Nothing) Then
                 Me._productos = MyBase.CreateObjectSet(Of productos)("productos")
@@ -1005,9 +1005,9 @@ Public Class calnoriaEntities
             Return Me._productos
         End Get
     End Property
-    Private _productos As System.Data.Objects.ObjectSet(Of productos)
+    Private _productos As System.Data.Entity.Core.Objects.ObjectSet(Of productos)
 
-    Public ReadOnly Property profesores() As System.Data.Objects.ObjectSet(Of profesores)
+    Public ReadOnly Property profesores() As System.Data.Entity.Core.Objects.ObjectSet(Of profesores)
         Get
             If (Me._profesores Is Nothing) Then
                 Me._profesores = MyBase.CreateObjectSet(Of profesores)("profesores")
@@ -1015,9 +1015,9 @@ Public Class calnoriaEntities
             Return Me._profesores
         End Get
     End Property
-    Private _profesores As System.Data.Objects.ObjectSet(Of profesores)
+    Private _profesores As System.Data.Entity.Core.Objects.ObjectSet(Of profesores)
 
-    Public ReadOnly Property profesoresclases() As System.Data.Objects.ObjectSet(Of profesoresclases)
+    Public ReadOnly Property profesoresclases() As System.Data.Entity.Core.Objects.ObjectSet(Of profesoresclases)
         Get
             If (Me._profesoresclases Is Nothing) Then
                 Me._profesoresclases = MyBase.CreateObjectSet(Of profesoresclases)("profesoresclases")
@@ -1025,9 +1025,9 @@ Public Class calnoriaEntities
             Return Me._profesoresclases
         End Get
     End Property
-    Private _profesoresclases As System.Data.Objects.ObjectSet(Of profesoresclases)
+    Private _profesoresclases As System.Data.Entity.Core.Objects.ObjectSet(Of profesoresclases)
 
-    Public ReadOnly Property programacion() As System.Data.Objects.ObjectSet(Of programacion)
+    Public ReadOnly Property programacion() As System.Data.Entity.Core.Objects.ObjectSet(Of programacion)
         Get
             If (Me._programacion Is Nothing) Then
                 Me._programacion = MyBase.CreateObjectSet(Of programacion)("programacion")
@@ -1035,9 +1035,9 @@ Public Class calnoriaEntities
             Return Me._programacion
         End Get
     End Property
-    Private _programacion As System.Data.Objects.ObjectSet(Of programacion)
+    Private _programacion As System.Data.Entity.Core.Objects.ObjectSet(Of programacion)
 
-    Public ReadOnly Property programaciondiaria_ce() As System.Data.Objects.ObjectSet(Of programaciondiaria_ce)
+    Public ReadOnly Property programaciondiaria_ce() As System.Data.Entity.Core.Objects.ObjectSet(Of programaciondiaria_ce)
         Get
             If (Me._programaciondiaria_ce Is Nothing) Then
                 Me._programaciondiaria_ce = MyBase.CreateObjectSet(Of programaciondiaria_ce)("programaciondiaria_ce")
@@ -1045,9 +1045,9 @@ Public Class calnoriaEntities
             Return Me._programaciondiaria_ce
         End Get
     End Property
-    Private _programaciondiaria_ce As System.Data.Objects.ObjectSet(Of programaciondiaria_ce)
+    Private _programaciondiaria_ce As System.Data.Entity.Core.Objects.ObjectSet(Of programaciondiaria_ce)
 
-    Public ReadOnly Property programacionpedagogica_ce() As System.Data.Objects.ObjectSet(Of programacionpedagogica_ce)
+    Public ReadOnly Property programacionpedagogica_ce() As System.Data.Entity.Core.Objects.ObjectSet(Of programacionpedagogica_ce)
         Get
             If (Me._programacionpedagogica_ce Is Nothing) Then
                 Me._programacionpedagogica_ce = MyBase.CreateObjectSet(Of programacionpedagogica_ce)("programacionpedagogica_ce")
@@ -1055,9 +1055,9 @@ Public Class calnoriaEntities
             Return Me._programacionpedagogica_ce
         End Get
     End Property
-    Private _programacionpedagogica_ce As System.Data.Objects.ObjectSet(Of programacionpedagogica_ce)
+    Private _programacionpedagogica_ce As System.Data.Entity.Core.Objects.ObjectSet(Of programacionpedagogica_ce)
 
-    Public ReadOnly Property provincias() As System.Data.Objects.ObjectSet(Of provincias)
+    Public ReadOnly Property provincias() As System.Data.Entity.Core.Objects.ObjectSet(Of provincias)
         Get
             If (Me._provincias Is Nothing) Then
                 Me._provincias = MyBase.CreateObjectSet(Of provincias)("provincias")
@@ -1065,9 +1065,9 @@ Public Class calnoriaEntities
             Return Me._provincias
         End Get
     End Property
-    Private _provincias As System.Data.Objects.ObjectSet(Of provincias)
+    Private _provincias As System.Data.Entity.Core.Objects.ObjectSet(Of provincias)
 
-    Public ReadOnly Property recibos() As System.Data.Objects.ObjectSet(Of recibos)
+    Public ReadOnly Property recibos() As System.Data.Entity.Core.Objects.ObjectSet(Of recibos)
         Get
             If (Me._recibos Is Nothing) Then
                 Me._recibos = MyBase.CreateObjectSet(Of recibos)("recibos")
@@ -1075,9 +1075,9 @@ Public Class calnoriaEntities
             Return Me._recibos
         End Get
     End Property
-    Private _recibos As System.Data.Objects.ObjectSet(Of recibos)
+    Private _recibos As System.Data.Entity.Core.Objects.ObjectSet(Of recibos)
 
-    Public ReadOnly Property recursossesiones_obsoleto() As System.Data.Objects.ObjectSet(Of recursossesiones_obsoleto)
+    Public ReadOnly Property recursossesiones_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of recursossesiones_obsoleto)
         Get
             If (Me._recursossesiones_obsoleto Is Nothing) Then
                 Me._recursossesiones_obsoleto = MyBase.CreateObjectSet(Of recursossesiones_obsoleto)("recursossesiones_obsoleto")
@@ -1085,9 +1085,9 @@ Public Class calnoriaEntities
             Return Me._recursossesiones_obsoleto
         End Get
     End Property
-    Private _recursossesiones_obsoleto As System.Data.Objects.ObjectSet(Of recursossesiones_obsoleto)
+    Private _recursossesiones_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of recursossesiones_obsoleto)
 
-    Public ReadOnly Property seriesfacturas() As System.Data.Objects.ObjectSet(Of seriesfacturas)
+    Public ReadOnly Property seriesfacturas() As System.Data.Entity.Core.Objects.ObjectSet(Of seriesfacturas)
         Get
             If (Me._seriesfacturas Is Nothing) Then
                 Me._seriesfacturas = MyBase.CreateObjectSet(Of seriesfacturas)("seriesfacturas")
@@ -1095,9 +1095,9 @@ Public Class calnoriaEntities
             Return Me._seriesfacturas
         End Get
     End Property
-    Private _seriesfacturas As System.Data.Objects.ObjectSet(Of seriesfacturas)
+    Private _seriesfacturas As System.Data.Entity.Core.Objects.ObjectSet(Of seriesfacturas)
 
-    Public ReadOnly Property sesionesbase_obsoleto() As System.Data.Objects.ObjectSet(Of sesionesbase_obsoleto)
+    Public ReadOnly Property sesionesbase_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesbase_obsoleto)
         Get
             If (Me._sesionesbase_obsoleto Is Nothing) Then
                 Me._sesionesbase_obsoleto = MyBase.CreateObjectSet(Of sesionesbase_obsoleto)("sesionesbase_obsoleto")
@@ -1105,9 +1105,9 @@ Public Class calnoriaEntities
             Return Me._sesionesbase_obsoleto
         End Get
     End Property
-    Private _sesionesbase_obsoleto As System.Data.Objects.ObjectSet(Of sesionesbase_obsoleto)
+    Private _sesionesbase_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesbase_obsoleto)
 
-    Public ReadOnly Property sesionesbasedetemariosbase_obsoleto() As System.Data.Objects.ObjectSet(Of sesionesbasedetemariosbase_obsoleto)
+    Public ReadOnly Property sesionesbasedetemariosbase_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesbasedetemariosbase_obsoleto)
         Get
             If (Me._sesionesbasedetemariosbase_obsoleto Is Nothing) Then
                 Me._sesionesbasedetemariosbase_obsoleto = MyBase.CreateObjectSet(Of sesionesbasedetemariosbase_obsoleto)("sesionesbasedetemariosbase_obsoleto")
@@ -1115,9 +1115,9 @@ Public Class calnoriaEntities
             Return Me._sesionesbasedetemariosbase_obsoleto
         End Get
     End Property
-    Private _sesionesbasedetemariosbase_obsoleto As System.Data.Objects.ObjectSet(Of sesionesbasedetemariosbase_obsoleto)
+    Private _sesionesbasedetemariosbase_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesbasedetemariosbase_obsoleto)
 
-    Public ReadOnly Property sesionesclases_obsoleto() As System.Data.Objects.ObjectSet(Of sesionesclases_obsoleto)
+    Public ReadOnly Property sesionesclases_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesclases_obsoleto)
         Get
             If (Me._sesionesclases_obsoleto Is Nothing) Then
                 Me._sesionesclases_obsoleto = MyBase.CreateObjectSet(Of sesionesclases_obsoleto)("sesionesclases_obsoleto")
@@ -1125,9 +1125,9 @@ Public Class calnoriaEntities
             Return Me._sesionesclases_obsoleto
         End Get
     End Property
-    Private _sesionesclases_obsoleto As System.Data.Objects.ObjectSet(Of sesionesclases_obsoleto)
+    Private _sesionesclases_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of sesionesclases_obsoleto)
 
-    Public ReadOnly Property stocks() As System.Data.Objects.ObjectSet(Of stocks)
+    Public ReadOnly Property stocks() As System.Data.Entity.Core.Objects.ObjectSet(Of stocks)
         Get
             If (Me._stocks Is Nothing) Then
                 Me._stocks = MyBase.CreateObjectSet(Of stocks)("stocks")
@@ -1135,9 +1135,9 @@ Public Class calnoriaEntities
             Return Me._stocks
         End Get
     End Property
-    Private _stocks As System.Data.Objects.ObjectSet(Of stocks)
+    Private _stocks As System.Data.Entity.Core.Objects.ObjectSet(Of stocks)
 
-    Public ReadOnly Property temario_obsoleto() As System.Data.Objects.ObjectSet(Of temario_obsoleto)
+    Public ReadOnly Property temario_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of temario_obsoleto)
         Get
             If (Me._temario_obsoleto Is Nothing) Then
                 Me._temario_obsoleto = MyBase.CreateObjectSet(Of temario_obsoleto)("temario_obsoleto")
@@ -1145,9 +1145,9 @@ Public Class calnoriaEntities
             Return Me._temario_obsoleto
         End Get
     End Property
-    Private _temario_obsoleto As System.Data.Objects.ObjectSet(Of temario_obsoleto)
+    Private _temario_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of temario_obsoleto)
 
-    Public ReadOnly Property temarioclases_obsoleto() As System.Data.Objects.ObjectSet(Of temarioclases_obsoleto)
+    Public ReadOnly Property temarioclases_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of temarioclases_obsoleto)
         Get
             If (Me._temarioclases_obsoleto Is Nothing) Then
                 Me._temarioclases_obsoleto = MyBase.CreateObjectSet(Of temarioclases_obsoleto)("temarioclases_obsoleto")
@@ -1155,9 +1155,9 @@ Public Class calnoriaEntities
             Return Me._temarioclases_obsoleto
         End Get
     End Property
-    Private _temarioclases_obsoleto As System.Data.Objects.ObjectSet(Of temarioclases_obsoleto)
+    Private _temarioclases_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of temarioclases_obsoleto)
 
-    Public ReadOnly Property temariosbase_obsoleto() As System.Data.Objects.ObjectSet(Of temariosbase_obsoleto)
+    Public ReadOnly Property temariosbase_obsoleto() As System.Data.Entity.Core.Objects.ObjectSet(Of temariosbase_obsoleto)
         Get
             If (Me._temariosbase_obsoleto Is Nothing) Then
                 Me._temariosbase_obsoleto = MyBase.CreateObjectSet(Of temariosbase_obsoleto)("temariosbase_obsoleto")
@@ -1165,9 +1165,9 @@ Public Class calnoriaEntities
             Return Me._temariosbase_obsoleto
         End Get
     End Property
-    Private _temariosbase_obsoleto As System.Data.Objects.ObjectSet(Of temariosbase_obsoleto)
+    Private _temariosbase_obsoleto As System.Data.Entity.Core.Objects.ObjectSet(Of temariosbase_obsoleto)
 
-    Public ReadOnly Property transportes() As System.Data.Objects.ObjectSet(Of transportes)
+    Public ReadOnly Property transportes() As System.Data.Entity.Core.Objects.ObjectSet(Of transportes)
         Get
             If (Me._transportes Is Nothing) Then
                 Me._transportes = MyBase.CreateObjectSet(Of transportes)("transportes")
@@ -1175,9 +1175,9 @@ Public Class calnoriaEntities
             Return Me._transportes
         End Get
     End Property
-    Private _transportes As System.Data.Objects.ObjectSet(Of transportes)
+    Private _transportes As System.Data.Entity.Core.Objects.ObjectSet(Of transportes)
 
-    Public ReadOnly Property unidades() As System.Data.Objects.ObjectSet(Of unidades)
+    Public ReadOnly Property unidades() As System.Data.Entity.Core.Objects.ObjectSet(Of unidades)
         Get
             If (Me._unidades Is Nothing) Then
                 Me._unidades = MyBase.CreateObjectSet(Of unidades)("unidades")
@@ -1185,9 +1185,9 @@ Public Class calnoriaEntities
             Return Me._unidades
         End Get
     End Property
-    Private _unidades As System.Data.Objects.ObjectSet(Of unidades)
+    Private _unidades As System.Data.Entity.Core.Objects.ObjectSet(Of unidades)
 
-    Public ReadOnly Property usuarios() As System.Data.Objects.ObjectSet(Of usuarios)
+    Public ReadOnly Property usuarios() As System.Data.Entity.Core.Objects.ObjectSet(Of usuarios)
         Get
             If (Me._usuarios Is Nothing) Then
                 Me._usuarios = MyBase.CreateObjectSet(Of usuarios)("usuarios")
@@ -1195,9 +1195,9 @@ Public Class calnoriaEntities
             Return Me._usuarios
         End Get
     End Property
-    Private _usuarios As System.Data.Objects.ObjectSet(Of usuarios)
+    Private _usuarios As System.Data.Entity.Core.Objects.ObjectSet(Of usuarios)
 
-    Public ReadOnly Property v_alumnosclasecursoanterior() As System.Data.Objects.ObjectSet(Of v_alumnosclasecursoanterior)
+    Public ReadOnly Property v_alumnosclasecursoanterior() As System.Data.Entity.Core.Objects.ObjectSet(Of v_alumnosclasecursoanterior)
         Get
             If (Me._v_alumnosclasecursoanterior Is Nothing) Then
                 Me._v_alumnosclasecursoanterior = MyBase.CreateObjectSet(Of v_alumnosclasecursoanterior)("v_alumnosclasecursoanterior")
@@ -1205,9 +1205,9 @@ Public Class calnoriaEntities
             Return Me._v_alumnosclasecursoanterior
         End Get
     End Property
-    Private _v_alumnosclasecursoanterior As System.Data.Objects.ObjectSet(Of v_alumnosclasecursoanterior)
+    Private _v_alumnosclasecursoanterior As System.Data.Entity.Core.Objects.ObjectSet(Of v_alumnosclasecursoanterior)
 
-    Public ReadOnly Property v_claseanterior() As System.Data.Objects.ObjectSet(Of v_claseanterior)
+    Public ReadOnly Property v_claseanterior() As System.Data.Entity.Core.Objects.ObjectSet(Of v_claseanterior)
         Get
             If (Me._v_claseanterior Is Nothing) Then
                 Me._v_claseanterior = MyBase.CreateObjectSet(Of v_claseanterior)("v_claseanterior")
@@ -1215,9 +1215,9 @@ Public Class calnoriaEntities
             Return Me._v_claseanterior
         End Get
     End Property
-    Private _v_claseanterior As System.Data.Objects.ObjectSet(Of v_claseanterior)
+    Private _v_claseanterior As System.Data.Entity.Core.Objects.ObjectSet(Of v_claseanterior)
 
-    Public ReadOnly Property v_clasesextendidas() As System.Data.Objects.ObjectSet(Of v_clasesextendidas)
+    Public ReadOnly Property v_clasesextendidas() As System.Data.Entity.Core.Objects.ObjectSet(Of v_clasesextendidas)
         Get
             If (Me._v_clasesextendidas Is Nothing) Then
                 Me._v_clasesextendidas = MyBase.CreateObjectSet(Of v_clasesextendidas)("v_clasesextendidas")
@@ -1225,9 +1225,9 @@ Public Class calnoriaEntities
             Return Me._v_clasesextendidas
         End Get
     End Property
-    Private _v_clasesextendidas As System.Data.Objects.ObjectSet(Of v_clasesextendidas)
+    Private _v_clasesextendidas As System.Data.Entity.Core.Objects.ObjectSet(Of v_clasesextendidas)
 
-    Public ReadOnly Property v_faltasasistenciapormatricula() As System.Data.Objects.ObjectSet(Of v_faltasasistenciapormatricula)
+    Public ReadOnly Property v_faltasasistenciapormatricula() As System.Data.Entity.Core.Objects.ObjectSet(Of v_faltasasistenciapormatricula)
         Get
             If (Me._v_faltasasistenciapormatricula Is Nothing) Then
                 Me._v_faltasasistenciapormatricula = MyBase.CreateObjectSet(Of v_faltasasistenciapormatricula)("v_faltasasistenciapormatricula")
@@ -1235,9 +1235,9 @@ Public Class calnoriaEntities
             Return Me._v_faltasasistenciapormatricula
         End Get
     End Property
-    Private _v_faltasasistenciapormatricula As System.Data.Objects.ObjectSet(Of v_faltasasistenciapormatricula)
+    Private _v_faltasasistenciapormatricula As System.Data.Entity.Core.Objects.ObjectSet(Of v_faltasasistenciapormatricula)
 
-    Public ReadOnly Property v_faltasasistenciarefuerzoporalumno() As System.Data.Objects.ObjectSet(Of v_faltasasistenciarefuerzoporalumno)
+    Public ReadOnly Property v_faltasasistenciarefuerzoporalumno() As System.Data.Entity.Core.Objects.ObjectSet(Of v_faltasasistenciarefuerzoporalumno)
         Get
             If (Me._v_faltasasistenciarefuerzoporalumno Is Nothing) Then
                 Me._v_faltasasistenciarefuerzoporalumno = MyBase.CreateObjectSet(Of v_faltasasistenciarefuerzoporalumno)("v_faltasasistenciarefuerzoporalumno")
@@ -1245,9 +1245,9 @@ Public Class calnoriaEntities
             Return Me._v_faltasasistenciarefuerzoporalumno
         End Get
     End Property
-    Private _v_faltasasistenciarefuerzoporalumno As System.Data.Objects.ObjectSet(Of v_faltasasistenciarefuerzoporalumno)
+    Private _v_faltasasistenciarefuerzoporalumno As System.Data.Entity.Core.Objects.ObjectSet(Of v_faltasasistenciarefuerzoporalumno)
 
-    Public ReadOnly Property v_matriculascursos() As System.Data.Objects.ObjectSet(Of v_matriculascursos)
+    Public ReadOnly Property v_matriculascursos() As System.Data.Entity.Core.Objects.ObjectSet(Of v_matriculascursos)
         Get
             If (Me._v_matriculascursos Is Nothing) Then
                 Me._v_matriculascursos = MyBase.CreateObjectSet(Of v_matriculascursos)("v_matriculascursos")
@@ -1255,9 +1255,9 @@ Public Class calnoriaEntities
             Return Me._v_matriculascursos
         End Get
     End Property
-    Private _v_matriculascursos As System.Data.Objects.ObjectSet(Of v_matriculascursos)
+    Private _v_matriculascursos As System.Data.Entity.Core.Objects.ObjectSet(Of v_matriculascursos)
 
-    Public ReadOnly Property v_ultimamatricula() As System.Data.Objects.ObjectSet(Of v_ultimamatricula)
+    Public ReadOnly Property v_ultimamatricula() As System.Data.Entity.Core.Objects.ObjectSet(Of v_ultimamatricula)
         Get
             If (Me._v_ultimamatricula Is Nothing) Then
                 Me._v_ultimamatricula = MyBase.CreateObjectSet(Of v_ultimamatricula)("v_ultimamatricula")
@@ -1265,9 +1265,9 @@ Public Class calnoriaEntities
             Return Me._v_ultimamatricula
         End Get
     End Property
-    Private _v_ultimamatricula As System.Data.Objects.ObjectSet(Of v_ultimamatricula)
+    Private _v_ultimamatricula As System.Data.Entity.Core.Objects.ObjectSet(Of v_ultimamatricula)
 
-    Public ReadOnly Property vf_alumnosextendidos() As System.Data.Objects.ObjectSet(Of vf_alumnosextendidos)
+    Public ReadOnly Property vf_alumnosextendidos() As System.Data.Entity.Core.Objects.ObjectSet(Of vf_alumnosextendidos)
         Get
             If (Me._vf_alumnosextendidos Is Nothing) Then
                 Me._vf_alumnosextendidos = MyBase.CreateObjectSet(Of vf_alumnosextendidos)("vf_alumnosextendidos")
@@ -1275,7 +1275,7 @@ Public Class calnoriaEntities
             Return Me._vf_alumnosextendidos
         End Get
     End Property
-    Private _vf_alumnosextendidos As System.Data.Objects.ObjectSet(Of vf_alumnosextendidos)
+    Private _vf_alumnosextendidos As System.Data.Entity.Core.Objects.ObjectSet(Of vf_alumnosextendidos)
 
     #End Region
 
@@ -1840,8 +1840,8 @@ Public Class calnoriaEntities
 
     #End Region
 
-    Public Shared Function obtieneContexto(ByVal entity As System.Data.Objects.DataClasses.EntityObject) As calnoriaEntities
-        Dim relManager As System.Data.Objects.DataClasses.RelationshipManager = DirectCast(entity, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager
+    Public Shared Function obtieneContexto(ByVal entity As System.Data.Entity.Core.Objects.DataClasses.EntityObject) As calnoriaEntities
+        Dim relManager As System.Data.Entity.Core.Objects.DataClasses.RelationshipManager = DirectCast(entity, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager
 
         Dim pi As System.Reflection.PropertyInfo = relManager.GetType().GetProperty("WrappedOwner", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
 

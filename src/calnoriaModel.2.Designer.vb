@@ -1,16 +1,16 @@
 Imports System.ComponentModel
-Imports System.Data.EntityClient
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
 
 <Serializable()>  _
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="libros")>  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="libros")>  _
 <DataContractAttribute(IsReference:=true)>  _
 Public Class libros
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     Private _idLibro As Integer
     
@@ -137,7 +137,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_01_librostexto", "clases")>  _
-    Public Property clases() As System.Data.Objects.DataClasses.EntityCollection(Of clases)
+    Public Property clases() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_01_librostexto", "clases")
         End Get
@@ -155,7 +155,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_02_libroslectura1", "clases")>  _
-    Public Property clases1() As System.Data.Objects.DataClasses.EntityCollection(Of clases)
+    Public Property clases1() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_02_libroslectura1", "clases")
         End Get
@@ -173,7 +173,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_03_libroslectura2", "clases")>  _
-    Public Property clases2() As System.Data.Objects.DataClasses.EntityCollection(Of clases)
+    Public Property clases2() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_03_libroslectura2", "clases")
         End Get
@@ -191,7 +191,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_04_libroslectura3", "clases")>  _
-    Public Property clases3() As System.Data.Objects.DataClasses.EntityCollection(Of clases)
+    Public Property clases3() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_04_libroslectura3", "clases")
         End Get
@@ -209,7 +209,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clasesrefuerzos_libros", "clasesrefuerzo")>  _
-    Public Property clasesrefuerzo() As System.Data.Objects.DataClasses.EntityCollection(Of clasesrefuerzo)
+    Public Property clasesrefuerzo() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clasesrefuerzo)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clasesrefuerzo)("calnoriaModel.clasesrefuerzos_libros", "clasesrefuerzo")
         End Get
@@ -259,7 +259,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "lecciones_libros", "lecciones_obsoleto")>  _
-    Public Property lecciones_obsoleto() As System.Data.Objects.DataClasses.EntityCollection(Of lecciones_obsoleto)
+    Public Property lecciones_obsoleto() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of lecciones_obsoleto)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of lecciones_obsoleto)("calnoriaModel.lecciones_libros", "lecciones_obsoleto")
         End Get
@@ -277,7 +277,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "matriculas_libros", "matriculas")>  _
-    Public Property matriculas() As System.Data.Objects.DataClasses.EntityCollection(Of matriculas)
+    Public Property matriculas() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of matriculas)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of matriculas)("calnoriaModel.matriculas_libros", "matriculas")
         End Get
@@ -295,7 +295,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "productos_libros", "productos")>  _
-    Public Property productos() As System.Data.Objects.DataClasses.EntityCollection(Of productos)
+    Public Property productos() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of productos)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of productos)("calnoriaModel.productos_libros", "productos")
         End Get
@@ -313,7 +313,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temariosbase_libros", "temariosbase_obsoleto")>  _
-    Public Property temariosbase_obsoleto() As System.Data.Objects.DataClasses.EntityCollection(Of temariosbase_obsoleto)
+    Public Property temariosbase_obsoleto() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of temariosbase_obsoleto)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of temariosbase_obsoleto)("calnoriaModel.temariosbase_libros", "temariosbase_obsoleto")
         End Get
@@ -331,7 +331,7 @@ Public Class libros
      SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "unidades_libros", "unidades")>  _
-    Public Property unidades() As System.Data.Objects.DataClasses.EntityCollection(Of unidades)
+    Public Property unidades() As System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of unidades)
         Get
             Return CType(Me, IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of unidades)("calnoriaModel.unidades_libros", "unidades")
         End Get
@@ -350,10 +350,10 @@ Public Class libros
 End Class
 
 <Serializable()>  _
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="lugaresdeinteresgrupos")>  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="lugaresdeinteresgrupos")>  _
 <DataContractAttribute(IsReference:=true)>  _
 Public Class lugaresdeinteresgrupos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     Private _idLugar As Integer
     
@@ -506,10 +506,10 @@ Public Class lugaresdeinteresgrupos
 End Class
 
 <Serializable()>  _
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="materialentregado")>  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="materialentregado")>  _
 <DataContractAttribute(IsReference:=true)>  _
 Public Class materialentregado
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     Private _idMaterial As Integer
     

@@ -1,14 +1,14 @@
 Imports System.ComponentModel
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="historialrecibos"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="historialrecibos"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class historialrecibos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 '''<summary>
 ''' Crear un nuevo objeto historialrecibos.
 '''</summary>
@@ -20,7 +20,7 @@ Public Class historialrecibos
     End Function
 
 #Region "Propiedades primitivas"
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
  DataMemberAttribute()>  _
     Public Property idhistorialrecibo() As Integer
         Get
@@ -36,7 +36,7 @@ Public Class historialrecibos
     End Property
     Private _idhistorialrecibo As Integer
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idRecibo() As Global.System.Nullable(Of Integer)
         Get
@@ -50,7 +50,7 @@ Public Class historialrecibos
     End Property
     Private _idRecibo As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idTipo() As Global.System.Nullable(Of Integer)
         Get
@@ -64,7 +64,7 @@ Public Class historialrecibos
     End Property
     Private _idTipo As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Detalles() As Global.System.String
         Get
@@ -78,7 +78,7 @@ Public Class historialrecibos
     End Property
     Private _Detalles As Global.System.String
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property FechaHistorial() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -92,7 +92,7 @@ Public Class historialrecibos
     End Property
     Private _FechaHistorial As Global.System.Nullable(Of Global.System.DateTime)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property FechaValor() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -112,24 +112,24 @@ Public Class historialrecibos
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "historialrecibos_tipo", "enumeraciones")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "historialrecibos_tipo", "enumeraciones")>  _
     Public Property enumeraciones() As enumeraciones
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property enumeracionesReference() As EntityReference(Of enumeraciones)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of enumeraciones)("calnoriaModel.historialrecibos_tipo", "enumeraciones", value)
             End If
         End Set
     End Property
@@ -137,24 +137,24 @@ Public Class historialrecibos
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "historialrecibos_recibos", "recibos")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "historialrecibos_recibos", "recibos")>  _
     Public Property recibos() As recibos
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property recibosReference() As EntityReference(Of recibos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of recibos)("calnoriaModel.historialrecibos_recibos", "recibos", value)
             End If
         End Set
     End Property
@@ -164,10 +164,10 @@ Public Class historialrecibos
 End Class
 
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="informaciongeneralviajes"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="informaciongeneralviajes"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class informaciongeneralviajes
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 '''<summary>
 ''' Crear un nuevo objeto informaciongeneralviajes.
 '''</summary>
@@ -181,7 +181,7 @@ Public Class informaciongeneralviajes
     End Function
 
 #Region "Propiedades primitivas"
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
  DataMemberAttribute()>  _
     Public Property idInformacion() As Integer
         Get
@@ -197,7 +197,7 @@ Public Class informaciongeneralviajes
     End Property
     Private _idInformacion As Integer
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Descripcion() As Global.System.String
         Get
@@ -211,7 +211,7 @@ Public Class informaciongeneralviajes
     End Property
     Private _Descripcion As Global.System.String
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Fecha() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -225,7 +225,7 @@ Public Class informaciongeneralviajes
     End Property
     Private _Fecha As Global.System.Nullable(Of Global.System.DateTime)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idGrupo() As Global.System.Nullable(Of Integer)
         Get
@@ -239,7 +239,7 @@ Public Class informaciongeneralviajes
     End Property
     Private _idGrupo As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false),  _
  DataMemberAttribute()>  _
     Public Property idTipo() As Integer
         Get
@@ -259,24 +259,24 @@ Public Class informaciongeneralviajes
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informaciongeneralviajes_gruposalumnos", "gruposalumnos")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informaciongeneralviajes_gruposalumnos", "gruposalumnos")>  _
     Public Property gruposalumnos() As gruposalumnos
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property gruposalumnosReference() As EntityReference(Of gruposalumnos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.informaciongeneralviajes_gruposalumnos", "gruposalumnos", value)
             End If
         End Set
     End Property
@@ -286,10 +286,10 @@ Public Class informaciongeneralviajes
 End Class
 
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="informesacademicos"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="informesacademicos"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class informesacademicos
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 '''<summary>
 ''' Crear un nuevo objeto informesacademicos.
 '''</summary>
@@ -301,7 +301,7 @@ Public Class informesacademicos
     End Function
 
 #Region "Propiedades primitivas"
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
  DataMemberAttribute()>  _
     Public Property idInforme() As Integer
         Get
@@ -317,7 +317,7 @@ Public Class informesacademicos
     End Property
     Private _idInforme As Integer
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Observaciones() As Global.System.String
         Get
@@ -331,7 +331,7 @@ Public Class informesacademicos
     End Property
     Private _Observaciones As Global.System.String
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Fecha() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -345,7 +345,7 @@ Public Class informesacademicos
     End Property
     Private _Fecha As Global.System.Nullable(Of Global.System.DateTime)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Fichero() As Global.System.Byte()
         Get
@@ -359,7 +359,7 @@ Public Class informesacademicos
     End Property
     Private _Fichero As Global.System.Byte()
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idAlumno() As Global.System.Nullable(Of Integer)
         Get
@@ -373,7 +373,7 @@ Public Class informesacademicos
     End Property
     Private _idAlumno As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idPlantilla() As Global.System.Nullable(Of Integer)
         Get
@@ -387,7 +387,7 @@ Public Class informesacademicos
     End Property
     Private _idPlantilla As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idUsuario() As Global.System.Nullable(Of Integer)
         Get
@@ -407,24 +407,24 @@ Public Class informesacademicos
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_alumnos", "alumnos")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_alumnos", "alumnos")>  _
     Public Property alumnos() As alumnos
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property alumnosReference() As EntityReference(Of alumnos)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnos)("calnoriaModel.informesacademicos_alumnos", "alumnos", value)
             End If
         End Set
     End Property
@@ -432,24 +432,24 @@ Public Class informesacademicos
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_plantillas", "plantillas")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_plantillas", "plantillas")>  _
     Public Property plantillas() As plantillas
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property plantillasReference() As EntityReference(Of plantillas)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of plantillas)("calnoriaModel.informesacademicos_plantillas", "plantillas", value)
             End If
         End Set
     End Property
@@ -457,24 +457,24 @@ Public Class informesacademicos
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_usuarios", "usuarios")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "informesacademicos_usuarios", "usuarios")>  _
     Public Property usuarios() As usuarios
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property usuariosReference() As EntityReference(Of usuarios)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.informesacademicos_usuarios", "usuarios", value)
             End If
         End Set
     End Property
@@ -484,10 +484,10 @@ Public Class informesacademicos
 End Class
 
 <Serializable(),  _
- System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="lecciones_obsoleto"),  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="lecciones_obsoleto"),  _
  System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class lecciones_obsoleto
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 '''<summary>
 ''' Crear un nuevo objeto lecciones_obsoleto.
 '''</summary>
@@ -499,7 +499,7 @@ Public Class lecciones_obsoleto
     End Function
 
 #Region "Propiedades primitivas"
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
  DataMemberAttribute()>  _
     Public Property idLeccion() As Integer
         Get
@@ -515,7 +515,7 @@ Public Class lecciones_obsoleto
     End Property
     Private _idLeccion As Integer
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Leccion() As Global.System.String
         Get
@@ -529,7 +529,7 @@ Public Class lecciones_obsoleto
     End Property
     Private _Leccion As Global.System.String
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property Fichero() As Global.System.Byte()
         Get
@@ -543,7 +543,7 @@ Public Class lecciones_obsoleto
     End Property
     Private _Fichero As Global.System.Byte()
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property idLibro() As Global.System.Nullable(Of Integer)
         Get
@@ -557,7 +557,7 @@ Public Class lecciones_obsoleto
     End Property
     Private _idLibro As Global.System.Nullable(Of Integer)
 
-<System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
  DataMemberAttribute()>  _
     Public Property NombreFichero() As Global.System.String
         Get
@@ -577,24 +577,24 @@ Public Class lecciones_obsoleto
 <XmlIgnoreAttribute(),  _
  SoapIgnoreAttribute(),  _
  DataMemberAttribute(),  _
- System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "lecciones_libros", "libros")>  _
+ System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "lecciones_libros", "libros")>  _
     Public Property libros() As libros
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros").Value
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros").Value
         End Get
         Set
-            CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros").Value = value
+            CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros").Value = value
         End Set
     End Property
 <BrowsableAttribute(false),  _
  DataMemberAttribute()>  _
     Public Property librosReference() As EntityReference(Of libros)
         Get
-            Return CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros")
+            Return CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros", value)
+                CType(Me, System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of libros)("calnoriaModel.lecciones_libros", "libros", value)
             End If
         End Set
     End Property

@@ -1,9 +1,9 @@
 Imports System
 Imports System.Collections
 Imports System.Collections.Generic
-Imports System.Data.Objects
-Imports System.Data.Objects.DataClasses
-Imports System.Data.EntityClient
+Imports System.Data.Entity.Core.Objects
+Imports System.Data.Entity.Core.Objects.DataClasses
+Imports System.Data.Entity.Core.EntityClient
 Imports System.ComponentModel
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization

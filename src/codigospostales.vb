@@ -1,7 +1,7 @@
 Option Strict Off
 Imports System
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 Imports System.Runtime.Serialization
 

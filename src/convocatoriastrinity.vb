@@ -1,6 +1,6 @@
 Imports tsl5
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -409,8 +409,8 @@ Public Class convocatoriastrinity
     Public ReadOnly Property Descripcion As String
         Get
             ' Throws when centrosacademicos is Nothing. The label is the year, the month name from
-            ' Utilidades.MesCastellano and the centre description, separated by single spaces.
-            Dim q = Me.Anno.ToString + " " + Utilidades.MesCastellano(Me.Mes) + " " + Me.centrosacademicos.Descripcion
+            ' tsl5.Utilidades.MesCastellano and the centre description, separated by single spaces.
+            Dim q = Me.Anno.ToString + " " + tsl5.Utilidades.MesCastellano(Me.Mes) + " " + Me.centrosacademicos.Descripcion
             Return q
         End Get
     End Property
@@ -431,24 +431,4 @@ Public Class convocatoriastrinity
     End Property
 
 
-End Class
-
-''' <summary>
-''' One row of the results breakdown. NumeroAlumnos is the denominator for every percentage in the
-''' row. The percentages run from 0 to 100 and are not rounded.
-''' </summary>
-Public Class Resultado
-    Public NumeroAlumnos As Integer
-    Public Descripcion As String
-
-    Public Merit As Integer
-    Public PorcentajeMerit As Double
-    Public Pass As Integer
-    Public PorcentajePass As Double
-    Public Distinction As Integer
-    Public PorcentajeDistinction As Double
-    Public Fail As Integer
-    Public PorcentajeFail As Double
-    Public SinCalificar As Integer
-    Public PorcentajeSinCalificar As Double
 End Class

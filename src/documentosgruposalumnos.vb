@@ -3,10 +3,10 @@
 ''' document and the group that points back at it can be serialized without recursing forever.
 ''' </summary>
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentosgruposalumnos")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentosgruposalumnos")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class documentosgruposalumnos
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -24,7 +24,7 @@ Public Class documentosgruposalumnos
     #End Region
     #Region "Primitive Properties"
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDocumento() As Global.System.Int32
         Get
@@ -36,14 +36,14 @@ Public Class documentosgruposalumnos
             ' attached to a context.
             If (Me._idDocumento <> value) Then
                 Me.ReportPropertyChanging("idDocumento")
-                Me._idDocumento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
+                Me._idDocumento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumento")
                 Me.ReportPropertyChanged("idDocumento")
             End If
         End Set
     End Property
     Private _idDocumento As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Descripcion() As Global.System.String
         Get
@@ -54,13 +54,13 @@ Public Class documentosgruposalumnos
             ' assignment marks the property modified. Changing must come before the write and
             ' Changed after it, because the tracker captures the old value between the two calls.
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
     Private _Descripcion As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaCreacion() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -68,13 +68,13 @@ Public Class documentosgruposalumnos
         End Get
         Set
             Me.ReportPropertyChanging("FechaCreacion")
-            Me._FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            Me._FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             Me.ReportPropertyChanged("FechaCreacion")
         End Set
     End Property
     Private _FechaCreacion As Global.System.Nullable(Of Global.System.DateTime)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idGrupo() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -82,7 +82,7 @@ Public Class documentosgruposalumnos
         End Get
         Set
             Me.ReportPropertyChanging("idGrupo")
-            Me._idGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
+            Me._idGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
             Me.ReportPropertyChanged("idGrupo")
         End Set
     End Property
@@ -99,27 +99,27 @@ Public Class documentosgruposalumnos
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosgruposalumnos_gruposalumnos", "gruposalumnos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosgruposalumnos_gruposalumnos", "gruposalumnos")>  _
     Public Property gruposalumnos() As gruposalumnos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property gruposalumnosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposalumnos)
+    Public Property gruposalumnosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposalumnos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos")
         End Get
         Set
             ' A Nothing value is ignored here and does not clear the link. Setting gruposalumnos
             ' to Nothing is what removes the parent.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.documentosgruposalumnos_gruposalumnos", "gruposalumnos", value)
             End If
         End Set
     End Property

@@ -3,10 +3,10 @@
 ''' in a separate column.
 ''' </summary>
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentoslistaespera")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentoslistaespera")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class documentoslistaespera
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -24,7 +24,7 @@ Public Class documentoslistaespera
     #End Region
     #Region "Primitive Properties"
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDocumentoListaEspera() As Global.System.Int32
         Get
@@ -35,14 +35,14 @@ Public Class documentoslistaespera
             ' key edits on attached entities.
             If (Me._idDocumentoListaEspera <> value) Then
                 Me.ReportPropertyChanging("idDocumentoListaEspera")
-                Me._idDocumentoListaEspera = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoListaEspera")
+                Me._idDocumentoListaEspera = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoListaEspera")
                 Me.ReportPropertyChanged("idDocumentoListaEspera")
             End If
         End Set
     End Property
     Private _idDocumentoListaEspera As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Descripcion() As Global.System.String
         Get
@@ -52,13 +52,13 @@ Public Class documentoslistaespera
             ' The true argument lets Nothing through, matching IsNullable:=true. With false, a
             ' Nothing value would throw instead.
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
     Private _Descripcion As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fecha() As Global.System.Nullable(Of Global.System.DateTime)
         Get
@@ -66,29 +66,29 @@ Public Class documentoslistaespera
         End Get
         Set
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
     Private _Fecha As Global.System.Nullable(Of Global.System.DateTime)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fichero() As Global.System.Byte()
         Get
-            Return Global.System.Data.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
+            Return Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
         End Get
         Set
             ' Fichero and NombreFichero are independent columns, and nothing here keeps them in
             ' step. A name can exist without bytes, and bytes without a name.
             Me.ReportPropertyChanging("Fichero")
-            Me._Fichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
+            Me._Fichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
             Me.ReportPropertyChanged("Fichero")
         End Set
     End Property
     Private _Fichero As Global.System.Byte()
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idAlumnoListaEspera() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -98,13 +98,13 @@ Public Class documentoslistaespera
             Me.ReportPropertyChanging("idAlumnoListaEspera")
             ' Nullable, so a document may exist without a waiting-list student. The link through
             ' alumnoslistaespera is a separate path to the same parent.
-            Me._idAlumnoListaEspera = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnoListaEspera")
+            Me._idAlumnoListaEspera = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnoListaEspera")
             Me.ReportPropertyChanged("idAlumnoListaEspera")
         End Set
     End Property
     Private _idAlumnoListaEspera As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property NombreFichero() As Global.System.String
         Get
@@ -112,7 +112,7 @@ Public Class documentoslistaespera
         End Get
         Set
             Me.ReportPropertyChanging("NombreFichero")
-            Me._NombreFichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
+            Me._NombreFichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
             Me.ReportPropertyChanged("NombreFichero")
         End Set
     End Property
@@ -128,27 +128,27 @@ Public Class documentoslistaespera
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentoslistaespera_alumnoslistaespera", "alumnoslistaespera")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentoslistaespera_alumnoslistaespera", "alumnoslistaespera")>  _
     Public Property alumnoslistaespera() As alumnoslistaespera
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property alumnoslistaesperaReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of alumnoslistaespera)
+    Public Property alumnoslistaesperaReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of alumnoslistaespera)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera")
         End Get
         Set
             ' A Nothing reference is skipped rather than clearing the relationship. Detach through
             ' the alumnoslistaespera property instead.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnoslistaespera)("calnoriaModel.documentoslistaespera_alumnoslistaespera", "alumnoslistaespera", value)
             End If
         End Set
     End Property

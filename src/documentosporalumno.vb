@@ -3,10 +3,10 @@
 ''' required values besides the key, idAlumnoDeGrupo and Presentado, and links to two parents.
 ''' </summary>
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentosporalumno")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentosporalumno")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class documentosporalumno
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -28,7 +28,7 @@ Public Class documentosporalumno
     #End Region
     #Region "Primitive Properties"
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDocumentoPorAlumno() As Global.System.Int32
         Get
@@ -40,14 +40,14 @@ Public Class documentosporalumno
             ' attached.
             If (Me._idDocumentoPorAlumno <> value) Then
                 Me.ReportPropertyChanging("idDocumentoPorAlumno")
-                Me._idDocumentoPorAlumno = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoPorAlumno")
+                Me._idDocumentoPorAlumno = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoPorAlumno")
                 Me.ReportPropertyChanged("idDocumentoPorAlumno")
             End If
         End Set
     End Property
     Private _idDocumentoPorAlumno As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idAlumnoDeGrupo() As Global.System.Int32
         Get
@@ -57,13 +57,13 @@ Public Class documentosporalumno
             ' Non-nullable, unlike idGrupo, so every row carries a student id even when idGrupo is
             ' Nothing. A value of 0 is accepted here like any other.
             Me.ReportPropertyChanging("idAlumnoDeGrupo")
-            Me._idAlumnoDeGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnoDeGrupo")
+            Me._idAlumnoDeGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumnoDeGrupo")
             Me.ReportPropertyChanged("idAlumnoDeGrupo")
         End Set
     End Property
     Private _idAlumnoDeGrupo As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Presentado() As Global.System.Boolean
         Get
@@ -73,13 +73,13 @@ Public Class documentosporalumno
             ' Reported as changed on every assignment, so writing False over False still marks the
             ' property modified.
             Me.ReportPropertyChanging("Presentado")
-            Me._Presentado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Presentado")
+            Me._Presentado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Presentado")
             Me.ReportPropertyChanged("Presentado")
         End Set
     End Property
     Private _Presentado As Global.System.Boolean
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idGrupo() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -89,13 +89,13 @@ Public Class documentosporalumno
             ' Nullable and set independently of idAlumnoDeGrupo. Nothing here checks that the
             ' student belongs to this group.
             Me.ReportPropertyChanging("idGrupo")
-            Me._idGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
+            Me._idGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
             Me.ReportPropertyChanged("idGrupo")
         End Set
     End Property
     Private _idGrupo As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Descripcion() As Global.System.String
         Get
@@ -103,29 +103,29 @@ Public Class documentosporalumno
         End Get
         Set
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
     Private _Descripcion As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fichero() As Global.System.Byte()
         Get
-            Return Global.System.Data.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
+            Return Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
         End Get
         Set
             ' Nothing is allowed because IsNullable is true. Fichero and NombreFichero are not
             ' kept in step by this class.
             Me.ReportPropertyChanging("Fichero")
-            Me._Fichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
+            Me._Fichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
             Me.ReportPropertyChanged("Fichero")
         End Set
     End Property
     Private _Fichero As Global.System.Byte()
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property NombreFichero() As Global.System.String
         Get
@@ -133,7 +133,7 @@ Public Class documentosporalumno
         End Get
         Set
             Me.ReportPropertyChanging("NombreFichero")
-            Me._NombreFichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
+            Me._NombreFichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
             Me.ReportPropertyChanged("NombreFichero")
         End Set
     End Property
@@ -149,27 +149,27 @@ Public Class documentosporalumno
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosporalumno_alumnosdegrupos", "alumnosdegrupos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosporalumno_alumnosdegrupos", "alumnosdegrupos")>  _
     Public Property alumnosdegrupos() As alumnosdegrupos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property alumnosdegruposReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of alumnosdegrupos)
+    Public Property alumnosdegruposReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of alumnosdegrupos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos")
         End Get
         Set
             ' A Nothing reference is ignored. Clearing the student link goes through the
             ' alumnosdegrupos property.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnosdegrupos)("calnoriaModel.documentosporalumno_alumnosdegrupos", "alumnosdegrupos", value)
             End If
         End Set
     End Property
@@ -181,26 +181,26 @@ Public Class documentosporalumno
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosporalumno_gruposalumnos", "gruposalumnos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "documentosporalumno_gruposalumnos", "gruposalumnos")>  _
     Public Property gruposalumnos() As gruposalumnos
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property gruposalumnosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposalumnos)
+    Public Property gruposalumnosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposalumnos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos")
         End Get
         Set
             ' Same rule as the student reference: Nothing does not clear the link.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.documentosporalumno_gruposalumnos", "gruposalumnos", value)
             End If
         End Set
     End Property

@@ -3,10 +3,10 @@
 ''' optional.
 ''' </summary>
 <Global.System.Serializable()>  _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentospreparacionesexamenes")>  _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="documentospreparacionesexamenes")>  _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>  _
 Public Class documentospreparacionesexamenes
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     #Region "Factory Method"
     
     '''<summary>
@@ -24,7 +24,7 @@ Public Class documentospreparacionesexamenes
     #End Region
     #Region "Primitive Properties"
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idDocumentoPreparacionExamen() As Global.System.Int32
         Get
@@ -35,14 +35,14 @@ Public Class documentospreparacionesexamenes
             ' attached entity is refused by Entity Framework change tracking.
             If (Me._idDocumentoPreparacionExamen <> value) Then
                 Me.ReportPropertyChanging("idDocumentoPreparacionExamen")
-                Me._idDocumentoPreparacionExamen = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoPreparacionExamen")
+                Me._idDocumentoPreparacionExamen = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idDocumentoPreparacionExamen")
                 Me.ReportPropertyChanged("idDocumentoPreparacionExamen")
             End If
         End Set
     End Property
     Private _idDocumentoPreparacionExamen As Global.System.Int32
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Descripcion() As Global.System.String
         Get
@@ -50,29 +50,29 @@ Public Class documentospreparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
     Private _Descripcion As Global.System.String
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fichero() As Global.System.Byte()
         Get
-            Return Global.System.Data.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
+            Return Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
         End Get
         Set
             ' Every assignment is reported, even an identical one. Changing must precede the write
             ' so the tracker can record the original value.
             Me.ReportPropertyChanging("Fichero")
-            Me._Fichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
+            Me._Fichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "Fichero")
             Me.ReportPropertyChanged("Fichero")
         End Set
     End Property
     Private _Fichero As Global.System.Byte()
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idPreparacionExamen() As Global.System.Nullable(Of Global.System.Int32)
         Get
@@ -82,13 +82,13 @@ Public Class documentospreparacionesexamenes
             ' Nullable, so a document may be saved without a course. The preparacionesexamenes
             ' property is another path to the same parent.
             Me.ReportPropertyChanging("idPreparacionExamen")
-            Me._idPreparacionExamen = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPreparacionExamen")
+            Me._idPreparacionExamen = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPreparacionExamen")
             Me.ReportPropertyChanged("idPreparacionExamen")
         End Set
     End Property
     Private _idPreparacionExamen As Global.System.Nullable(Of Global.System.Int32)
     
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)>  _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property NombreFichero() As Global.System.String
         Get
@@ -96,7 +96,7 @@ Public Class documentospreparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("NombreFichero")
-            Me._NombreFichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
+            Me._NombreFichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "NombreFichero")
             Me.ReportPropertyChanged("NombreFichero")
         End Set
     End Property
@@ -113,27 +113,27 @@ Public Class documentospreparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "DPE_preparacionesexamenes", "preparacionesexamenes")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "DPE_preparacionesexamenes", "preparacionesexamenes")>  _
     Public Property preparacionesexamenes() As preparacionesexamenes
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes").Value = value
         End Set
     End Property
     
     <Global.System.ComponentModel.BrowsableAttribute(false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
-    Public Property preparacionesexamenesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of preparacionesexamenes)
+    Public Property preparacionesexamenesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of preparacionesexamenes)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes")
         End Get
         Set
             ' A Nothing value is skipped and leaves any existing link in place. Set
             ' preparacionesexamenes to Nothing to detach.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of preparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "preparacionesexamenes", value)
             End If
         End Set
     End Property

@@ -2,7 +2,7 @@
 ''' Invoice row offered for billing, with a tick box to choose it.
 ''' </summary>
 Public Class facturasSeleccionable
-    Inherits Data.Objects.DataClasses.EntityObject
+    Inherits Data.Entity.Core.Objects.DataClasses.EntityObject
 
     Sub New()
         ' Every new row starts ticked, so callers untick the invoices to leave out.

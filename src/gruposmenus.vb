@@ -1,5 +1,5 @@
 Imports System.Runtime.Serialization
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Xml.Serialization
 ''' <summary>
 ''' IsReference:=True keeps one copy of each shared instance. This lets data contract serialization

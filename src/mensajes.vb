@@ -1,11 +1,11 @@
 '''<summary>
 ''' No Metadata Documentation available.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="mensajes")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="mensajes")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 <Global.System.Serializable()>
 Partial Public Class mensajes
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Factory Method"
 
@@ -32,7 +32,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idMensaje() As Global.System.Int32
         Get
             Return _idMensaje
@@ -52,7 +52,7 @@ Partial Public Class mensajes
                 ReportPropertyChanging("idMensaje")
                 ' The Int32 overload returns the value as given. A key is never null, so there is
                 ' nothing to reject here.
-                _idMensaje = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMensaje")
+                _idMensaje = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMensaje")
                 ReportPropertyChanged("idMensaje")
                 OnidMensajeChanged()
             End If
@@ -70,7 +70,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Cuenta() As Global.System.String
         Get
             Return _Cuenta
@@ -82,7 +82,7 @@ Partial Public Class mensajes
             ReportPropertyChanging("Cuenta")
             ' The True argument marks the string as nullable, so Nothing is accepted and stored as
             ' is. Passing False would make SetValidValue throw on Nothing.
-            _Cuenta = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuenta")
+            _Cuenta = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuenta")
             ReportPropertyChanged("Cuenta")
             OnCuentaChanged()
         End Set
@@ -96,7 +96,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Destinatario() As Global.System.String
         Get
             Return _Destinatario
@@ -105,7 +105,7 @@ Partial Public Class mensajes
             OnDestinatarioChanging(value)
             ReportPropertyChanging("Destinatario")
             ' Nothing is accepted, as for every string property of this entity.
-            _Destinatario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Destinatario")
+            _Destinatario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Destinatario")
             ReportPropertyChanged("Destinatario")
             OnDestinatarioChanged()
         End Set
@@ -119,7 +119,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaAnulacion() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaAnulacion
@@ -130,7 +130,7 @@ Partial Public Class mensajes
             OnFechaAnulacionChanging(value)
             ReportPropertyChanging("FechaAnulacion")
             ' The Nullable(Of DateTime) overload stores the value unchanged, including Nothing.
-            _FechaAnulacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAnulacion")
+            _FechaAnulacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAnulacion")
             ReportPropertyChanged("FechaAnulacion")
             OnFechaAnulacionChanged()
         End Set
@@ -144,7 +144,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaAvisoError() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaAvisoError
@@ -152,7 +152,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.Nullable(Of Global.System.DateTime))
             OnFechaAvisoErrorChanging(value)
             ReportPropertyChanging("FechaAvisoError")
-            _FechaAvisoError = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAvisoError")
+            _FechaAvisoError = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaAvisoError")
             ReportPropertyChanged("FechaAvisoError")
             OnFechaAvisoErrorChanged()
         End Set
@@ -166,7 +166,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCreacion() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaCreacion
@@ -174,7 +174,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.Nullable(Of Global.System.DateTime))
             OnFechaCreacionChanging(value)
             ReportPropertyChanging("FechaCreacion")
-            _FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            _FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             ReportPropertyChanged("FechaCreacion")
             OnFechaCreacionChanged()
         End Set
@@ -188,7 +188,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaEnvio() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaEnvio
@@ -196,7 +196,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.Nullable(Of Global.System.DateTime))
             OnFechaEnvioChanging(value)
             ReportPropertyChanging("FechaEnvio")
-            _FechaEnvio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaEnvio")
+            _FechaEnvio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaEnvio")
             ReportPropertyChanged("FechaEnvio")
             OnFechaEnvioChanged()
         End Set
@@ -210,7 +210,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaUltimoIntento() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaUltimoIntento
@@ -218,7 +218,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.Nullable(Of Global.System.DateTime))
             OnFechaUltimoIntentoChanging(value)
             ReportPropertyChanging("FechaUltimoIntento")
-            _FechaUltimoIntento = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaUltimoIntento")
+            _FechaUltimoIntento = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaUltimoIntento")
             ReportPropertyChanged("FechaUltimoIntento")
             OnFechaUltimoIntentoChanged()
         End Set
@@ -232,7 +232,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idAlumno() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idAlumno
@@ -242,7 +242,7 @@ Partial Public Class mensajes
             ' updates the other, so code that sets one must keep the other consistent.
             OnidAlumnoChanging(value)
             ReportPropertyChanging("idAlumno")
-            _idAlumno = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumno")
+            _idAlumno = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAlumno")
             ReportPropertyChanged("idAlumno")
             OnidAlumnoChanged()
         End Set
@@ -256,7 +256,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Mensaje() As Global.System.String
         Get
             Return _Mensaje
@@ -265,7 +265,7 @@ Partial Public Class mensajes
             OnMensajeChanging(value)
             ReportPropertyChanging("Mensaje")
             ' Nothing is accepted. No length or content check is done here.
-            _Mensaje = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Mensaje")
+            _Mensaje = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Mensaje")
             ReportPropertyChanged("Mensaje")
             OnMensajeChanged()
         End Set
@@ -279,7 +279,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Remitente() As Global.System.String
         Get
             Return _Remitente
@@ -287,7 +287,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.String)
             OnRemitenteChanging(value)
             ReportPropertyChanging("Remitente")
-            _Remitente = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Remitente")
+            _Remitente = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Remitente")
             ReportPropertyChanged("Remitente")
             OnRemitenteChanged()
         End Set
@@ -301,7 +301,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property RespuestaServicio() As Global.System.String
         Get
             Return _RespuestaServicio
@@ -309,7 +309,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.String)
             OnRespuestaServicioChanging(value)
             ReportPropertyChanging("RespuestaServicio")
-            _RespuestaServicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RespuestaServicio")
+            _RespuestaServicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "RespuestaServicio")
             ReportPropertyChanged("RespuestaServicio")
             OnRespuestaServicioChanged()
         End Set
@@ -323,7 +323,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Aplicacion() As Global.System.String
         Get
             Return _Aplicacion
@@ -331,7 +331,7 @@ Partial Public Class mensajes
         Set(ByVal value As Global.System.String)
             OnAplicacionChanging(value)
             ReportPropertyChanging("Aplicacion")
-            _Aplicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Aplicacion")
+            _Aplicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Aplicacion")
             ReportPropertyChanged("Aplicacion")
             OnAplicacionChanged()
         End Set
@@ -345,7 +345,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idAplicacion() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idAplicacion
@@ -355,7 +355,7 @@ Partial Public Class mensajes
             ReportPropertyChanging("idAplicacion")
             ' idAplicacion and the Aplicacion string are separate properties, and neither setter
             ' touches the other.
-            _idAplicacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAplicacion")
+            _idAplicacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAplicacion")
             ReportPropertyChanged("idAplicacion")
             OnidAplicacionChanged()
         End Set
@@ -369,7 +369,7 @@ Partial Public Class mensajes
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idUsuario() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idUsuario
@@ -381,7 +381,7 @@ Partial Public Class mensajes
             ReportPropertyChanging("idUsuario")
             ' Nothing is accepted, so a message can exist without a user if the value is cleared
             ' after construction.
-            _idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            _idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             ReportPropertyChanged("idUsuario")
             OnidUsuarioChanged()
         End Set
@@ -402,18 +402,18 @@ Partial Public Class mensajes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajes_alumnos", "alumnos")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajes_alumnos", "alumnos")>
     Public Property alumnos() As alumnos
         Get
             ' The relationship name and role strings must match the association in the
             ' calnoriaModel model exactly. The related entity is resolved by these names alone.
             ' Value is Nothing when the reference holds no entity.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos").Value
         End Get
         Set(ByVal value As alumnos)
             ' Assigning Nothing removes the related alumnos from the relationship. This is the way
             ' to clear it, because the Reference setter ignores Nothing.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos").Value = value
         End Set
     End Property
 
@@ -422,18 +422,18 @@ Partial Public Class mensajes
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property alumnosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of alumnos)
+    Public Property alumnosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of alumnos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of alumnos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of alumnos))
             ' A Nothing reference is skipped, so assigning Nothing here never clears or replaces
             ' the existing relationship.
             If (Not value Is Nothing) Then
                 ' InitializeRelatedReference attaches a reference built outside the relationship
                 ' manager, such as one produced by DataContract deserialization. It then becomes
                 ' this entity's reference for the association.
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of alumnos)("calnoriaModel.mensajes_alumnos", "alumnos", value)
             End If
         End Set
     End Property
@@ -444,17 +444,17 @@ Partial Public Class mensajes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajes_usuarios", "usuarios")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajes_usuarios", "usuarios")>
     Public Property usuarios() As usuarios
         Get
             ' The same association rules as for alumnos apply, here with mensajes_usuarios and
             ' role usuarios.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios").Value
         End Get
         Set(ByVal value As usuarios)
             ' The usuarios navigation and the idUsuario scalar are set separately. The constructor
             ' sets only idUsuario.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios").Value = value
         End Set
     End Property
 
@@ -463,14 +463,14 @@ Partial Public Class mensajes
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios))
             ' Nothing is ignored here as well; set usuarios to Nothing to clear the relationship.
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.mensajes_usuarios", "usuarios", value)
             End If
         End Set
     End Property

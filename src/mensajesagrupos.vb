@@ -1,11 +1,11 @@
 '''<summary>
 ''' No Metadata Documentation available.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="mensajesagrupos")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="mensajesagrupos")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 <Global.System.Serializable()>
 Partial Public Class mensajesagrupos
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Factory Method"
 
@@ -30,7 +30,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idMensaje() As Global.System.Int32
         Get
             Return _idMensaje
@@ -44,7 +44,7 @@ Partial Public Class mensajesagrupos
                 ' Changing must be reported before the field write and Changed after it, so the
                 ' tracker sees both values.
                 ReportPropertyChanging("idMensaje")
-                _idMensaje = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMensaje")
+                _idMensaje = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMensaje")
                 ReportPropertyChanged("idMensaje")
                 OnidMensajeChanged()
             End If
@@ -59,7 +59,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCreacion() As Global.System.Nullable(Of Global.System.DateTime)
         Get
             Return _FechaCreacion
@@ -69,7 +69,7 @@ Partial Public Class mensajesagrupos
             ' sets it.
             OnFechaCreacionChanging(value)
             ReportPropertyChanging("FechaCreacion")
-            _FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            _FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             ReportPropertyChanged("FechaCreacion")
             OnFechaCreacionChanged()
         End Set
@@ -83,7 +83,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idGrupo() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idGrupo
@@ -93,7 +93,7 @@ Partial Public Class mensajesagrupos
             ' consistent when changing either.
             OnidGrupoChanging(value)
             ReportPropertyChanging("idGrupo")
-            _idGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
+            _idGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
             ReportPropertyChanged("idGrupo")
             OnidGrupoChanged()
         End Set
@@ -107,7 +107,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idTipo() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idTipo
@@ -117,7 +117,7 @@ Partial Public Class mensajesagrupos
             ' association. Neither setter updates the other.
             OnidTipoChanging(value)
             ReportPropertyChanging("idTipo")
-            _idTipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
+            _idTipo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTipo")
             ReportPropertyChanged("idTipo")
             OnidTipoChanged()
         End Set
@@ -131,7 +131,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Asunto() As Global.System.String
         Get
             Return _Asunto
@@ -141,7 +141,7 @@ Partial Public Class mensajesagrupos
             ReportPropertyChanging("Asunto")
             ' True allows Nothing for Asunto, and the same holds for Cuerpo below. Without it,
             ' SetValidValue would throw on Nothing.
-            _Asunto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
+            _Asunto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Asunto")
             ReportPropertyChanged("Asunto")
             OnAsuntoChanged()
         End Set
@@ -155,7 +155,7 @@ Partial Public Class mensajesagrupos
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Cuerpo() As Global.System.String
         Get
             Return _Cuerpo
@@ -164,7 +164,7 @@ Partial Public Class mensajesagrupos
             ' The setter runs its hooks and notifications even when the value is unchanged.
             OnCuerpoChanging(value)
             ReportPropertyChanging("Cuerpo")
-            _Cuerpo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuerpo")
+            _Cuerpo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Cuerpo")
             ReportPropertyChanged("Cuerpo")
             OnCuerpoChanged()
         End Set
@@ -185,16 +185,16 @@ Partial Public Class mensajesagrupos
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajesagrupos_tipo", "enumeraciones")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajesagrupos_tipo", "enumeraciones")>
     Public Property enumeraciones() As enumeraciones
         Get
             ' The navigation is named enumeraciones, but the association is mensajesagrupos_tipo.
             ' Both strings must match the model exactly, or the reference cannot be resolved.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones").Value
         End Get
         Set(ByVal value As enumeraciones)
             ' Setting Nothing removes the related type; the Reference setter below cannot do that.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones").Value = value
         End Set
     End Property
 
@@ -203,16 +203,16 @@ Partial Public Class mensajesagrupos
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property enumeracionesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of enumeraciones)
+    Public Property enumeracionesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of enumeraciones)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of enumeraciones))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of enumeraciones))
             ' Nothing is skipped, leaving the current reference in place.
             If (Not value Is Nothing) Then
                 ' This attaches an externally built reference, such as a deserialized one, to the
                 ' association.
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of enumeraciones)("calnoriaModel.mensajesagrupos_tipo", "enumeraciones", value)
             End If
         End Set
     End Property
@@ -223,15 +223,15 @@ Partial Public Class mensajesagrupos
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajesagrupos_gruposalumnos", "gruposalumnos")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "mensajesagrupos_gruposalumnos", "gruposalumnos")>
     Public Property gruposalumnos() As gruposalumnos
         Get
             ' The association name is mensajesagrupos_gruposalumnos with role gruposalumnos, and
             ' it must match the model exactly.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos").Value
         End Get
         Set(ByVal value As gruposalumnos)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos").Value = value
         End Set
     End Property
 
@@ -240,14 +240,14 @@ Partial Public Class mensajesagrupos
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property gruposalumnosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposalumnos)
+    Public Property gruposalumnosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposalumnos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposalumnos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposalumnos))
             ' Nothing is ignored; set gruposalumnos to Nothing to clear the group.
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposalumnos)("calnoriaModel.mensajesagrupos_gruposalumnos", "gruposalumnos", value)
             End If
         End Set
     End Property

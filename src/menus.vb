@@ -1,11 +1,11 @@
 '''<summary>
 ''' No Metadata Documentation available.
 '''</summary>
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="menus")>
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="menus")>
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)>
 <Global.System.Serializable()>
 Partial Public Class menus
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Factory Method"
 
@@ -30,7 +30,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idMenus() As Global.System.Int32
         Get
             Return _idMenus
@@ -44,7 +44,7 @@ Partial Public Class menus
                 ' The order of Changing report, field write and Changed report lets the tracker
                 ' capture the before and after values.
                 ReportPropertyChanging("idMenus")
-                _idMenus = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMenus")
+                _idMenus = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMenus")
                 ReportPropertyChanged("idMenus")
                 OnidMenusChanged()
             End If
@@ -59,7 +59,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Texto() As Global.System.String
         Get
             Return _Texto
@@ -68,7 +68,7 @@ Partial Public Class menus
             OnTextoChanging(value)
             ReportPropertyChanging("Texto")
             ' True lets Texto be Nothing, and the same holds for Ayuda and Accion.
-            _Texto = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Texto")
+            _Texto = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Texto")
             ReportPropertyChanged("Texto")
             OnTextoChanged()
         End Set
@@ -82,7 +82,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Ayuda() As Global.System.String
         Get
             Return _Ayuda
@@ -90,7 +90,7 @@ Partial Public Class menus
         Set(ByVal value As Global.System.String)
             OnAyudaChanging(value)
             ReportPropertyChanging("Ayuda")
-            _Ayuda = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Ayuda")
+            _Ayuda = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Ayuda")
             ReportPropertyChanged("Ayuda")
             OnAyudaChanged()
         End Set
@@ -104,7 +104,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Accion() As Global.System.String
         Get
             Return _Accion
@@ -113,7 +113,7 @@ Partial Public Class menus
             ' Accion is stored as given. No format is checked in this setter.
             OnAccionChanging(value)
             ReportPropertyChanging("Accion")
-            _Accion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Accion")
+            _Accion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Accion")
             ReportPropertyChanged("Accion")
             OnAccionChanged()
         End Set
@@ -127,7 +127,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Orden() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _Orden
@@ -137,7 +137,7 @@ Partial Public Class menus
             ' must handle Nothing explicitly.
             OnOrdenChanging(value)
             ReportPropertyChanging("Orden")
-            _Orden = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Orden")
+            _Orden = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Orden")
             ReportPropertyChanged("Orden")
             OnOrdenChanged()
         End Set
@@ -151,7 +151,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idMenuPadre() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idMenuPadre
@@ -162,7 +162,7 @@ Partial Public Class menus
             ' entry as its parent.
             OnidMenuPadreChanging(value)
             ReportPropertyChanging("idMenuPadre")
-            _idMenuPadre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMenuPadre")
+            _idMenuPadre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idMenuPadre")
             ReportPropertyChanged("idMenuPadre")
             OnidMenuPadreChanged()
         End Set
@@ -176,7 +176,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idGrupoMenu() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idGrupoMenu
@@ -186,7 +186,7 @@ Partial Public Class menus
             ' neither setter updates the other.
             OnidGrupoMenuChanging(value)
             ReportPropertyChanging("idGrupoMenu")
-            _idGrupoMenu = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupoMenu")
+            _idGrupoMenu = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupoMenu")
             ReportPropertyChanged("idGrupoMenu")
             OnidGrupoMenuChanged()
         End Set
@@ -200,7 +200,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property MostrarEnPanel() As Global.System.Nullable(Of Global.System.Boolean)
         Get
             Return _MostrarEnPanel
@@ -211,7 +211,7 @@ Partial Public Class menus
             ' False" does not.
             OnMostrarEnPanelChanging(value)
             ReportPropertyChanging("MostrarEnPanel")
-            _MostrarEnPanel = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "MostrarEnPanel")
+            _MostrarEnPanel = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "MostrarEnPanel")
             ReportPropertyChanged("MostrarEnPanel")
             OnMostrarEnPanelChanged()
         End Set
@@ -225,7 +225,7 @@ Partial Public Class menus
     '''<summary>
     ''' No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True), Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idPermiso() As Global.System.Nullable(Of Global.System.Int32)
         Get
             Return _idPermiso
@@ -235,7 +235,7 @@ Partial Public Class menus
             ' set independently.
             OnidPermisoChanging(value)
             ReportPropertyChanging("idPermiso")
-            _idPermiso = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
+            _idPermiso = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPermiso")
             ReportPropertyChanged("idPermiso")
             OnidPermisoChanged()
         End Set
@@ -256,16 +256,16 @@ Partial Public Class menus
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "Menus_GruposMenus", "gruposmenus")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "Menus_GruposMenus", "gruposmenus")>
     Public Property gruposmenus() As gruposmenus
         Get
             ' The association name Menus_GruposMenus differs in case from the other associations.
             ' It must be written exactly as in the model for the reference to resolve.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus").Value
         End Get
         Set(ByVal value As gruposmenus)
             ' Assigning Nothing clears the group relationship.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus").Value = value
         End Set
     End Property
 
@@ -274,16 +274,16 @@ Partial Public Class menus
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property gruposmenusReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposmenus)
+    Public Property gruposmenusReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposmenus)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of gruposmenus))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of gruposmenus))
             ' Nothing is ignored, so this setter cannot clear the reference.
             If (Not value Is Nothing) Then
                 ' This attaches an externally built reference, such as a deserialized one, to
                 ' Menus_GruposMenus.
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of gruposmenus)("calnoriaModel.Menus_GruposMenus", "gruposmenus", value)
             End If
         End Set
     End Property
@@ -294,16 +294,16 @@ Partial Public Class menus
     <Global.System.Xml.Serialization.XmlIgnoreAttribute()>
     <Global.System.Xml.Serialization.SoapIgnoreAttribute()>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    <Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "menus_permisos", "permisos")>
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "menus_permisos", "permisos")>
     Public Property permisos() As permisos
         Get
             ' The association name is menus_permisos with role permisos, and it must match the
             ' model.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos").Value
         End Get
         Set(ByVal value As permisos)
             ' Assigning Nothing removes the related permission, but it does not reset idPermiso.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos").Value = value
         End Set
     End Property
 
@@ -312,14 +312,14 @@ Partial Public Class menus
     '''</summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)>
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
-    Public Property permisosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of permisos)
+    Public Property permisosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of permisos)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of permisos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of permisos))
             ' Nothing is skipped, leaving the current permisos reference in place.
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of permisos)("calnoriaModel.menus_permisos", "permisos", value)
             End If
         End Set
     End Property

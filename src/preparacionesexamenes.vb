@@ -5,10 +5,10 @@ Option Explicit On
 ''' No Metadata Documentation available.
 '''</summary>
 <Global.System.Serializable(),  _
- Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="preparacionesexamenes"),  _
+ Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="preparacionesexamenes"),  _
  Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Partial Public Class preparacionesexamenes
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
     
     '''<summary>
     '''Crear un nuevo objeto preparacionesexamenes.
@@ -24,7 +24,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idPreparacionExamen() As Integer
         Get
@@ -39,7 +39,7 @@ Partial Public Class preparacionesexamenes
                 Me.ReportPropertyChanging("idPreparacionExamen")
                 ' The non-nullable overload has no null to reject, so the value is stored as
                 ' given.
-                Me._idPreparacionExamen = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPreparacionExamen")
+                Me._idPreparacionExamen = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idPreparacionExamen")
                 Me.ReportPropertyChanged("idPreparacionExamen")
             End If
         End Set
@@ -52,7 +52,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idCentroAcademico() As Global.System.Nullable(Of Integer)
         Get
@@ -64,7 +64,7 @@ Partial Public Class preparacionesexamenes
             ' property as modified and include it in the next update.
             Me.ReportPropertyChanging("idCentroAcademico")
             ' The nullable overload accepts Nothing, matching IsNullable:=true in the attribute.
-            Me._idCentroAcademico = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCentroAcademico")
+            Me._idCentroAcademico = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCentroAcademico")
             Me.ReportPropertyChanged("idCentroAcademico")
         End Set
     End Property
@@ -73,7 +73,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idAula() As Global.System.Nullable(Of Integer)
         Get
@@ -81,7 +81,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("idAula")
-            Me._idAula = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAula")
+            Me._idAula = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idAula")
             Me.ReportPropertyChanged("idAula")
         End Set
     End Property
@@ -90,7 +90,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idProfesor() As Global.System.Nullable(Of Integer)
         Get
@@ -98,7 +98,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("idProfesor")
-            Me._idProfesor = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idProfesor")
+            Me._idProfesor = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idProfesor")
             Me.ReportPropertyChanged("idProfesor")
         End Set
     End Property
@@ -107,7 +107,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property Fecha() As Global.System.Nullable(Of Date)
         Get
@@ -117,7 +117,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("Fecha")
-            Me._Fecha = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
+            Me._Fecha = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Fecha")
             Me.ReportPropertyChanged("Fecha")
         End Set
     End Property
@@ -126,7 +126,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property HoraInicio() As Global.System.Nullable(Of Global.System.TimeSpan)
         Get
@@ -136,7 +136,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("HoraInicio")
-            Me._HoraInicio = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "HoraInicio")
+            Me._HoraInicio = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "HoraInicio")
             Me.ReportPropertyChanged("HoraInicio")
         End Set
     End Property
@@ -145,7 +145,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property HoraFin() As Global.System.Nullable(Of Global.System.TimeSpan)
         Get
@@ -155,7 +155,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("HoraFin")
-            Me._HoraFin = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "HoraFin")
+            Me._HoraFin = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "HoraFin")
             Me.ReportPropertyChanged("HoraFin")
         End Set
     End Property
@@ -164,7 +164,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property TemasAReforzar() As String
         Get
@@ -175,7 +175,7 @@ Partial Public Class preparacionesexamenes
             ' The true argument allows Nothing. With false, SetValidValue would throw a
             ' ConstraintException for a null string. The argument must agree with IsNullable in
             ' the attribute above, or the object and the model disagree on what may be stored.
-            Me._TemasAReforzar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "TemasAReforzar")
+            Me._TemasAReforzar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "TemasAReforzar")
             Me.ReportPropertyChanged("TemasAReforzar")
         End Set
     End Property
@@ -184,7 +184,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property idCentroEstudios() As Global.System.Nullable(Of Integer)
         Get
@@ -192,7 +192,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("idCentroEstudios")
-            Me._idCentroEstudios = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCentroEstudios")
+            Me._idCentroEstudios = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCentroEstudios")
             Me.ReportPropertyChanged("idCentroEstudios")
         End Set
     End Property
@@ -201,7 +201,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property CursoEscolar() As String
         Get
@@ -209,7 +209,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("CursoEscolar")
-            Me._CursoEscolar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CursoEscolar")
+            Me._CursoEscolar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "CursoEscolar")
             Me.ReportPropertyChanged("CursoEscolar")
         End Set
     End Property
@@ -218,7 +218,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property LetraCursoEscolar() As String
         Get
@@ -226,7 +226,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("LetraCursoEscolar")
-            Me._LetraCursoEscolar = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "LetraCursoEscolar")
+            Me._LetraCursoEscolar = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, true, "LetraCursoEscolar")
             Me.ReportPropertyChanged("LetraCursoEscolar")
         End Set
     End Property
@@ -235,7 +235,7 @@ Partial Public Class preparacionesexamenes
     '''<summary>
     '''No Metadata Documentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true),  _
      Global.System.Runtime.Serialization.DataMemberAttribute()>  _
     Public Property FechaExamen() As Global.System.Nullable(Of Date)
         Get
@@ -243,7 +243,7 @@ Partial Public Class preparacionesexamenes
         End Get
         Set
             Me.ReportPropertyChanging("FechaExamen")
-            Me._FechaExamen = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaExamen")
+            Me._FechaExamen = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaExamen")
             Me.ReportPropertyChanged("FechaExamen")
         End Set
     End Property
@@ -255,21 +255,21 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "APE_preparacionesexamenes", "alumnospreparacionesexamenes")>  _
-    Public Property alumnospreparacionesexamenes() As Global.System.Data.Objects.DataClasses.EntityCollection(Of alumnospreparacionesexamenes)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "APE_preparacionesexamenes", "alumnospreparacionesexamenes")>  _
+    Public Property alumnospreparacionesexamenes() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnospreparacionesexamenes)
         Get
             ' The relationship and role names are matched against the model only at run time. A
             ' misspelling compiles but fails when the property is first used. The collection holds
             ' only the links already loaded or added in memory, so an unloaded collection looks
             ' empty rather than failing.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnospreparacionesexamenes)("calnoriaModel.APE_preparacionesexamenes", "alumnospreparacionesexamenes")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnospreparacionesexamenes)("calnoriaModel.APE_preparacionesexamenes", "alumnospreparacionesexamenes")
         End Get
         Set
             ' Nothing is ignored, so the getter never returns Nothing and callers can enumerate it
             ' without a check. A serializer uses this setter to hand back a deserialized
             ' collection to the relationship manager.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of alumnospreparacionesexamenes)("calnoriaModel.APE_preparacionesexamenes", "alumnospreparacionesexamenes", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of alumnospreparacionesexamenes)("calnoriaModel.APE_preparacionesexamenes", "alumnospreparacionesexamenes", value)
             End If
         End Set
     End Property
@@ -280,17 +280,17 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_aulas", "aulas")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_aulas", "aulas")>  _
     Public Property aulas() As aulas
         Get
             ' Value is Nothing both when no aula is related and when the related row has not been
             ' loaded yet. Callers cannot tell these two cases apart from this property alone.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas").Value
         End Get
         Set
             ' Assigning Nothing removes the link to the aula. The scalar idAula is a separate
             ' property with its own setter and is not written here.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas").Value = value
         End Set
     End Property
     
@@ -299,16 +299,16 @@ Partial Public Class preparacionesexamenes
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property aulasReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of aulas)
+    Public Property aulasReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of aulas)
         Get
             ' Hidden from designers but kept as a data member, so the reference, including its
             ' key, travels with a serialized entity. The aulas property itself is skipped by the
             ' XML and SOAP serializers.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of aulas)("calnoriaModel.PreparacionesExamenes_aulas", "aulas", value)
             End If
         End Set
     End Property
@@ -319,15 +319,15 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_centroacademico", "centrosacademicos")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_centroacademico", "centrosacademicos")>  _
     Public Property centrosacademicos() As centrosacademicos
         Get
             ' Same pattern as aulas. Value is Nothing when unlinked or not loaded, and assigning
             ' Nothing removes the link.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos").Value = value
         End Set
     End Property
     
@@ -336,16 +336,16 @@ Partial Public Class preparacionesexamenes
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property centrosacademicosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of centrosacademicos)
+    Public Property centrosacademicosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of centrosacademicos)
         Get
             ' Kept as a data member and hidden from designers, like aulasReference, so the
             ' reference survives serialization even though centrosacademicos is skipped by XML and
             ' SOAP.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of centrosacademicos)("calnoriaModel.PreparacionesExamenes_centroacademico", "centrosacademicos", value)
             End If
         End Set
     End Property
@@ -356,13 +356,13 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_centrosescolares", "centrosescolares")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_centrosescolares", "centrosescolares")>  _
     Public Property centrosescolares() As centrosescolares
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares").Value = value
         End Set
     End Property
     
@@ -371,13 +371,13 @@ Partial Public Class preparacionesexamenes
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property centrosescolaresReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of centrosescolares)
+    Public Property centrosescolaresReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of centrosescolares)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of centrosescolares)("calnoriaModel.PreparacionesExamenes_centrosescolares", "centrosescolares", value)
             End If
         End Set
     End Property
@@ -388,16 +388,16 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "DPE_preparacionesexamenes", "documentospreparacionesexamenes")>  _
-    Public Property documentospreparacionesexamenes() As Global.System.Data.Objects.DataClasses.EntityCollection(Of documentospreparacionesexamenes)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "DPE_preparacionesexamenes", "documentospreparacionesexamenes")>  _
+    Public Property documentospreparacionesexamenes() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of documentospreparacionesexamenes)
         Get
             ' Follows the same rules as the students collection. It is never Nothing, holds only
             ' in-memory links, and the setter ignores Nothing.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of documentospreparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "documentospreparacionesexamenes")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of documentospreparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "documentospreparacionesexamenes")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of documentospreparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "documentospreparacionesexamenes", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of documentospreparacionesexamenes)("calnoriaModel.DPE_preparacionesexamenes", "documentospreparacionesexamenes", value)
             End If
         End Set
     End Property
@@ -408,15 +408,15 @@ Partial Public Class preparacionesexamenes
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_profesores", "profesores")>  _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "PreparacionesExamenes_profesores", "profesores")>  _
     Public Property profesores() As profesores
         Get
             ' Same pattern as aulas. The scalar idProfesor is not read or written by this
             ' property.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores").Value
         End Get
         Set
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores").Value = value
         End Set
     End Property
     
@@ -425,13 +425,13 @@ Partial Public Class preparacionesexamenes
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)>  _
-    Public Property profesoresReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of profesores)
+    Public Property profesoresReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of profesores)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores")
         End Get
         Set
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of profesores)("calnoriaModel.PreparacionesExamenes_profesores", "profesores", value)
             End If
         End Set
     End Property

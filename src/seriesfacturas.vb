@@ -10,10 +10,10 @@ Imports System
 ''' properties must already be Integer or Date, because no implicit narrowing is allowed.
 ''' </summary>
 <Global.System.Serializable()> _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="seriesfacturas")> _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="seriesfacturas")> _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class seriesfacturas
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Constructores"
     ''' <summary>
@@ -33,7 +33,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idSerieFactura() As Integer
         Get
@@ -44,7 +44,7 @@ Public Class seriesfacturas
             ' tracked entity.
             If (Me._idSerieFactura <> value) Then
                 Me.ReportPropertyChanging("idSerieFactura")
-                Me._idSerieFactura = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSerieFactura")
+                Me._idSerieFactura = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSerieFactura")
                 Me.ReportPropertyChanged("idSerieFactura")
             End If
         End Set
@@ -54,7 +54,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Descripcion() As String
         Get
@@ -62,7 +62,7 @@ Public Class seriesfacturas
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("Descripcion")
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
@@ -71,7 +71,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property IVA() As Boolean
         Get
@@ -81,7 +81,7 @@ Public Class seriesfacturas
             ' A Boolean cannot hold Nothing, so IsNullable:=False always holds. A series built
             ' with New instead of the factory has IVA False until set.
             Me.ReportPropertyChanging("IVA")
-            Me._IVA = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "IVA")
+            Me._IVA = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "IVA")
             Me.ReportPropertyChanged("IVA")
         End Set
     End Property
@@ -90,7 +90,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Contador() As Nullable(Of Integer)
         Get
@@ -101,7 +101,7 @@ Public Class seriesfacturas
             ' must handle that first, because in Visual Basic Nothing + 1 on a Nullable(Of
             ' Integer) gives Nothing, not 1.
             Me.ReportPropertyChanging("Contador")
-            Me._Contador = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Contador")
+            Me._Contador = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Contador")
             Me.ReportPropertyChanged("Contador")
         End Set
     End Property
@@ -110,7 +110,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaBaja() As Nullable(Of Date)
         Get
@@ -120,7 +120,7 @@ Public Class seriesfacturas
             ' Nothing means no FechaBaja is stored. Any comparison against a date must check
             ' HasValue first.
             Me.ReportPropertyChanging("FechaBaja")
-            Me._FechaBaja = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
+            Me._FechaBaja = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaBaja")
             Me.ReportPropertyChanged("FechaBaja")
         End Set
     End Property
@@ -129,7 +129,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Serie() As String
         Get
@@ -139,7 +139,7 @@ Public Class seriesfacturas
             ' The True argument lets Serie be Nothing, so a series can be saved without a Serie
             ' text.
             Me.ReportPropertyChanging("Serie")
-            Me._Serie = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Serie")
+            Me._Serie = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Serie")
             Me.ReportPropertyChanged("Serie")
         End Set
     End Property
@@ -148,7 +148,7 @@ Public Class seriesfacturas
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property AnnoActual() As Nullable(Of Integer)
         Get
@@ -158,7 +158,7 @@ Public Class seriesfacturas
             ' AnnoActual is a nullable Integer, separate from FechaBaja. Nothing in this class
             ' ties it to the system date, so it holds whatever was last assigned.
             Me.ReportPropertyChanging("AnnoActual")
-            Me._AnnoActual = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "AnnoActual")
+            Me._AnnoActual = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "AnnoActual")
             Me.ReportPropertyChanged("AnnoActual")
         End Set
     End Property
@@ -175,19 +175,19 @@ Public Class seriesfacturas
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "alumnos_seriesfacturas", "alumnos")> _
-    Public Property alumnos() As Global.System.Data.Objects.DataClasses.EntityCollection(Of alumnos)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "alumnos_seriesfacturas", "alumnos")> _
+    Public Property alumnos() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnos)
         Get
             ' Adding a student here also sets that student's side of the same
             ' "alumnos_seriesfacturas" relationship.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnos)("calnoriaModel.alumnos_seriesfacturas", "alumnos")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of alumnos)("calnoriaModel.alumnos_seriesfacturas", "alumnos")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityCollection(Of alumnos))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of alumnos))
             ' Nothing is ignored. InitializeRelatedCollection is for deserialization and throws if
             ' the collection is already initialized. The same applies to every collection setter
             ' below.
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of alumnos)("calnoriaModel.alumnos_seriesfacturas", "alumnos", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of alumnos)("calnoriaModel.alumnos_seriesfacturas", "alumnos", value)
             End If
         End Set
     End Property
@@ -198,16 +198,16 @@ Public Class seriesfacturas
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "cajas_seriefacturas", "cajas")> _
-    Public Property cajas() As Global.System.Data.Objects.DataClasses.EntityCollection(Of cajas)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "cajas_seriefacturas", "cajas")> _
+    Public Property cajas() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of cajas)
         Get
             ' The relationship name is "cajas_seriefacturas" with "serie" in the singular. These
             ' strings must match the model metadata exactly as spelled.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of cajas)("calnoriaModel.cajas_seriefacturas", "cajas")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of cajas)("calnoriaModel.cajas_seriefacturas", "cajas")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityCollection(Of cajas))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of cajas))
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of cajas)("calnoriaModel.cajas_seriefacturas", "cajas", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of cajas)("calnoriaModel.cajas_seriefacturas", "cajas", value)
             End If
         End Set
     End Property
@@ -218,14 +218,14 @@ Public Class seriesfacturas
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_seriesfacturas", "clases")> _
-    Public Property clases() As Global.System.Data.Objects.DataClasses.EntityCollection(Of clases)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clases_seriesfacturas", "clases")> _
+    Public Property clases() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_seriesfacturas", "clases")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clases)("calnoriaModel.clases_seriesfacturas", "clases")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityCollection(Of clases))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clases))
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of clases)("calnoriaModel.clases_seriesfacturas", "clases", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of clases)("calnoriaModel.clases_seriesfacturas", "clases", value)
             End If
         End Set
     End Property
@@ -236,16 +236,16 @@ Public Class seriesfacturas
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clientes_seriesfactura", "clientes")> _
-    Public Property clientes() As Global.System.Data.Objects.DataClasses.EntityCollection(Of clientes)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "clientes_seriesfactura", "clientes")> _
+    Public Property clientes() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clientes)
         Get
             ' This one is spelled "clientes_seriesfactura" and must likewise stay exactly as it
             ' appears in the model.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clientes)("calnoriaModel.clientes_seriesfactura", "clientes")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of clientes)("calnoriaModel.clientes_seriesfactura", "clientes")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityCollection(Of clientes))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of clientes))
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of clientes)("calnoriaModel.clientes_seriesfactura", "clientes", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of clientes)("calnoriaModel.clientes_seriesfactura", "clientes", value)
             End If
         End Set
     End Property
@@ -256,16 +256,16 @@ Public Class seriesfacturas
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "facturas_seriesfacturas", "facturas")> _
-    Public Property facturas() As Global.System.Data.Objects.DataClasses.EntityCollection(Of facturas)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "facturas_seriesfacturas", "facturas")> _
+    Public Property facturas() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of facturas)
         Get
             ' Adding or removing an invoice here changes that invoice's relationship with this
             ' series, not just this in-memory list.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of facturas)("calnoriaModel.facturas_seriesfacturas", "facturas")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of facturas)("calnoriaModel.facturas_seriesfacturas", "facturas")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityCollection(Of facturas))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of facturas))
             If (Not value Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of facturas)("calnoriaModel.facturas_seriesfacturas", "facturas", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of facturas)("calnoriaModel.facturas_seriesfacturas", "facturas", value)
             End If
         End Set
     End Property

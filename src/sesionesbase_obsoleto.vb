@@ -7,10 +7,10 @@ Imports System
 ''' loop.
 ''' </summary>
 <Global.System.Serializable()> _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="sesionesbase_obsoleto")> _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="sesionesbase_obsoleto")> _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class sesionesbase_obsoleto
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Constructores"
     ''' <summary>
@@ -29,7 +29,7 @@ Public Class sesionesbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idSesionBase() As Integer
         Get
@@ -41,7 +41,7 @@ Public Class sesionesbase_obsoleto
             ' already tracked.
             If (Me._idSesionBase <> value) Then
                 Me.ReportPropertyChanging("idSesionBase")
-                Me._idSesionBase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesionBase")
+                Me._idSesionBase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesionBase")
                 Me.ReportPropertyChanged("idSesionBase")
             End If
         End Set
@@ -51,7 +51,7 @@ Public Class sesionesbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idNivelTrinityRecomendado() As Nullable(Of Integer)
         Get
@@ -62,7 +62,7 @@ Public Class sesionesbase_obsoleto
             ' even when the value is the one already held.
             Me.ReportPropertyChanging("idNivelTrinityRecomendado")
             ' Nothing is accepted, matching IsNullable:=True in the mapping attribute.
-            Me._idNivelTrinityRecomendado = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idNivelTrinityRecomendado")
+            Me._idNivelTrinityRecomendado = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idNivelTrinityRecomendado")
             Me.ReportPropertyChanged("idNivelTrinityRecomendado")
         End Set
     End Property
@@ -71,7 +71,7 @@ Public Class sesionesbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Descripcion() As String
         Get
@@ -82,7 +82,7 @@ Public Class sesionesbase_obsoleto
             ' The True argument allows Nothing. With False, SetValidValue would throw a
             ' ConstraintException on Nothing. The same holds for DocumentoRevision and
             ' DocumentoContenido.
-            Me._Descripcion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
+            Me._Descripcion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Descripcion")
             Me.ReportPropertyChanged("Descripcion")
         End Set
     End Property
@@ -91,7 +91,7 @@ Public Class sesionesbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DocumentoRevision() As String
         Get
@@ -99,7 +99,7 @@ Public Class sesionesbase_obsoleto
         End Get
         Set
             Me.ReportPropertyChanging("DocumentoRevision")
-            Me._DocumentoRevision = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DocumentoRevision")
+            Me._DocumentoRevision = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DocumentoRevision")
             Me.ReportPropertyChanged("DocumentoRevision")
         End Set
     End Property
@@ -108,7 +108,7 @@ Public Class sesionesbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property DocumentoContenido() As String
         Get
@@ -116,7 +116,7 @@ Public Class sesionesbase_obsoleto
         End Get
         Set
             Me.ReportPropertyChanging("DocumentoContenido")
-            Me._DocumentoContenido = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DocumentoContenido")
+            Me._DocumentoContenido = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "DocumentoContenido")
             Me.ReportPropertyChanged("DocumentoContenido")
         End Set
     End Property
@@ -133,18 +133,18 @@ Public Class sesionesbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbase_niveltrinity", "nivelestrinity")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbase_niveltrinity", "nivelestrinity")> _
     Public Property nivelestrinity() As nivelestrinity
         Get
             ' The relationship and role names must match the model metadata exactly, or the call
             ' fails at runtime. XmlIgnore and SoapIgnore keep this navigation out of XML and SOAP
             ' serialization, while DataMember keeps it in data-contract serialization.
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity").Value
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity").Value
         End Get
         Set
             ' Assigning an entity replaces the related nivelestrinity, and assigning Nothing
             ' removes the relationship.
-            CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity").Value = value
+            CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity").Value = value
         End Set
     End Property
 
@@ -154,16 +154,16 @@ Public Class sesionesbase_obsoleto
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property nivelestrinityReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of nivelestrinity)
+    Public Property nivelestrinityReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of nivelestrinity)
         Get
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity")
         End Get
         Set
             ' Nothing is ignored. InitializeRelatedReference is meant for deserialization and
             ' throws if the reference is already initialized, so this setter cannot be used to
             ' change the related row.
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of nivelestrinity)("calnoriaModel.sesionesbase_niveltrinity", "nivelestrinity", value)
             End If
         End Set
     End Property
@@ -174,18 +174,18 @@ Public Class sesionesbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "objetivosbase_sesionesbase", "objetivosbase_obsoleto")> _
-    Public Property objetivosbase_obsoleto() As Global.System.Data.Objects.DataClasses.EntityCollection(Of objetivosbase_obsoleto)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "objetivosbase_sesionesbase", "objetivosbase_obsoleto")> _
+    Public Property objetivosbase_obsoleto() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of objetivosbase_obsoleto)
         Get
             ' Adding to or removing from the returned collection changes the relationship itself.
             ' The related entity's reference back to this one is updated to match.
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of objetivosbase_obsoleto)("calnoriaModel.objetivosbase_sesionesbase", "objetivosbase_obsoleto")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of objetivosbase_obsoleto)("calnoriaModel.objetivosbase_sesionesbase", "objetivosbase_obsoleto")
         End Get
         Set
             ' As with the reference setter, Nothing is ignored, and this only seeds the collection
             ' during deserialization.
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of objetivosbase_obsoleto)("calnoriaModel.objetivosbase_sesionesbase", "objetivosbase_obsoleto", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of objetivosbase_obsoleto)("calnoriaModel.objetivosbase_sesionesbase", "objetivosbase_obsoleto", value)
             End If
         End Set
     End Property
@@ -196,14 +196,14 @@ Public Class sesionesbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto")> _
-    Public Property sesionesbasedetemariosbase_obsoleto() As Global.System.Data.Objects.DataClasses.EntityCollection(Of sesionesbasedetemariosbase_obsoleto)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto")> _
+    Public Property sesionesbasedetemariosbase_obsoleto() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of sesionesbasedetemariosbase_obsoleto)
         Get
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sesionesbasedetemariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sesionesbasedetemariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto")
         End Get
         Set
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of sesionesbasedetemariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of sesionesbasedetemariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbasedetemariosbase_obsoleto", value)
             End If
         End Set
     End Property
@@ -214,14 +214,14 @@ Public Class sesionesbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesclases_sesionesbase", "sesionesclases_obsoleto")> _
-    Public Property sesionesclases_obsoleto() As Global.System.Data.Objects.DataClasses.EntityCollection(Of sesionesclases_obsoleto)
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesclases_sesionesbase", "sesionesclases_obsoleto")> _
+    Public Property sesionesclases_obsoleto() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityCollection(Of sesionesclases_obsoleto)
         Get
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sesionesclases_obsoleto)("calnoriaModel.sesionesclases_sesionesbase", "sesionesclases_obsoleto")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedCollection(Of sesionesclases_obsoleto)("calnoriaModel.sesionesclases_sesionesbase", "sesionesclases_obsoleto")
         End Get
         Set
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of sesionesclases_obsoleto)("calnoriaModel.sesionesclases_sesionesbase", "sesionesclases_obsoleto", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedCollection(Of sesionesclases_obsoleto)("calnoriaModel.sesionesclases_sesionesbase", "sesionesclases_obsoleto", value)
             End If
         End Set
     End Property

@@ -6,10 +6,10 @@ Imports System
 ''' links that points back here.
 ''' </summary>
 <Global.System.Serializable()> _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="sesionesbasedetemariosbase_obsoleto")> _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="sesionesbasedetemariosbase_obsoleto")> _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=True)> _
 Public Class sesionesbasedetemariosbase_obsoleto
-    Inherits global.System.Data.Objects.DataClasses.EntityObject
+    Inherits global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     #Region "Constructores"
     ''' <summary>
@@ -29,7 +29,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=True, IsNullable:=False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idsSesionBaseDetemariosBase() As Integer
         Get
@@ -40,7 +40,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
             ' tracked entity is rejected by Entity Framework.
             If (Me._idsSesionBaseDetemariosBase <> value) Then
                 Me.ReportPropertyChanging("idsSesionBaseDetemariosBase")
-                Me._idsSesionBaseDetemariosBase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idsSesionBaseDetemariosBase")
+                Me._idsSesionBaseDetemariosBase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idsSesionBaseDetemariosBase")
                 Me.ReportPropertyChanged("idsSesionBaseDetemariosBase")
             End If
         End Set
@@ -50,7 +50,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idTemarioBase() As Nullable(Of Integer)
         Get
@@ -59,7 +59,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
         Set
             ' Nothing is allowed, so a link can exist with no idTemarioBase.
             Me.ReportPropertyChanging("idTemarioBase")
-            Me._idTemarioBase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemarioBase")
+            Me._idTemarioBase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemarioBase")
             Me.ReportPropertyChanged("idTemarioBase")
         End Set
     End Property
@@ -68,7 +68,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=True)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property idSesionBase() As Nullable(Of Integer)
         Get
@@ -77,7 +77,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
         Set
             ' Also nullable, so code reading it must check HasValue before using the value.
             Me.ReportPropertyChanging("idSesionBase")
-            Me._idSesionBase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesionBase")
+            Me._idSesionBase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idSesionBase")
             Me.ReportPropertyChanged("idSesionBase")
         End Set
     End Property
@@ -86,7 +86,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
     ''' <summary>
     ''' No hay documentación XML disponible para esta propiedad definida por el usuario.
     ''' </summary>
-    <global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False)> _
+    <global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=False, IsNullable:=False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()>
     Public Property Orden() As Integer
         Get
@@ -96,7 +96,7 @@ Public Class sesionesbasedetemariosbase_obsoleto
             ' Orden is an Integer and can never be Nothing. A link created with New instead of the
             ' factory keeps 0 until assigned.
             Me.ReportPropertyChanging("Orden")
-            Me._Orden = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "Orden")
+            Me._Orden = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "Orden")
             Me.ReportPropertyChanged("Orden")
         End Set
     End Property
@@ -113,16 +113,16 @@ Public Class sesionesbasedetemariosbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto")> _
     Public Property sesionesbase_obsoleto() As sesionesbase_obsoleto
         Get
             ' This is the same relationship that sesionesbase_obsoleto exposes as its
             ' sesionesbasedetemariosbase_obsoleto collection. Setting it here also updates that
             ' collection, and assigning Nothing removes this link from it.
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto").Value
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto").Value
         End Get
         Set
-            CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto").Value = value
+            CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto").Value = value
         End Set
     End Property
 
@@ -132,15 +132,15 @@ Public Class sesionesbasedetemariosbase_obsoleto
     ''' </summary>
     <Global.System.ComponentModel.BrowsableAttribute(False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property sesionesbase_obsoletoReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of sesionesbase_obsoleto)
+    Public Property sesionesbase_obsoletoReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of sesionesbase_obsoleto)
         Get
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto")
         End Get
         Set
             ' Nothing is ignored. InitializeRelatedReference is for deserialization and throws on
             ' a reference that is already initialized.
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of sesionesbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_sesionesbase", "sesionesbase_obsoleto", value)
             End If
         End Set
     End Property
@@ -151,29 +151,29 @@ Public Class sesionesbasedetemariosbase_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(), _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(), _
      Global.System.Runtime.Serialization.DataMemberAttribute(), _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto")> _
     Public Property temariosbase_obsoleto() As temariosbase_obsoleto
         Get
             ' The role "temariosbase_obsoleto" in "sesionesbasedetemariosbase_temariosbase" must
             ' match the model exactly. Assigning Nothing clears the related temario.
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto").Value
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto").Value
         End Get
         Set
-            CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto").Value = value
+            CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto").Value = value
         End Set
     End Property
 
     <Global.System.ComponentModel.BrowsableAttribute(False)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
-    Public Property temariosbase_obsoletoReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of temariosbase_obsoleto)
+    Public Property temariosbase_obsoletoReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of temariosbase_obsoleto)
         Get
-            Return CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto")
+            Return CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto")
         End Get
         Set
             ' Same rule as the other reference setter: Nothing is ignored, and this serves
             ' deserialization only.
             If (Not value Is Nothing) Then
-                CType(Me, global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto", value)
+                CType(Me, global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of temariosbase_obsoleto)("calnoriaModel.sesionesbasedetemariosbase_temariosbase", "temariosbase_obsoleto", value)
             End If
         End Set
     End Property

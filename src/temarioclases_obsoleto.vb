@@ -4,10 +4,10 @@ Option Explicit On
 '''No Metadocumentation available.
 '''</summary>
 <Global.System.Serializable()> _
-<Global.System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="temarioclases_obsoleto")> _
+<Global.System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="temarioclases_obsoleto")> _
 <Global.System.Runtime.Serialization.DataContractAttribute(IsReference:=true)> _
 Partial Public Class temarioclases_obsoleto
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
     '''<summary>
     '''Create a new temarioclases_obsoleto object.
@@ -28,7 +28,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=true, IsNullable:=false)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idTemarioClases() As Integer
         Get
@@ -43,7 +43,7 @@ Partial Public Class temarioclases_obsoleto
                 ' lets the tracker record the original value; dropping or reordering either call
                 ' leaves the change unseen when saving.
                 Me.ReportPropertyChanging("idTemarioClases")
-                Me._idTemarioClases = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemarioClases")
+                Me._idTemarioClases = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemarioClases")
                 Me.ReportPropertyChanged("idTemarioClases")
             End If
         End Set
@@ -53,7 +53,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Observaciones() As String
         Get
@@ -65,7 +65,7 @@ Partial Public Class temarioclases_obsoleto
             Me.ReportPropertyChanging("Observaciones")
             ' The True argument declares the column nullable, so Nothing is accepted. With False,
             ' assigning Nothing would raise a constraint error here.
-            Me._Observaciones = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
+            Me._Observaciones = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Observaciones")
             Me.ReportPropertyChanged("Observaciones")
         End Set
     End Property
@@ -74,7 +74,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaCreacion() As Global.System.Nullable(Of Date)
         Get
@@ -82,7 +82,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaCreacion")
-            Me._FechaCreacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
+            Me._FechaCreacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaCreacion")
             Me.ReportPropertyChanged("FechaCreacion")
         End Set
     End Property
@@ -91,18 +91,18 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property Fichero() As Byte()
         Get
             ' Read through GetValidValue rather than returning the field directly, to pair with
             ' the SetValidValue call used on write.
-            Return Global.System.Data.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
+            Return Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.GetValidValue(Me._Fichero)
         End Get
         Set(ByVal value As Byte())
             Me.ReportPropertyChanging("Fichero")
             ' Nothing is accepted, so a record can exist with no attached file.
-            Me._Fichero = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Fichero")
+            Me._Fichero = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Fichero")
             Me.ReportPropertyChanged("Fichero")
         End Set
     End Property
@@ -111,7 +111,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idClase() As Global.System.Nullable(Of Integer)
         Get
@@ -121,7 +121,7 @@ Partial Public Class temarioclases_obsoleto
             Me.ReportPropertyChanging("idClase")
             ' Holds only the scalar value; the clases navigation property below reaches the same
             ' association through the relationship manager.
-            Me._idClase = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idClase")
+            Me._idClase = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idClase")
             Me.ReportPropertyChanged("idClase")
         End Set
     End Property
@@ -130,7 +130,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idUsuario() As Global.System.Nullable(Of Integer)
         Get
@@ -138,7 +138,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idUsuario")
-            Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+            Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
             Me.ReportPropertyChanged("idUsuario")
         End Set
     End Property
@@ -147,7 +147,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property idTemario() As Global.System.Nullable(Of Integer)
         Get
@@ -155,7 +155,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As Global.System.Nullable(Of Integer))
             Me.ReportPropertyChanging("idTemario")
-            Me._idTemario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemario")
+            Me._idTemario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idTemario")
             Me.ReportPropertyChanged("idTemario")
         End Set
     End Property
@@ -164,7 +164,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaMaximaFinalizacion() As Global.System.Nullable(Of Date)
         Get
@@ -172,7 +172,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaMaximaFinalizacion")
-            Me._FechaMaximaFinalizacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaMaximaFinalizacion")
+            Me._FechaMaximaFinalizacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaMaximaFinalizacion")
             Me.ReportPropertyChanged("FechaMaximaFinalizacion")
         End Set
     End Property
@@ -181,7 +181,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaFinalizacion() As Global.System.Nullable(Of Date)
         Get
@@ -189,7 +189,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As Global.System.Nullable(Of Date))
             Me.ReportPropertyChanging("FechaFinalizacion")
-            Me._FechaFinalizacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFinalizacion")
+            Me._FechaFinalizacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "FechaFinalizacion")
             Me.ReportPropertyChanged("FechaFinalizacion")
         End Set
     End Property
@@ -198,7 +198,7 @@ Partial Public Class temarioclases_obsoleto
     '''<summary>
     '''No Metadocumentation available.
     '''</summary>
-    <Global.System.Data.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
+    <Global.System.Data.Entity.Core.Objects.DataClasses.EdmScalarPropertyAttribute(EntityKeyProperty:=false, IsNullable:=true)> _
     <Global.System.Runtime.Serialization.DataMemberAttribute()> _
     Public Property FechaModificacion() As String
         Get
@@ -209,7 +209,7 @@ Partial Public Class temarioclases_obsoleto
         End Get
         Set(ByVal value As String)
             Me.ReportPropertyChanging("FechaModificacion")
-            Me._FechaModificacion = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "FechaModificacion")
+            Me._FechaModificacion = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "FechaModificacion")
             Me.ReportPropertyChanged("FechaModificacion")
         End Set
     End Property
@@ -221,7 +221,7 @@ Partial Public Class temarioclases_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_clases", "clases")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_clases", "clases")> _
     Public Property clases() As clases
         Get
             ' Returns Nothing when the related class is not loaded into the context or does not
@@ -229,12 +229,12 @@ Partial Public Class temarioclases_obsoleto
             ' mismatch only fails at run time. XmlIgnore and SoapIgnore keep XML serializers from
             ' following the link, while DataContract with IsReference true preserves shared and
             ' cyclic references.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases").Value
         End Get
         Set(ByVal value As clases)
             ' Assigning here changes the relationship through the relationship manager; assigning
             ' Nothing removes the link.
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases").Value = value
         End Set
     End Property
 
@@ -243,17 +243,17 @@ Partial Public Class temarioclases_obsoleto
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property clasesReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of clases)
+    Public Property clasesReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of clases)
         Get
             ' Exposes the EntityReference itself, so callers can load it or check whether it is
             ' loaded without touching Value.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of clases))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of clases))
             ' Nothing is ignored, so this setter never clears the reference. It exists so
             ' DataContract deserialization can restore the relationship object.
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of clases)("calnoriaModel.temarioclases_clases", "clases", value)
             End If
         End Set
     End Property
@@ -264,16 +264,16 @@ Partial Public Class temarioclases_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_temario", "temario_obsoleto")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_temario", "temario_obsoleto")> _
     Public Property temario_obsoleto() As temario_obsoleto
         Get
             ' Same rules as clases: Nothing when not loaded, and
             ' "calnoriaModel.temarioclases_temario" with role "temario_obsoleto" must match the
             ' model.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto").Value
         End Get
         Set(ByVal value As temario_obsoleto)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto").Value = value
         End Set
     End Property
 
@@ -282,13 +282,13 @@ Partial Public Class temarioclases_obsoleto
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property temario_obsoletoReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of temario_obsoleto)
+    Public Property temario_obsoletoReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of temario_obsoleto)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of temario_obsoleto))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of temario_obsoleto))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of temario_obsoleto)("calnoriaModel.temarioclases_temario", "temario_obsoleto", value)
             End If
         End Set
     End Property
@@ -299,14 +299,14 @@ Partial Public Class temarioclases_obsoleto
     <Global.System.Xml.Serialization.XmlIgnoreAttribute(),  _
      Global.System.Xml.Serialization.SoapIgnoreAttribute(),  _
      Global.System.Runtime.Serialization.DataMemberAttribute(),  _
-     Global.System.Data.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_usuarios", "usuarios")> _
+     Global.System.Data.Entity.Core.Objects.DataClasses.EdmRelationshipNavigationPropertyAttribute("calnoriaModel", "temarioclases_usuarios", "usuarios")> _
     Public Property usuarios() As usuarios
         Get
             ' Same rules as clases, for the "calnoriaModel.temarioclases_usuarios" association.
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios").Value
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios").Value
         End Get
         Set(ByVal value As usuarios)
-            CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios").Value = value
+            CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios").Value = value
         End Set
     End Property
 
@@ -315,13 +315,13 @@ Partial Public Class temarioclases_obsoleto
     '''</summary>
     <Global.System.Runtime.Serialization.DataMemberAttribute(),  _
      Global.System.ComponentModel.Browsable(false)> _
-    Public Property usuariosReference() As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios)
+    Public Property usuariosReference() As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios)
         Get
-            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios")
+            Return CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios")
         End Get
-        Set(ByVal value As Global.System.Data.Objects.DataClasses.EntityReference(Of usuarios))
+        Set(ByVal value As Global.System.Data.Entity.Core.Objects.DataClasses.EntityReference(Of usuarios))
             If (Not (value) Is Nothing) Then
-                CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios", value)
+                CType(Me, Global.System.Data.Entity.Core.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.InitializeRelatedReference(Of usuarios)("calnoriaModel.temarioclases_usuarios", "usuarios", value)
             End If
         End Set
     End Property

@@ -1,7 +1,7 @@
 Imports System
 Imports System.ComponentModel
 Imports System.Data
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Data.SqlClient
 Imports System.Runtime.Serialization
 Imports System.Windows.Controls

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 Imports System.Xml.Serialization
 
@@ -56,7 +56,7 @@ Public Class usuarios
                 Me.ReportPropertyChanging("idUsuario")
                 ' For a non-nullable Int32, SetValidValue returns the value unchanged. No range
                 ' check is made here, so 0 and negative ids reach the field.
-                Me._idUsuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
+                Me._idUsuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idUsuario")
                 Me.ReportPropertyChanged("idUsuario")
             End If
         End Set
@@ -80,7 +80,7 @@ Public Class usuarios
             ' The True argument marks the column as nullable, so Nothing is stored as NULL; with
             ' False, SetValidValue would throw on Nothing. An empty string is also accepted,
             ' because only Nothing is checked.
-            Me._Usuario = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Usuario")
+            Me._Usuario = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Usuario")
             Me.ReportPropertyChanged("Usuario")
         End Set
     End Property
@@ -97,7 +97,7 @@ Public Class usuarios
         End Get
         Set(ByVal value As Global.System.String)
             Me.ReportPropertyChanging("Nombre")
-            Me._Nombre = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Nombre")
+            Me._Nombre = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "Nombre")
             Me.ReportPropertyChanged("Nombre")
         End Set
     End Property
@@ -118,7 +118,7 @@ Public Class usuarios
             ' assigned.
             Me.ReportPropertyChanging("SHA1Passwd")
             ' Nothing is accepted, which leaves the user with no stored value in this column.
-            Me._SHA1Passwd = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "SHA1Passwd")
+            Me._SHA1Passwd = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, True, "SHA1Passwd")
             Me.ReportPropertyChanged("SHA1Passwd")
         End Set
     End Property
@@ -139,7 +139,7 @@ Public Class usuarios
             Me.ReportPropertyChanging("idGrupobd")
             ' SetValidValue on a Nullable(Of Int32) performs no range check. Any Int32 or Nothing
             ' is stored as given, and the same is true for the other nullable numeric setters.
-            Me._idGrupobd = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupobd")
+            Me._idGrupobd = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupobd")
             Me.ReportPropertyChanged("idGrupobd")
         End Set
     End Property
@@ -156,7 +156,7 @@ Public Class usuarios
         End Get
         Set(ByVal value As Global.System.Nullable(Of Global.System.Int32))
             Me.ReportPropertyChanging("idGrupo")
-            Me._idGrupo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
+            Me._idGrupo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idGrupo")
             Me.ReportPropertyChanged("idGrupo")
         End Set
     End Property
@@ -175,7 +175,7 @@ Public Class usuarios
             Me.ReportPropertyChanging("TipoFiltro")
             ' TipoFiltro takes any Int32 or Nothing; this setter does not restrict it to a set of
             ' values.
-            Me._TipoFiltro = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoFiltro")
+            Me._TipoFiltro = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "TipoFiltro")
             Me.ReportPropertyChanged("TipoFiltro")
         End Set
     End Property
@@ -194,7 +194,7 @@ Public Class usuarios
             Me.ReportPropertyChanging("idCajaPredeterminada")
             ' Reading code must handle HasValue = False; calling .Value on a Nothing here throws
             ' InvalidOperationException.
-            Me._idCajaPredeterminada = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCajaPredeterminada")
+            Me._idCajaPredeterminada = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCajaPredeterminada")
             Me.ReportPropertyChanged("idCajaPredeterminada")
         End Set
     End Property
@@ -211,7 +211,7 @@ Public Class usuarios
         End Get
         Set(ByVal value As Global.System.Nullable(Of Global.System.Int32))
             Me.ReportPropertyChanging("idCuentaCorreo")
-            Me._idCuentaCorreo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCuentaCorreo")
+            Me._idCuentaCorreo = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "idCuentaCorreo")
             Me.ReportPropertyChanged("idCuentaCorreo")
         End Set
     End Property
@@ -234,7 +234,7 @@ Public Class usuarios
             Me.ReportPropertyChanging("PermisoConexionesRemotas")
             ' No default is applied. A user created through Createusuarios keeps Nothing here
             ' until a value is assigned.
-            Me._PermisoConexionesRemotas = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermisoConexionesRemotas")
+            Me._PermisoConexionesRemotas = Global.System.Data.Entity.Core.Objects.DataClasses.StructuralObject.SetValidValue(value, "PermisoConexionesRemotas")
             Me.ReportPropertyChanged("PermisoConexionesRemotas")
         End Set
     End Property

@@ -1,4 +1,4 @@
-Imports System.Data.Objects.DataClasses
+Imports System.Data.Entity.Core.Objects.DataClasses
 Imports System.Runtime.Serialization
 
 ''' <summary>
@@ -10,10 +10,10 @@ Imports System.Runtime.Serialization
 ''' IsReference writes an object reached twice in a graph only once.
 ''' </summary>
 <Serializable()> _
-<System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="v_ultimamatricula")>  _
+<System.Data.Entity.Core.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName:="calnoriaModel", Name:="v_ultimamatricula")>  _
 <System.Runtime.Serialization.DataContractAttribute(IsReference:=true)>  _
 Public Class v_ultimamatricula
-    Inherits System.Data.Objects.DataClasses.EntityObject
+    Inherits System.Data.Entity.Core.Objects.DataClasses.EntityObject
 
 #Region "Factory Method"
 
