@@ -47,9 +47,9 @@ Public Class ResumenEconomico
                     ' Properties are looked up by name plus month number, so
                     ' DetalleResumenEconomico needs NumeroAlumnos1 to NumeroAlumnos12, and
                     ' likewise for TotalFacturado and ImportePendiente. An enrolment counts if it
-                    ' started after the first of the month and was not dropped by the month's last
-                    ' day.
-                    detalleResumenEconomico.GetType.GetProperty("NumeroAlumnos" & mes.ToString).SetValue(detalleResumenEconomico, grupo.Where(Function(x) x.Fecha > fechaInicio AndAlso (x.FechaBaja Is Nothing OrElse x.FechaBaja > fechaFin)).Count)
+                    ' started before the month's last day, so older enrolments count too, and was
+                    ' not dropped by that day.
+                    detalleResumenEconomico.GetType.GetProperty("NumeroAlumnos" & mes.ToString).SetValue(detalleResumenEconomico, grupo.Where(Function(x) x.Fecha < fechaFin AndAlso (x.FechaBaja Is Nothing OrElse x.FechaBaja > fechaFin)).Count)
 
                     Dim facturas As List(Of facturas)
                     ' Courses priced 0 are matched by invoice issue date; priced courses are

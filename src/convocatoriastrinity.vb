@@ -245,13 +245,13 @@ Public Class convocatoriastrinity
                     ' A group is never empty, so this count is at least 1. That is why the GESE
                     ' percentages below need no zero guard.
                     RM.NumeroAlumnos = Level.Count
-                    ' A missing grade matches none of the four codes, because a Nothing comparison
-                    ' counts as false in the filter. Such an enrolment is counted only in
+                    ' A missing grade matches none of the four codes, because Equals on a grade
+                    ' that is Nothing gives False. Such an enrolment is counted only in
                     ' SinCalificar.
-                    RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIMERIT).Count
-                    RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIPASS).Count
-                    RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIDISTINCTION).Count
-                    RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIFAIL).Count
+                    RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIMERIT)).Count
+                    RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIPASS)).Count
+                    RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                    RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIFAIL)).Count
                     RM.SinCalificar = Level.Where(Function(x As matriculas) Not x.idNotaListeningAndSpeaking.HasValue).Count
 
                     ' "/" on two Integers gives a Double in Visual Basic, so nothing is truncated.
@@ -281,10 +281,10 @@ Public Class convocatoriastrinity
                         ' The four graded counts take every enrolment in the level, whatever the
                         ' value of RealizaExamenEscrito. Only SinCalificar is limited to those
                         ' sitting the paper.
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaWritingAndReading.Equals(idEnumeracionRESTRIFAIL)).Count
                         ' For example, 10 enrolments with 6 sitting the paper and 2 of those
                         ' ungraded gives SinCalificar 2 and a percentage of 100 * 2 / 6, about
                         ' 33.3.
@@ -304,10 +304,10 @@ Public Class convocatoriastrinity
                     RM.Descripcion = Level.First.nivelestrinity.Descripcion & " Reading"
                     RM.NumeroAlumnos = Level.Where(Function(X) X.RealizaExamenEscrito).Count
                     If RM.NumeroAlumnos > 0 Then
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaReading = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaReading = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaReading = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaReading = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaReading.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaReading.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaReading.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaReading.Equals(idEnumeracionRESTRIFAIL)).Count
                         RM.SinCalificar = Level.Where(Function(x As matriculas) x.RealizaExamenEscrito And Not x.idNotaReading.HasValue).Count
 
                         RM.PorcentajeDistinction = 100 * RM.Distinction / RM.NumeroAlumnos
@@ -322,10 +322,10 @@ Public Class convocatoriastrinity
                     RM.Descripcion = Level.First.nivelestrinity.Descripcion & " Writing"
                     RM.NumeroAlumnos = Level.Where(Function(X) X.RealizaExamenEscrito).Count
                     If RM.NumeroAlumnos > 0 Then
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaWriting = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaWriting = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaWriting = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaWriting = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaWriting.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaWriting.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaWriting.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaWriting.Equals(idEnumeracionRESTRIFAIL)).Count
                         RM.SinCalificar = Level.Where(Function(x As matriculas) x.RealizaExamenEscrito And Not x.idNotaWriting.HasValue).Count
 
                         RM.PorcentajeDistinction = 100 * RM.Distinction / RM.NumeroAlumnos
@@ -345,10 +345,10 @@ Public Class convocatoriastrinity
                     If RM.NumeroAlumnos > 0 Then
                         ' The graded counts again take the whole level, and only SinCalificar is
                         ' limited to those sitting the oral paper.
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListeningAndSpeaking.Equals(idEnumeracionRESTRIFAIL)).Count
                         RM.SinCalificar = Level.Where(Function(x As matriculas) x.RealizaExamenOral And Not x.idNotaListeningAndSpeaking.HasValue).Count
 
                         RM.PorcentajeDistinction = 100 * RM.Distinction / RM.NumeroAlumnos
@@ -363,10 +363,10 @@ Public Class convocatoriastrinity
                     RM.Descripcion = Level.First.nivelestrinity.Descripcion & " Listening"
                     RM.NumeroAlumnos = Level.Where(Function(X) X.RealizaExamenOral).Count
                     If RM.NumeroAlumnos > 0 Then
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListening = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListening = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListening = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListening = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaListening.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaListening.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaListening.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaListening.Equals(idEnumeracionRESTRIFAIL)).Count
                         RM.SinCalificar = Level.Where(Function(x As matriculas) x.RealizaExamenOral And Not x.idNotaListening.HasValue).Count
 
                         RM.PorcentajeDistinction = 100 * RM.Distinction / RM.NumeroAlumnos
@@ -381,10 +381,10 @@ Public Class convocatoriastrinity
                     RM.Descripcion = Level.First.nivelestrinity.Descripcion & " Speaking"
                     RM.NumeroAlumnos = Level.Where(Function(X) X.RealizaExamenOral).Count
                     If RM.NumeroAlumnos > 0 Then
-                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaSpeaking = idEnumeracionRESTRIMERIT).Count
-                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaSpeaking = idEnumeracionRESTRIPASS).Count
-                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaSpeaking = idEnumeracionRESTRIDISTINCTION).Count
-                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaSpeaking = idEnumeracionRESTRIFAIL).Count
+                        RM.Merit = Level.Where(Function(x As matriculas) x.idNotaSpeaking.Equals(idEnumeracionRESTRIMERIT)).Count
+                        RM.Pass = Level.Where(Function(x As matriculas) x.idNotaSpeaking.Equals(idEnumeracionRESTRIPASS)).Count
+                        RM.Distinction = Level.Where(Function(x As matriculas) x.idNotaSpeaking.Equals(idEnumeracionRESTRIDISTINCTION)).Count
+                        RM.Fail = Level.Where(Function(x As matriculas) x.idNotaSpeaking.Equals(idEnumeracionRESTRIFAIL)).Count
                         RM.SinCalificar = Level.Where(Function(x As matriculas) x.RealizaExamenOral And Not x.idNotaSpeaking.HasValue).Count
 
                         RM.PorcentajeDistinction = 100 * RM.Distinction / RM.NumeroAlumnos

@@ -1010,7 +1010,7 @@ Public Class enumeraciones
     ''' removed in the RESTRI group afterwards are not seen until the process restarts.
     ''' </summary>
     Private Shared _ResTri As List(Of enumeraciones)
-    Public Shared Function ObtieneResultadosTrinity()
+    Public Shared Function ObtieneResultadosTrinity() As List(Of enumeraciones)
         ' The test is against Nothing, not against an empty list. A query that finds no rows
         ' caches an empty list, and the database is not asked again.
         If _ResTri Is Nothing Then

@@ -1382,7 +1382,7 @@ Public Class profesores
             Dim CorreoInfo As cuentascorreo = (From c In bd.cuentascorreo Where c.Codigo = "INFO").First
             Dim Destinatario As String = (From X In bd.enumeraciones Where X.Codigo = "VAR.EMAILADVTOCLON").First.ValorAlfabeticoLargo
 
-            Call correos.GeneraRegistroCorreo(bd, Asunto, Asunto, CorreoInfo, email1, Destinatario, "", "Online Clases_" + Today.ToString("yyyyMMdd") + ".xlsx", DocumentoBin, Nothing, 0, "", Nothing)
+            Call correos.GeneraRegistroCorreo(bd, Asunto, Cuerpo, CorreoInfo, email1, Destinatario, "", "Online Clases_" + Today.ToString("yyyyMMdd") + ".xlsx", DocumentoBin, Nothing, 0, "", Nothing)
 
         End If
     End Sub
