@@ -8,7 +8,6 @@ Namespace DevExpress.Spreadsheet
     End Enum
 
     Public Enum UnderlineType
-        None
         [Single]
     End Enum
 
@@ -99,10 +98,7 @@ Namespace DevExpress.Spreadsheet
             Me.Rango = rango
         End Sub
 
-        Public Property FillColor As System.Drawing.Color
-            Get
-                Return Rango.Style.Fill.BackgroundColor.Color
-            End Get
+        Public WriteOnly Property FillColor As System.Drawing.Color
             Set(value As System.Drawing.Color)
                 Rango.Style.Fill.BackgroundColor = ClosedXML.Excel.XLColor.FromColor(value)
             End Set
@@ -128,26 +124,15 @@ Namespace DevExpress.Spreadsheet
             Me.rango = rango
         End Sub
 
-        Public Property Bold As Boolean
-            Get
-                Return rango.Style.Font.Bold
-            End Get
+        Public WriteOnly Property Bold As Boolean
             Set(value As Boolean)
                 rango.Style.Font.Bold = value
             End Set
         End Property
 
-        Public Property UnderlineType As UnderlineType
-            Get
-                If rango.Style.Font.Underline = ClosedXML.Excel.XLFontUnderlineValues.Single Then Return UnderlineType.Single
-                Return UnderlineType.None
-            End Get
+        Public WriteOnly Property UnderlineType As UnderlineType
             Set(value As UnderlineType)
-                If value = UnderlineType.Single Then
-                    rango.Style.Font.Underline = ClosedXML.Excel.XLFontUnderlineValues.Single
-                Else
-                    rango.Style.Font.Underline = ClosedXML.Excel.XLFontUnderlineValues.None
-                End If
+                If value = Global.DevExpress.Spreadsheet.UnderlineType.Single Then rango.Style.Font.Underline = ClosedXML.Excel.XLFontUnderlineValues.Single
             End Set
         End Property
 
