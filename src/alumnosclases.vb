@@ -988,10 +988,8 @@ Public Class alumnosclases
                 ' course description does not contain "SUMMER". Contains is case-sensitive,
                 ' and a course with a Nothing Descripcion throws and ends as Nothing.
                 If Me.alumnos.matriculas.Any(Function(x) (x.cursos.CursoAcademico = lvstrCursoAcademicoAnterior And Not x.FechaBaja.HasValue And Not x.cursos.Descripcion.Contains("SUMMER"))) Then
-                    ' This Where has no SUMMER test, and Last takes the last row in collection
-                    ' order, not by date. The chosen matricula can therefore differ from the
-                    ' one that satisfied the Any above.
-                    Dim lvoMatricula As matriculas = (Me.alumnos.matriculas.Where(Function(x) (x.cursos.CursoAcademico = lvstrCursoAcademicoAnterior And Not x.FechaBaja.HasValue))).ToList.Last
+                    ' Last takes the last row in collection order, not by date.
+                    Dim lvoMatricula As matriculas = (Me.alumnos.matriculas.Where(Function(x) (x.cursos.CursoAcademico = lvstrCursoAcademicoAnterior And Not x.FechaBaja.HasValue And Not x.cursos.Descripcion.Contains("SUMMER")))).ToList.Last
                     ' A class with no FechaBaja that is not ComoRefuerzo is preferred. When
                     ' several exist, the last in collection order wins.
                     If lvoMatricula.alumnosclases.Any(Function(x) (Not x.FechaBaja.HasValue And Not x.ComoRefuerzo)) Then
