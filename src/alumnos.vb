@@ -234,9 +234,9 @@ Public Class alumnos
                     ' Only MatriculaActual is set; ClaseActual stays Nothing. Any and Where use
                     ' the same test, so First always has a row.
                     If _MatriculaActual Is Nothing Then
-                        If matriculas.Any(Function(x) x.cursos.FechaFin >= Now And x.FechaBaja Is Nothing) Then
+                        If matriculas.Any(Function(x) x.cursos.FechaFin.GetValueOrDefault >= Now And x.FechaBaja Is Nothing) Then
                             _MatriculaActual = matriculas _
-                              .Where(Function(x) x.cursos.FechaFin >= Now And x.FechaBaja Is Nothing) _
+                              .Where(Function(x) x.cursos.FechaFin.GetValueOrDefault >= Now And x.FechaBaja Is Nothing) _
                               .OrderByDescending(Function(x) x.Fecha).First
                         End If
                     End If

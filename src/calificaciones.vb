@@ -2007,12 +2007,12 @@ Public Class calificaciones
                 ' matches, and the Catch below would turn that into 0. The first evaluation of a
                 ' type would then lose its absence count instead of falling through to the
                 ' open-ended count.
-                If cl.evaluaciones.Any(Function(x) x.Fecha < evl.Fecha AndAlso x.idTipo = tipoEval) Then
+                If cl.evaluaciones.Any(Function(x) If(x.Fecha < evl.Fecha AndAlso x.idTipo = tipoEval, False)) Then
                     ' Sorting newest first and taking the first earlier match picks the most
                     ' recent earlier evaluation of the same type, the one directly before this
                     ' grade's evaluation. For evaluations of one type on days 30, 90 and 150, a
                     ' grade on the day-150 evaluation gets the day-90 one here.
-                    evlSiguiente = cl.evaluaciones.OrderByDescending(Function(x) x.Fecha).First(Function(x) x.Fecha < evl.Fecha AndAlso x.idTipo = tipoEval)
+                    evlSiguiente = cl.evaluaciones.OrderByDescending(Function(x) x.Fecha).First(Function(x) If(x.Fecha < evl.Fecha AndAlso x.idTipo = tipoEval, False))
                 End If
 
                 ' Both branches scan the in-memory collections on every read and cache nothing.
@@ -2024,13 +2024,13 @@ Public Class calificaciones
                     ' gaps. With evaluations on days 30 and 90 and absences on days 30, 45, 90 and
                     ' 91, the day-90 grade counts days 45 and 90, giving 2. Day 30 belongs to the
                     ' earlier window and day 91 to the next one.
-                    Return ac.faltasasistencias.Where(Function(x) x.Fecha > evlSiguiente.Fecha AndAlso x.Fecha <= evl.Fecha).Count
+                    Return ac.faltasasistencias.Where(Function(x) If(x.Fecha > evlSiguiente.Fecha AndAlso x.Fecha <= evl.Fecha, False)).Count
                 Else
                     ' With no earlier evaluation of this type, every absence of the enrolment up
                     ' to and including this evaluation's date counts, with no lower bound. In the
                     ' example above, the day-30 grade counts only the day-30 absence, giving 1.
                     ' Absences dated after the evaluation are never counted.
-                    Return ac.faltasasistencias.Where(Function(x) x.Fecha <= evl.Fecha).Count
+                    Return ac.faltasasistencias.Where(Function(x) If(x.Fecha <= evl.Fecha, False)).Count
                 End If
             Catch ex As Exception
                 ' Any exception in the block ends here and is discarded. A missing enrolment,

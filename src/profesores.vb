@@ -997,7 +997,7 @@ Public Class profesores
             ' A class is current only while its course's FechaFin is after today, so a course
             ' ending today already drops out. Because And does not short-circuit, both conditions
             ' are evaluated, and every class needs its cursos.
-            Return clases.Where(Function(x) x.cursos.FechaFin > Now.Date And (Not x.FechaBaja.HasValue)).ToList()
+            Return clases.Where(Function(x) x.cursos.FechaFin.GetValueOrDefault > Now.Date And (Not x.FechaBaja.HasValue)).ToList()
         End Get
     End Property
 

@@ -115,15 +115,22 @@ Public Class AlumnosClasesTests
     End Sub
 
     <Fact>
-    Public Sub AlumnoDeBajaPorEnlaceOMatriculaYNotaSinEnlaceSinFaltas()
+    Public Sub AlumnoDeBajaYFaltasTrimestralesConFechasQueFaltan()
         Dim ac = Inscribe(New alumnos, Curso("INGLES 24-25", 2024), "B1 Tarde")
-        Dim nota As New calificaciones With {.alumnosclases = ac}
+        Dim primera As New calificaciones With {.alumnosclases = ac, .evaluaciones = New evaluaciones With {.Fecha = New Date(2024, 10, 30), .idTipo = 5, .clases = ac.clases}}
+        Dim nota As New calificaciones With {.alumnosclases = ac, .evaluaciones = New evaluaciones With {.Fecha = New Date(2024, 12, 20), .idTipo = 5, .clases = ac.clases}}
+        ac.clases.evaluaciones.Add(New evaluaciones With {.idTipo = 5})
+        For Each f In New Date?() {New Date(2024, 10, 1), New Date(2024, 11, 15), Nothing}
+            ac.faltasasistencias.Add(New faltasasistencias With {.Fecha = f})
+        Next
+        Assert.Equal(1, primera.FaltasTrimestrales)
+        Assert.Equal(1, nota.FaltasTrimestrales)
+        Assert.Equal(0, New calificaciones With {.evaluaciones = nota.evaluaciones}.FaltasTrimestrales)
         ac.FechaBaja = Today
         Assert.True(nota.AlumnoDeBaja)
         ac.FechaBaja = Nothing
         ac.matriculas.FechaBaja = Today
         Assert.True(nota.AlumnoDeBaja)
-        Assert.Equal(0, New calificaciones With {.evaluaciones = New evaluaciones With {.Fecha = Today, .idTipo = 5}}.FaltasTrimestrales)
     End Sub
 
     ' The RESTRI grades, all four present before ObtieneResultadosTrinity first caches them; gives PASS.

@@ -57,6 +57,7 @@ Public Class AlumnosTests
         Inscribe(a, Curso("CURSO 24-25", 2024, 2099), "Refuerzo").ComoRefuerzo = True
         Inscribe(a, Curso("SUMMER 2025", 2025, 2099), "Verano")
         Dim sinClase As New matriculas With {.alumnos = a, .cursos = Curso("CURSO 25-26", 2025, 2099), .Fecha = Today}
+        a.matriculas.Add(New matriculas With {.cursos = New cursos With {.Descripcion = "SIN FIN"}, .Fecha = Today})
         Using bd = Conexion()
             Dim leido As alumnos = Relee(bd, a)
             Assert.Null(leido.ClaseActual)
