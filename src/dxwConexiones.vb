@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' Connection picker shown by Utilidades.EstableceCBD(True). Lists the connections by Nombre;
 ''' ShowDialog is True only when the user confirms a selected entry, which ConexionSeleccionada

@@ -1,5 +1,3 @@
-Imports System.Data.Entity.Core.Objects
-
 ' J5 calnoriaEntities.obtieneContexto and J6 the stock procedures ActualizaProductosC/V.
 Public Class ContextoTests
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' J7 poblaciones.ObtieneListaPoblaciones and J8 enumeraciones.ObtieneResultadosTrinity: lists read
 ' once and kept for the whole process.
 Public Class ListasTests
@@ -7,7 +5,7 @@ Public Class ListasTests
     ' Both caches live as long as the process, so a test that wants to see the rows it writes
     ' empties the cache first (other tests may have filled it before).
     Private Shared Sub VaciaCache(tipo As Type, campo As String)
-        tipo.GetField(campo, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+        tipo.GetField(campo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
     <Fact>
