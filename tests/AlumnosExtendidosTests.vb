@@ -14,7 +14,7 @@ Public Class AlumnosExtendidosTests
     ' J46: the student joined a closed support group first, then the open one.
     <Fact>
     Public Sub FotoYGrupoDeRefuerzoAbierto()
-        Dim nombre = "Refuerzo B1 " & Guid.NewGuid.ToString("N")
+        Dim nombre = "Refuerzo B1 " & Unico()
         Dim idAlumno = GuardaAlumno(nombre)
         Using bd = Conexion()
             Dim v = bd.vf_alumnosextendidos.Single(Function(x) x.idAlumno = idAlumno)
@@ -27,7 +27,7 @@ Public Class AlumnosExtendidosTests
     ' unknown id or a detached row give Nothing.
     <Fact>
     Public Sub FotoConConexionCerradaSinIdODesconocida()
-        Dim nombre = "Refuerzo " & Guid.NewGuid.ToString("N")
+        Dim nombre = "Refuerzo " & Unico()
         Dim idAlumno = GuardaAlumno(nombre)
         Using bd = Conexion()
             Dim v = bd.vf_alumnosextendidos.Single(Function(x) x.idAlumno = idAlumno)

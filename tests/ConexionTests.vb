@@ -83,7 +83,7 @@ Public Class ConexionTests
     <Fact>
     Public Sub ObtieneFicheroConfiguracionTomaElDeLaRutaSiExiste()
         ' Backslash paths: under Mono they need MONO_IOMAP=all, which .ci/run sets.
-        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "cfg" & Guid.NewGuid.ToString("N"))
+        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "cfg" & Unico())
         IO.Directory.CreateDirectory(ruta)
         Try
             Dim porDefecto = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\garlavan\Servidor\ServicioConfig.xml"

@@ -3,7 +3,7 @@ Public Class ContextoTests
 
     <Fact>
     Public Sub ObtieneContextoDevuelveElContextoQueSigueALaEntidad()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Using bd = Conexion()
             bd.centrosacademicos.AddObject(New centrosacademicos With {.Descripcion = "Centro " & tag})
             bd.SaveChanges()
@@ -33,7 +33,7 @@ Public Class ContextoTests
     Public Sub LosProcedimientosDeStockSumanYRestanCantidadPorFactor()
         Dim id As Integer
         Using bd = Conexion()
-            Dim producto As New productos With {.Codigo = "P" & Guid.NewGuid.ToString("N").Substring(0, 8), .Descripcion = "Libro stock", .TotalStocks = 10,
+            Dim producto As New productos With {.Codigo = "P" & Unico(), .Descripcion = "Libro stock", .TotalStocks = 10,
                 .enumeraciones = Enumeracion(bd, "FAMPRO", "FAMPRO.LIBROS")}
             bd.productos.AddObject(producto)
             bd.SaveChanges()

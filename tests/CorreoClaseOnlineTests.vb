@@ -67,7 +67,7 @@ Public Class CorreoClaseOnlineTests
     ' Saves teacher "Ana" with these classes, runs the job on the teacher as read back, and returns
     ' the mail it recorded for her (with its file), or Nothing.
     Private Shared Function GeneraCorreo(ParamArray clases() As clases) As correos
-        Dim email = Guid.NewGuid.ToString("N") & "@x"
+        Dim email = Unico() & "@x"
         Dim idProfesor As Integer
         Using bd = Conexion()
             If Not bd.cuentascorreo.Any(Function(x) x.Codigo = "INFO") Then bd.cuentascorreo.AddObject(New cuentascorreo With {.Codigo = "INFO", .Remitente = "info@x"})

@@ -10,7 +10,7 @@ Public Class CursosMatriculasTests
 
     <Fact>
     Public Sub CursoLeidoCuentaAlumnosFacturadoYPendiente()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Dim idCurso As Integer
         Using bd = Conexion()
             Dim curso As New cursos With {.Descripcion = "INGLES " & tag, .CursoAcademico = "2023-2024", .Precio = 40}
@@ -66,7 +66,7 @@ Public Class CursosMatriculasTests
 
     <Fact>
     Public Sub MatriculaLeidaDaSuClaseImportesLugarLibroYClaseDelAñoSiguiente()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Dim idMatricula As Integer
         Using bd = Conexion()
             Dim parada = Enumeracion(bd, "PARADA", "PARADA." & tag, "Plaza Mayor " & tag)

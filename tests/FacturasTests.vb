@@ -3,7 +3,7 @@ Public Class FacturasTests
 
     <Fact>
     Public Sub FacturaLeidaMuestraCajasPagadoClaseYDetalle()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Dim idFactura As Integer
         Using bd = Conexion()
             Dim centro As New centrosacademicos With {.Descripcion = "Centro " & tag}

@@ -10,7 +10,7 @@ Public Class GruposRefuerzoTests
         Assert.Equal(Enumerable.Range(0, 24).Select(Function(d) Today.AddDays(d)).Where(Function(d) d.DayOfWeek <> DayOfWeek.Sunday).Take(20), dias)
         Dim id As Integer
         Using bd = Conexion()
-            Dim g As New gruporefuerzo With {.Nombre = "Refuerzo " & Guid.NewGuid.ToString("N")}
+            Dim g As New gruporefuerzo With {.Nombre = "Refuerzo " & Unico()}
             g.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = New Date(2024, 3, 5)})
             g.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = New Date(2024, 3, 12)})
             g.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = dias(0), .HoraInicio = New TimeSpan(9, 0, 0), .HoraFin = New TimeSpan(10, 30, 0)})

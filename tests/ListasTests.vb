@@ -10,7 +10,7 @@ Public Class ListasTests
 
     <Fact>
     Public Sub ListaDePoblacionesConSuProvinciaYGuardadaParaTodos()
-        Dim codigo = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim codigo = Unico()
         Using bd = Conexion()
             Dim provincia As New provincias With {.CodigoProvincia = codigo, .Nombre = "Sevilla " & codigo}
             bd.municipios.AddObject(New municipios With {.CodigoMunicipio = codigo & "1", .Nombre = "Sevilla " & codigo, .provincias = provincia})

@@ -37,7 +37,7 @@ Public Class ModeloTests
     <Fact>
     Public Sub UnGrafoSeGuardaYSeLeePorSusRelaciones()
         Dim idAlumno As Integer
-        Dim codigo = Guid.NewGuid.ToString("N").Substring(0, 10)
+        Dim codigo = Unico()
         Using bd = Conexion()
             Dim provincia As New provincias With {.CodigoProvincia = codigo, .Nombre = "Provincia Grafo"}
             Dim centro As New centrosacademicos With {.Descripcion = "Centro Grafo"}

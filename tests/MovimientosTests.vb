@@ -28,7 +28,7 @@ Public Class MovimientosTests
     ' J12: a closing read back from the database, with a receipt, a refund and a manual entry.
     <Fact>
     Public Sub CierreLeidoListaSusMovimientosPorFechaYElCierreAlFinal()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Dim idCierre, idRecibo, idDevolucion, idGasto As Integer
         Using bd = Conexion()
             Dim centro As New centrosacademicos With {.Descripcion = "Centro " & tag}
@@ -133,7 +133,7 @@ Public Class MovimientosTests
     ' J13: the open balance of a till read back from the database.
     <Fact>
     Public Sub SaldoActualDeUnaCajaLeida()
-        Dim tag = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim tag = Unico()
         Dim idCierre As Integer
         Using bd = Conexion()
             Dim caja As New cajas With {.Descripcion = "Caja " & tag}

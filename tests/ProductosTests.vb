@@ -80,7 +80,7 @@ Public Class ProductosTests
     End Sub
 
     Private Shared Function Producto(bd As calnoriaEntities, familia As String) As productos
-        Dim p As New productos With {.Descripcion = "Producto " & Guid.NewGuid.ToString("N"), .idFamilia = Enumeracion(bd, "FAMPRO", familia).idEnumeracion}
+        Dim p As New productos With {.Descripcion = "Producto " & Unico(), .idFamilia = Enumeracion(bd, "FAMPRO", familia).idEnumeracion}
         bd.productos.AddObject(p)
         Return p
     End Function
