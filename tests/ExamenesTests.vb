@@ -125,7 +125,7 @@ Public Class ExamenesTests
     End Sub
 
     Private Shared Function Nota(bd As calnoriaEntities, banda As String) As Integer
-        Return Enumeracion(bd, "RESTRI", "RESTRI." & banda).idEnumeracion
+        Return Enumeracion(bd, "RESTRI", "RESTRI." & banda, banda).idEnumeracion
     End Function
 
     ' Saves a June 2024 session of "Centro A" after rellena has added its enrolments; the four
