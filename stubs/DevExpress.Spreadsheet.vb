@@ -66,7 +66,7 @@ Namespace DevExpress.Spreadsheet
         End Function
 
         Public Function Cells(referencia As String) As CellRange
-            Return New CellRange(hoja.Range(referencia))
+            Return Range(referencia)
         End Function
 
         Public Sub MergeCells(rango As CellRange)

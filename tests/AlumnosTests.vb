@@ -152,4 +152,11 @@ Friend Module Grafos
             .clases = New clases With {.Descripcion = clase, .cursos = c, .FechaInicioClase = c.FechaInicio.Value}}
     End Function
 
+    ' An invoice line with its concept and, when given, a product of that description; idProducto
+    ' is set too, since movimientoscaja tells a product line by it and facturas by the product.
+    Function Linea(concepto As String, Optional producto As String = Nothing) As detallesfacturas
+        If producto Is Nothing Then Return New detallesfacturas With {.Concepto = concepto}
+        Return New detallesfacturas With {.Concepto = concepto, .idProducto = 1, .productos = New productos With {.Descripcion = producto}}
+    End Function
+
 End Module

@@ -74,10 +74,6 @@ Public Class FacturasTests
         Assert.Equal("", New facturas With {.idAlumno = 1, .alumnos = New alumnos With {.idAlumno = 1}}.ClaseActual)
     End Sub
 
-    Private Shared Function Linea(concepto As String, Optional producto As String = Nothing) As detallesfacturas
-        Return New detallesfacturas With {.Concepto = concepto, .productos = If(producto Is Nothing, Nothing, New productos With {.Descripcion = producto})}
-    End Function
-
     <Fact>
     Public Sub DetalleSegunLasLineas()
         Assert.Equal("ERROR FACTURA SIN DETALLES", New facturas().Detalle)

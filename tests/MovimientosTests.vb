@@ -71,11 +71,6 @@ Public Class MovimientosTests
         Return New facturas With {.RazonSocial = razonSocial, .Mes = mes, .alumnos = alumno, .idAlumno = alumno?.idAlumno}
     End Function
 
-    Private Shared Function Linea(concepto As String, Optional producto As String = Nothing) As detallesfacturas
-        If producto Is Nothing Then Return New detallesfacturas With {.Concepto = concepto}
-        Return New detallesfacturas With {.Concepto = concepto, .idProducto = 1, .productos = New productos With {.Descripcion = producto}}
-    End Function
-
     <Fact>
     Public Sub TextoDeCadaReciboYDevolucionDelCierre()
         Dim usuario As New usuarios With {.Nombre = "Marta"}
