@@ -126,9 +126,11 @@ Public Class Utilidades
                 calnoriaEntities.bdga.Servidor = cs.ServidorLocal
                 Try
                     ' A successful lookup takes its first address and replaces the server for
-                    ' every entry, so only the port tells the entries apart.
-                    Dim ipAddress As String = Net.Dns.GetHostEntry("dbhost.example").AddressList(0).ToString
-                    calnoriaEntities.bdga.Servidor = ipAddress
+                    ' every entry except a localhost one, so only the port tells those entries apart.
+                    If cs.ServidorLocal <> "localhost" Then
+                        Dim ipAddress As String = Net.Dns.GetHostEntry("dbhost.example").AddressList(0).ToString
+                        calnoriaEntities.bdga.Servidor = ipAddress
+                    End If
 
                 Catch
                 End Try
@@ -166,11 +168,14 @@ Public Class Utilidades
             If Environment.MachineName.ToUpper = "SERVIDOR-ES" Then
                 calnoriaEntities.bdga.Servidor = "localhost"
             Else
-                ' ServidorRemoto is the fallback if the lookup below fails.
+                ' ServidorRemoto is the fallback if the lookup below fails, and stays for a
+                ' localhost entry.
                 calnoriaEntities.bdga.Servidor = cs.ServidorRemoto
                 Try
-                    Dim ipAddress As String = Net.Dns.GetHostEntry("dbhost.example").AddressList(0).ToString
-                    calnoriaEntities.bdga.Servidor = ipAddress
+                    If cs.ServidorRemoto <> "localhost" Then
+                        Dim ipAddress As String = Net.Dns.GetHostEntry("dbhost.example").AddressList(0).ToString
+                        calnoriaEntities.bdga.Servidor = ipAddress
+                    End If
                 Catch
                 End Try
             End If
@@ -418,18 +423,19 @@ Public Class Utilidades
 
     Public Shared Function NuevaConexion(bd As Datos.BBDD, Optional EventoGuardandoCambios As Boolean = False, Optional FuerzaSeleccion As Boolean = False) As calnoriaEntities
         Try
-            If calnoriaEntities.bdga Is Nothing Then
+            If bd Is Nothing AndAlso calnoriaEntities.bdga Is Nothing Then
                 ' The folder check overrides the argument: when the folder exists the dialog
                 ' is always shown, and otherwise the caller's FuerzaSeleccion decides.
                 EstableceCBD(If(IO.Directory.Exists("c:\jalberen.tfs"), True, FuerzaSeleccion))
             End If
-            Dim Dbc As calnoriaEntities = New calnoriaEntities(tsl5.bbdd.ObtieneEntityConnectionStringMysql(calnoriaEntities.bdga.Servidor, calnoriaEntities.bdga.DataBase, CStr(calnoriaEntities.bdga.Puerto), calnoriaEntities.bdga.Usuario, calnoriaEntities.bdga.Password, "telviRio", False, False, "", "", 180UI))
+            If bd Is Nothing Then bd = calnoriaEntities.bdga
+            Dim Dbc As calnoriaEntities = New calnoriaEntities(tsl5.bbdd.ObtieneEntityConnectionStringMysql(bd.Servidor, bd.DataBase, CStr(bd.Puerto), bd.Usuario, bd.Password, "telviRio", False, False, "", "", 180UI))
             Dbc.Connection.Open()
             Return Dbc
         Catch ex As Exception
             ' The message names the target server, database and port. The original exception
             ' is not attached, so only its message survives.
-            Throw New Exception("No se puede conectar a " & calnoriaEntities.bdga.Servidor & " db: " & calnoriaEntities.bdga.DataBase & " Puerto: " & calnoriaEntities.bdga.Puerto.ToString & " Error: " & ex.Message)
+            Throw New Exception("No se puede conectar a " & bd.Servidor & " db: " & bd.DataBase & " Puerto: " & bd.Puerto.ToString & " Error: " & ex.Message)
         End Try
     End Function
     Private Shared Sub ConexionCambiada(sender As Object, e As System.Data.StateChangeEventArgs)

@@ -13,9 +13,12 @@ Public Class ModeloTests
     <Fact>
     Public Sub SinServidorNuevaConexionDiceDondeNoPudoConectar()
         Utilidades.EstableceCBD("Desarrollo")
+        Dim otra As New tsl5.Datos.BBDD With {.Servidor = "localhost", .DataBase = "otra", .Puerto = 1, .Usuario = "root"}
+        Dim ex = Assert.Throws(Of Exception)(Function() Utilidades.NuevaConexion(otra))
+        Assert.StartsWith("No se puede conectar a localhost db: otra Puerto: 1 Error: ", ex.Message)
         calnoriaEntities.bdga.Puerto = 1
         Try
-            Dim ex = Assert.Throws(Of Exception)(Function() Utilidades.NuevaConexion(Utilidades.bbdd))
+            ex = Assert.Throws(Of Exception)(Function() Utilidades.NuevaConexion(Utilidades.bbdd))
             Assert.StartsWith("No se puede conectar a localhost db: calnoria Puerto: 1 Error: ", ex.Message)
         Finally
             Utilidades.EstableceCBD("Desarrollo")
