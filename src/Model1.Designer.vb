@@ -269,9 +269,7 @@ Public Class cursos
 
     Public ReadOnly Property Facturado() As Nullable(Of Double)
         Get
-            If Not _Facturado.HasValue Then
-                _Facturado = If((Me.matriculas.SelectMany(Function(x) x.facturas).Count) > 0, Me.matriculas.SelectMany(Function(x) x.facturas).Sum(Function(X) X.Importe), 0)
-            End If
+            _Facturado = If((Me.matriculas.SelectMany(Function(x) x.facturas).Count) > 0, Me.matriculas.SelectMany(Function(x) x.facturas).Sum(Function(X) X.Importe), 0)
             Return _Facturado
         End Get
     End Property

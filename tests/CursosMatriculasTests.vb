@@ -32,18 +32,18 @@ Public Class CursosMatriculasTests
     End Sub
 
     <Fact>
-    Public Sub CursoSinMatriculasYFacturadoGuardado()
+    Public Sub CursoSinMatriculasYFacturadoEnCadaLectura()
         Dim vacio As New cursos
         Assert.Equal(0, vacio.NumeroAlumnos)
         Assert.Equal(0, vacio.Facturado)
         Assert.Equal(0, vacio.Pendiente)
-        ' Facturado is kept from its first read; Pendiente is worked out each time.
+        ' Facturado and Pendiente are worked out on each read.
         Dim curso As New cursos
         Dim m = ConFacturas(New matriculas, (40, 10))
         curso.matriculas.Add(m)
         Assert.Equal(40, curso.Facturado)
         ConFacturas(m, (25, 25))
-        Assert.Equal(40, curso.Facturado)
+        Assert.Equal(65, curso.Facturado)
         Assert.Equal(35, curso.Pendiente)
     End Sub
 
