@@ -467,15 +467,14 @@ Public Class alumnosrefuerzos
             ' idClaseRefuerzo, not on idalumnosrefuerzos, so any e-mail for the same student
             ' and class counts, even one tied to another row of this table.
             Return Me.alumnos.correos.Any(Function(x) x.idAplicacion = Me.idClaseRefuerzo _
-            And x.Aplicacion = "CLASE_EXAMEN")
+            And x.Aplicacion = "CLASE_REFUERZO")
         End Get
     End Property
     ReadOnly Property MensajeEnviado() As Boolean
         Get
             ' Needs Me.alumnos set or loaded, or it throws NullReferenceException. Like
             ' CorreoEnviado it matches on the student and idClaseRefuerzo, but it looks at
-            ' mensajes and at a different Aplicacion value, so the two flags can differ for
-            ' the same class.
+            ' mensajes rather than correos, so the two flags can differ for the same class.
             Return Me.alumnos.mensajes.Any(Function(x) x.idAplicacion = Me.idClaseRefuerzo _
                 And x.Aplicacion = "CLASE_REFUERZO")
         End Get

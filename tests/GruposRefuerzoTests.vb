@@ -42,8 +42,7 @@ Public Class GruposRefuerzoTests
         Assert.Equal({"0", "", ""}, {g.NumeroClasesRefuerzo.ToString, g.FechaUltimoRefuerzo.ToString, g.ClaseRefuerzoDia0})
     End Sub
 
-    ' J40: the mail must carry the tag "CLASE_EXAMEN" and the message "CLASE_REFUERZO" (the
-    ' two tags differ, as the code's comment says), each with this session's id.
+    ' J40: the mail and the message both carry the tag "CLASE_REFUERZO" and this session's id.
     <Fact>
     Public Sub CorreoYMensajeDeLaClaseDeRefuerzo()
         Dim id As Integer
@@ -62,7 +61,7 @@ Public Class GruposRefuerzoTests
         End Using
         Using bd = Conexion()
             Dim filas = bd.alumnosrefuerzos.Where(Function(x) x.idClaseRefuerzo = id).OrderBy(Function(x) x.idalumnosrefuerzos).ToList
-            Assert.Equal({"False True", "True False"}, filas.Select(Function(x) x.CorreoEnviado & " " & x.MensajeEnviado))
+            Assert.Equal({"True True", "False False"}, filas.Select(Function(x) x.CorreoEnviado & " " & x.MensajeEnviado))
         End Using
     End Sub
 
