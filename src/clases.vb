@@ -1278,14 +1278,14 @@ Public Class clases
         Get
             If Not _NumeroAlumnos.HasValue Then
                 Try
-                    ' The non-short-circuit And evaluates all three checks for every row, so a
-                    ' link whose alumnos or matriculas is Nothing throws here. The filter runs in
-                    ' memory over the collection.
-                    _NumeroAlumnos = Me.alumnosclases.Where(Function(a) Not a.FechaBaja.HasValue And Not a.alumnos.FechaBaja.HasValue And Not a.matriculas.FechaBaja.HasValue).Count
+                    ' The short-circuit AndAlso stops at the first failing check, so a dropped
+                    ' link never reads its alumnos or matriculas. The filter runs in memory over
+                    ' the collection.
+                    _NumeroAlumnos = Me.alumnosclases.Where(Function(a) Not a.FechaBaja.HasValue AndAlso Not a.alumnos.FechaBaja.HasValue AndAlso Not a.matriculas.FechaBaja.HasValue).Count
                 Catch ex As Exception
-                    ' Any failure while counting is reported as 0, which looks the same as a group
-                    ' with no active students. That 0 is cached like a real count.
-                    _NumeroAlumnos = 0
+                    ' Any failure while counting is reported as no value, unlike a group with no
+                    ' active students, and nothing is cached so the next read tries again.
+                    _NumeroAlumnos = Nothing
                 End Try
             End If
 

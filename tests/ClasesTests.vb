@@ -57,6 +57,10 @@ Public Class ClasesTests
         Assert.Equal(0, c.NumeroAlumnos)
         Assert.Equal(100, c.PorcentajeVarones)
         Assert.Equal("11A,1A", c.CursosColegio)
+        Dim conBaja As New clases
+        conBaja.alumnosclases.Add(New alumnosclases With {.alumnos = New alumnos, .matriculas = New matriculas})
+        conBaja.alumnosclases.Add(New alumnosclases With {.FechaBaja = Today})
+        Assert.Equal(1, conBaja.NumeroAlumnos)
         Dim vacia As New clases
         Assert.Equal({0, 0}, {vacia.PorcentajeVarones, vacia.PorcentajeMujeres})
     End Sub
