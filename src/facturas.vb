@@ -210,9 +210,9 @@ Partial Public Class facturas
                         LineaFactura.idProducto = DetallePrecioSi.idProducto
                         LineaFactura.Precio = PrecioCurso * porcentajeTrimestre3
                         LineaFactura.Importe = PrecioCurso * porcentajeTrimestre3
-                        ' The 0,0 format groups thousands, so the year prints with the current
-                        ' culture's group separator.
-                        LineaFactura.Concepto = DetallePrecioSi.Descripcion & " Mensualidad " & MesCastellano(Mes) & " " & String.Format("{0:0,0}", Año)
+                        ' The year prints as plain digits, with no group separator from the
+                        ' current culture.
+                        LineaFactura.Concepto = DetallePrecioSi.Descripcion & " Mensualidad " & MesCastellano(Mes) & " " & Año.ToString(Globalization.CultureInfo.InvariantCulture)
 
 
                         If Not matricula.alumnos.idTipoIRPF Is Nothing Then
