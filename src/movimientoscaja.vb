@@ -43,7 +43,7 @@ Partial Public Class movimientoscaja
                         End If
                     Else
                         If r.facturas.detallesfacturas.Count > 1 Then
-                            m.Descripcion += " (" & (r.facturas.detallesfacturas.First.productos.Descripcion & " " & r.facturas.detallesfacturas.First.Concepto).Trim & " + OTROS)"
+                            m.Descripcion += " (" & (If(r.facturas.detallesfacturas.First.idProducto IsNot Nothing, r.facturas.detallesfacturas.First.productos.Descripcion & " ", "") & r.facturas.detallesfacturas.First.Concepto).Trim & " + OTROS)"
                         End If
                     End If
                 End If

@@ -83,9 +83,12 @@ Public Class MovimientosTests
         Dim varias = Factura("Colegio Norte")
         varias.detallesfacturas.Add(Linea("", "Diccionario"))
         varias.detallesfacturas.Add(Linea("Mensualidad"))
+        Dim variasSinProducto = Factura("Colegio Sur")
+        variasSinProducto.detallesfacturas.Add(Linea("Matrícula"))
+        variasSinProducto.detallesfacturas.Add(Linea("", "Diccionario"))
         Dim sinLineas = Factura("Sin líneas")
         Dim dia = 1
-        For Each f In {sinAlumno, unProducto, unConcepto, varias, sinLineas}
+        For Each f In {sinAlumno, unProducto, unConcepto, varias, variasSinProducto, sinLineas}
             cierre.recibos.Add(New recibos With {.facturas = f, .Importe = 10, .FechaPago = New Date(2024, 1, dia), .usuarios = usuario})
             dia += 1
         Next
@@ -97,13 +100,14 @@ Public Class MovimientosTests
             "Recibo de Librería Centro (Libro Starter 2 uds)",
             "Recibo de Luis Pérez (Excursión)",
             "Recibo de Colegio Norte (Diccionario + OTROS)",
+            "Recibo de Colegio Sur (Matrícula + OTROS)",
             "Recibo de Sin líneas",
             "Devolución Recibo de Academia Sur SL Mensualidad: Enero 2024",
             "Devolución Recibo de ",
             "Cierre enero"}, lineas.Select(Function(l) l.Descripcion))
         ' Lines of one day follow the order of their type text.
-        Assert.Equal({"DEVOLUCION DE RECIBO", "DEVOLUCION DE RECIBO"}, lineas.Skip(5).Take(2).Select(Function(l) l.Tipo))
-        Assert.All(lineas.Take(7), Sub(l) Assert.Null(l.CentroAcademico))
+        Assert.Equal({"DEVOLUCION DE RECIBO", "DEVOLUCION DE RECIBO"}, lineas.Skip(6).Take(2).Select(Function(l) l.Tipo))
+        Assert.All(lineas.Take(8), Sub(l) Assert.Null(l.CentroAcademico))
         Assert.Equal(50, lineas.Last.idMovimientoCierre)
     End Sub
 
