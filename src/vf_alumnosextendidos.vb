@@ -1285,9 +1285,9 @@ Public Class vf_alumnosextendidos
         Get
             ' With no title, an empty string is returned and the year count is ignored.
             If TituloLibroTexto.NothingAVacio <> "" Then
-                ' A Nothing AnnosConMismoLibro makes this comparison Nothing, which If treats as
-                ' False, so the Else branch runs.
-                If AnnosConMismoLibro < 2 Then
+                ' A Nothing AnnosConMismoLibro is treated like fewer than two years, so the bare
+                ' title is returned.
+                If AnnosConMismoLibro Is Nothing OrElse AnnosConMismoLibro < 2 Then
                     Return TituloLibroTexto
                 Else
                     ' For example, 3 years gives the title followed by " (3)", while 0 or 1 years

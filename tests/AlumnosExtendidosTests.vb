@@ -4,7 +4,7 @@ Public Class AlumnosExtendidosTests
     <Fact>
     Public Sub LibroEdadYFormaDePago()
         Dim libro = Function(titulo As String, annos As Integer?) New vf_alumnosextendidos With {.TituloLibroTexto = titulo, .AnnosConMismoLibro = annos}.LibroTextoAño
-        Assert.Equal({"Starter (2)", "Starter", ""}, {libro("Starter", 2), libro("Starter", 1), libro(Nothing, 3)})
+        Assert.Equal({"Starter (2)", "Starter", "Starter", ""}, {libro("Starter", 2), libro("Starter", 1), libro("Starter", Nothing), libro(Nothing, 3)})
         Dim edad = Function(nacido As Date?) New vf_alumnosextendidos With {.FechaNacimiento = nacido}.Edad
         Assert.Equal(New Integer?() {10, 9, Nothing}, {edad(Today.AddYears(-10)), edad(Today.AddYears(-10).AddDays(1)), edad(Nothing)})
         Dim pago = Function(id As Integer?) New vf_alumnosextendidos With {.idFormaPago = id}.FormaPago
