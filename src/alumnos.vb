@@ -182,11 +182,10 @@ Public Class alumnos
                     ' without "SUMMER" count. String.Contains compares ordinally, so "Summer" or
                     ' "summer" is not excluded. Rows are sorted by newest course start first, then
                     ' latest FechaInscripcion, so two rows in the same course resolve to the most
-                    ' recent sign-up. And does not short-circuit: all three tests run on every
-                    ' row. A row whose matriculas or cursos is Nothing therefore throws even if it
-                    ' already has a FechaBaja, and the Catch below turns that into Nothing.
+                    ' recent sign-up. AndAlso stops at the first failing test, so a row that
+                    ' already has a FechaBaja never reads its matriculas or cursos.
                     Dim _Clases = alumnosclases _
-                        .Where(Function(x) x.FechaBaja Is Nothing And x.ComoRefuerzo = False And Not x.matriculas.cursos.Descripcion.Contains("SUMMER")) _
+                        .Where(Function(x) x.FechaBaja Is Nothing AndAlso x.ComoRefuerzo = False AndAlso Not x.matriculas.cursos.Descripcion.Contains("SUMMER")) _
                         .OrderByDescending(Function(x) x.matriculas.cursos.FechaInicio) _
                         .ThenByDescending(Function(x) x.FechaInscripcion)
 

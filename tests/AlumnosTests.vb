@@ -46,6 +46,10 @@ Public Class AlumnosTests
             Assert.Equal(r1.idMatricula, leido.MatriculaAnterior.idmatricula)
             Assert.Equal("GESE 2", leido.NivelTrinityClaseAnterior)
         End Using
+        Dim conBaja As New alumnos
+        Inscribe(conBaja, Curso("CURSO 24-25", 2024, 2099), "C2")
+        conBaja.alumnosclases.Add(New alumnosclases With {.FechaBaja = Today})
+        Assert.Equal("C2", conBaja.ClaseActual.Descripcion)
     End Sub
 
     <Fact>
