@@ -2,7 +2,7 @@ Public Class AlumnosClasesTests
 
     <Fact>
     Public Sub ClaseCursoAnteriorEsLaDelAñoAcademicoPrevio()
-        Dim a As New alumnos With {.Nombre = "J22"}
+        Dim a As New alumnos With {.Nombre = "Ana"}
         Inscribe(a, Curso("INGLES 23-24", 2023), "B1 Tarde")
         Dim actual = Inscribe(a, Curso("INGLES 24-25", 2024), "B2 Tarde")
         Using bd = Conexion()
@@ -13,14 +13,14 @@ Public Class AlumnosClasesTests
 
     <Fact>
     Public Sub ClaseCursoAnteriorSinVeranoConMatriculaDeBajaOSinMatricula()
-        Dim a As New alumnos With {.Nombre = "J22b"}
+        Dim a As New alumnos With {.Nombre = "Berta"}
         Inscribe(a, Curso("INGLES 23-24", 2023), "B1 Tarde")
         Inscribe(a, Curso("SUMMER 2024", 2023), "Verano")
         Dim conVerano = Inscribe(a, Curso("INGLES 24-25", 2024), "B2 Tarde")
-        Dim b As New alumnos With {.Nombre = "J22c"}
+        Dim b As New alumnos With {.Nombre = "Carlos"}
         Inscribe(b, Curso("INGLES 23-24", 2023), "A2 Tarde").matriculas.FechaBaja = New Date(2024, 1, 15)
         Dim conBaja = Inscribe(b, Curso("INGLES 24-25", 2024), "B1 Tarde")
-        Dim sinAnterior = Inscribe(New alumnos With {.Nombre = "J22d"}, Curso("INGLES 24-25", 2024), "B1 Tarde")
+        Dim sinAnterior = Inscribe(New alumnos With {.Nombre = "Dora"}, Curso("INGLES 24-25", 2024), "B1 Tarde")
         Using bd = Conexion()
             Assert.Equal("B1 Tarde", CType(Relee(bd, conVerano), alumnosclases).ClaseCursoAnterior.Descripcion)
             Assert.Equal("A2 Tarde", CType(Relee(bd, conBaja), alumnosclases).ClaseCursoAnterior.Descripcion)
@@ -32,9 +32,9 @@ Public Class AlumnosClasesTests
     Public Sub UltimoNivelTrinityDaElResultadoDelUltimoExamen()
         Using bd = Conexion()
             Dim pass = NotasTrinity(bd)
-            Dim a As New alumnos With {.Nombre = "J23"}
+            Dim a As New alumnos With {.Nombre = "Elena"}
             Dim m = Inscribe(a, Curso("INGLES 23-24", 2023), "B1 Tarde").matriculas
-            m.convocatoriastrinity = New convocatoriastrinity With {.Anno = 2024, .Mes = 6, .centrosacademicos = New centrosacademicos With {.Descripcion = "Centro J23"}}
+            m.convocatoriastrinity = New convocatoriastrinity With {.Anno = 2024, .Mes = 6, .centrosacademicos = New centrosacademicos With {.Descripcion = "Centro Norte"}}
             m.nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 3"}
             m.idNotaListeningAndSpeaking = pass.idEnumeracion
             Dim ac As alumnosclases = Relee(bd, Inscribe(a, Curso("INGLES 24-25", 2024), "B2 Tarde"))
@@ -48,9 +48,9 @@ Public Class AlumnosClasesTests
             NotasTrinity(bd)
             Dim enlaces As New List(Of alumnosclases)
             For Each nota In New Integer?() {Nothing, Enumeracion(bd, "TIPEVA", "TIPEVA.TRIMESTRE").idEnumeracion}
-                Dim a As New alumnos With {.Nombre = "J23b"}
+                Dim a As New alumnos With {.Nombre = "Fede"}
                 Dim m = Inscribe(a, Curso("INGLES 23-24", 2023), "B1 Tarde").matriculas
-                m.convocatoriastrinity = New convocatoriastrinity With {.Anno = 2024, .Mes = 6, .centrosacademicos = New centrosacademicos With {.Descripcion = "Centro J23"}}
+                m.convocatoriastrinity = New convocatoriastrinity With {.Anno = 2024, .Mes = 6, .centrosacademicos = New centrosacademicos With {.Descripcion = "Centro Norte"}}
                 m.nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 3"}
                 m.idNotaWritingAndReading = nota
                 enlaces.Add(Relee(bd, Inscribe(a, Curso("INGLES 24-25", 2024), "B2 Tarde")))
@@ -62,12 +62,12 @@ Public Class AlumnosClasesTests
 
     <Fact>
     Public Sub FaltasPorMesDelEnlaceDeLaClaseYDeLaMatricula()
-        Dim a As New alumnos With {.Nombre = "J24"}
+        Dim a As New alumnos With {.Nombre = "Gema"}
         Dim ac = Inscribe(a, Curso("INGLES 23-24", 2023), "B1 Tarde")
         For Each f In {New Date(2024, 1, 10), New Date(2024, 1, 24), New Date(2025, 1, 8), New Date(2024, 2, 3)}
             ac.faltasasistencias.Add(New faltasasistencias With {.Fecha = f, .HaFaltado = True})
         Next
-        Dim baja = Inscribe(New alumnos With {.Nombre = "J24b"}, ac.matriculas.cursos, "otra")
+        Dim baja = Inscribe(New alumnos With {.Nombre = "Hugo"}, ac.matriculas.cursos, "otra")
         baja.clases = ac.clases
         baja.FechaBaja = New Date(2024, 3, 1)
         baja.faltasasistencias.Add(New faltasasistencias With {.Fecha = New Date(2024, 2, 20), .HaFaltado = True})
@@ -98,7 +98,7 @@ Public Class AlumnosClasesTests
         Using bd = Conexion()
             Dim trimestre = Enumeracion(bd, "TIPEVA", "TIPEVA.TRIMESTRE").idEnumeracion
             Dim otra = Enumeracion(bd, "TIPEVA", "TIPEVA.PARCIAL").idEnumeracion
-            Dim ac = Inscribe(New alumnos With {.Nombre = "J25"}, Curso("INGLES 24-25", 2024), "B1 Tarde")
+            Dim ac = Inscribe(New alumnos With {.Nombre = "Irene"}, Curso("INGLES 24-25", 2024), "B1 Tarde")
             Dim notas As New List(Of calificaciones)
             For Each e In {(New Date(2024, 10, 30), trimestre), (New Date(2024, 11, 30), otra), (New Date(2024, 12, 20), trimestre)}
                 notas.Add(New calificaciones With {.alumnosclases = ac, .evaluaciones = New evaluaciones With {.Fecha = e.Item1, .idTipo = e.Item2, .clases = ac.clases}})

@@ -1,6 +1,5 @@
 Public Class AlumnosExtendidosTests
 
-    ' J45
     <Fact>
     Public Sub LibroEdadYFormaDePago()
         Dim libro = Function(titulo As String, annos As Integer?) New vf_alumnosextendidos With {.TituloLibroTexto = titulo, .AnnosConMismoLibro = annos}.LibroTextoAño
@@ -11,7 +10,7 @@ Public Class AlumnosExtendidosTests
         Assert.Equal({"CONTADO", "DOMICILIACIÓN BANCARIA", "DESCONOCIDA", "SIN ASIGNAR"}, {pago(977), pago(978), pago(1), pago(Nothing)})
     End Sub
 
-    ' J46: the student joined a closed support group first, then the open one.
+    ' The student joined a closed support group first, then the open one.
     <Fact>
     Public Sub FotoYGrupoDeRefuerzoAbierto()
         Dim nombre = "Refuerzo B1 " & Unico()

@@ -31,7 +31,7 @@ Public Class AlumnosTests
 
     <Fact>
     Public Sub ClaseYMatriculaActualYAnterior()
-        Dim a As New alumnos With {.Nombre = "J18"}
+        Dim a As New alumnos With {.Nombre = "Luis"}
         Dim r1 = Inscribe(a, Curso("CURSO 23-24", 2023), "C1")
         r1.clases.nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 2"}
         Dim r2 = Inscribe(a, Curso("CURSO 24-25", 2024, 2099), "C2")
@@ -54,7 +54,7 @@ Public Class AlumnosTests
 
     <Fact>
     Public Sub SinClaseVigenteLaUltimaEsLaAnteriorYLaMatriculaSeBuscaAparte()
-        Dim a As New alumnos With {.Nombre = "J18b"}
+        Dim a As New alumnos With {.Nombre = "Marta"}
         Dim r1 = Inscribe(a, Curso("CURSO 23-24", 2023), "C1")
         r1.clases.nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 2"}
         Inscribe(a, Curso("CURSO 24-25", 2024, 2099), "Baja").FechaBaja = New Date(2024, 10, 1)
@@ -74,7 +74,7 @@ Public Class AlumnosTests
 
     <Fact>
     Public Sub ImportePendienteSumaLasFacturas()
-        Dim a As New alumnos With {.Nombre = "J19"}
+        Dim a As New alumnos With {.Nombre = "Nuria"}
         For Each pendiente In {10, 0, -5}
             a.facturas.Add(New facturas With {.Importe = 40, .ImportePendiente = pendiente})
         Next
@@ -89,7 +89,7 @@ Public Class AlumnosTests
         Using bd = Conexion()
             Dim examen = Enumeracion(bd, "TIPREF", "TIPREF.EXAMEN")
             Dim refuerzo = Enumeracion(bd, "TIPREF", "TIPREF.REFUERZO")
-            Dim a As New alumnos With {.Nombre = "J20"}
+            Dim a As New alumnos With {.Nombre = "Olga"}
             Dim manana = Leccion(a, Today.AddDays(1), examen.idEnumeracion)
             Leccion(a, Today.AddDays(1), refuerzo.idEnumeracion)
             Leccion(a, Today.AddDays(-1), examen.idEnumeracion)
@@ -100,7 +100,7 @@ Public Class AlumnosTests
 
     <Fact>
     Public Sub RefuerzosPendientesSinTipoDeHoyYNoDejados()
-        Dim a As New alumnos With {.Nombre = "J20b"}
+        Dim a As New alumnos With {.Nombre = "Pablo"}
         Dim hoy = Leccion(a, Today, Nothing)
         Leccion(a, Today.AddDays(2), Nothing).FechaBaja = Today
         Using bd = Conexion()

@@ -2,7 +2,7 @@ Public Class ClasesTests
 
     <Fact>
     Public Sub TextosHorariosYHorasSemanales()
-        Dim c = Horario(New clases With {.Descripcion = "J26", .FechaInicioClase = Today, .nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 3"}}, 17, 18, 17, 18)
+        Dim c = Horario(New clases With {.Descripcion = "A1 Mañana", .FechaInicioClase = Today, .nivelestrinity = New nivelestrinity With {.Descripcion = "GESE 3"}}, 17, 18, 17, 18)
         Using bd = Conexion()
             Dim leida As clases = Relee(bd, c)
             Assert.Equal("Lunes Miércoles 17:00-18:30", leida.DescripcionHoraria)
@@ -28,7 +28,7 @@ Public Class ClasesTests
 
     <Fact>
     Public Sub EstadisticasDeLaListaDeAlumnos()
-        Dim c As New clases With {.Descripcion = "J27", .FechaInicioClase = Today}
+        Dim c As New clases With {.Descripcion = "A2 Tarde", .FechaInicioClase = Today}
         For i = 1 To 9
             Dim a As New alumnos With {.Apellidos = "APE" & i, .Nombre = "nom" & i, .Sexo = If(i = 1, "HOMBRE", "MUJER")}
             c.alumnosclases.Add(New alumnosclases With {.alumnos = a, .FechaBaja = If(i = 9, Today, CType(Nothing, Date?)),
@@ -73,7 +73,7 @@ Public Class ClasesTests
             Dim ana As New profesores With {.Nombre = "Ana", .Apellidos = "López"}
             Dim anterior As New clases With {.Descripcion = "A2 Tarde", .FechaInicioClase = Today, .profesores = ana, .libros = libro("Starter")}
             Dim c As New clases With {.Descripcion = "B1 Tarde", .FechaInicioClase = Today, .profesores = ana, .clases2 = anterior,
-                .cursos = Curso("CURSO J28", 2024), .libros = libro("Starter"), .AnnosConMismoLibro = 3, .libros1 = libro("Reader")}
+                .cursos = Curso("CURSO INGLES", 2024), .libros = libro("Starter"), .AnnosConMismoLibro = 3, .libros1 = libro("Reader")}
             Dim siguiente As New clases With {.Descripcion = "B2 Tarde", .FechaInicioClase = Today, .clases2 = c}
             Dim leida As clases = Relee(bd, c)
             Assert.Equal("Ana López", leida.Profesor)

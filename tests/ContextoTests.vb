@@ -1,4 +1,4 @@
-' J5 calnoriaEntities.obtieneContexto and J6 the stock procedures ActualizaProductosC/V.
+' calnoriaEntities.obtieneContexto and the stock procedures ActualizaProductosC/V.
 Public Class ContextoTests
 
     <Fact>

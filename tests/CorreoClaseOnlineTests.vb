@@ -1,5 +1,5 @@
-' J32 runs on the day the test runs: the classes meet every weekday, so a weekday gives one mail
-' with the workbook and a Saturday or Sunday gives none.
+' The online-class mail runs on the day the test runs: the classes meet every weekday, so a
+' weekday gives one mail with the workbook and a Saturday or Sunday gives none.
 Public Class CorreoClaseOnlineTests
 
     <Fact>

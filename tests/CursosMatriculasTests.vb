@@ -1,4 +1,4 @@
-' J15 the figures of cursos and J16 the figures of matriculas.
+' The figures of cursos and of matriculas.
 Public Class CursosMatriculasTests
 
     Private Shared Function ConFacturas(m As matriculas, ParamArray importes As (Importe As Double, Pendiente As Double)()) As matriculas

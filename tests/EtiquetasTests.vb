@@ -1,20 +1,18 @@
 Public Class EtiquetasTests
 
-    ' J47
     <Fact>
     Public Sub CentroConYSinNumeroTrinity()
         Assert.Equal("Academia Norte Centro Trinity Nº: 1234", New centrosacademicos With {.Descripcion = "Academia Norte", .NumeroCentroTrinity = "1234"}.NombreYNumeroTrinity)
         Assert.Equal("Academia Norte", New centrosacademicos With {.Descripcion = "Academia Norte"}.NombreYNumeroTrinity)
     End Sub
 
-    ' J48
     <Fact>
     Public Sub DireccionCompletaDeLaFamilia()
         Assert.Equal("A B - C", New familias With {.Direccion = "A", .CodigoPostal = "B", .Poblacion = "C"}.DireccionCompleta)
         Assert.Equal("  - ", New familias().DireccionCompleta)
     End Sub
 
-    ' J49: book "Starter" with units 5 and 123, and a unit of a Trinity level.
+    ' Book "Starter" with units 5 and 123, and a unit of a Trinity level.
     <Fact>
     Public Sub UnidadesDeLibroYDeNivelYUnidadesDelLibro()
         Dim idLibro, idNivel As Integer
@@ -39,7 +37,6 @@ Public Class EtiquetasTests
         End Using
     End Sub
 
-    ' J50
     <Fact>
     Public Sub MensajeNuevoLlevaElUsuarioActual()
         Dim anterior = Utilidades.idUsuario
@@ -51,7 +48,6 @@ Public Class EtiquetasTests
         End Try
     End Sub
 
-    ' J51
     <Fact>
     Public Sub FacturaSeleccionableEmpiezaMarcada()
         Assert.True(New facturasSeleccionable().Seleccionar)

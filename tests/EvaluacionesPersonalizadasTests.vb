@@ -1,6 +1,6 @@
 Public Class EvaluacionesPersonalizadasTests
 
-    ' J37 on the saved grades: 8 of 10, 17 of 20 and 9 of 10.
+    ' On the saved grades: 8 of 10, 17 of 20 and 9 of 10.
     <Fact>
     Public Sub GradoDeCadaCalificacionGuardada()
         Dim id = GuardaEvaluacion()
@@ -20,7 +20,7 @@ Public Class EvaluacionesPersonalizadasTests
         Assert.Equal({"D", "C-", "N/A"}, {grado(2, 3), grado(14.5, 20), grado(Nothing, 20)})
     End Sub
 
-    ' J38: two active students of three; the second has no grade for the second concept and no
+    ' Two active students of three; the second has no grade for the second concept and no
     ' observation.
     <Fact>
     Public Sub CalificacionesPorAlumnoDeLaEvaluacion()

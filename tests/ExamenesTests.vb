@@ -1,6 +1,6 @@
 Public Class ExamenesTests
 
-    ' J33: one GESE student and one ISE candidate have no grade; each is counted in SinCalificar.
+    ' One GESE student and one ISE candidate have no grade; each is counted in SinCalificar.
     <Fact>
     Public Sub ResultadosDeLaConvocatoriaCuentanLosSinCalificar()
         Dim id = GuardaConvocatoria(
@@ -47,7 +47,6 @@ Public Class ExamenesTests
         End Using
     End Sub
 
-    ' J34
     <Fact>
     Public Sub DescripcionAlumnosYTipoDeLaConvocatoria()
         Dim id = GuardaConvocatoria(
@@ -68,7 +67,6 @@ Public Class ExamenesTests
         End Using
     End Sub
 
-    ' J35
     <Fact>
     Public Sub ListaDeAlumnosYHorasDeLaPreparacion()
         Dim id, idLuis As Integer
@@ -99,7 +97,7 @@ Public Class ExamenesTests
         Assert.Equal(New Date?() {Nothing, Nothing, Nothing, Nothing}, {sinHoras.FechaHoraInicio, sinHoras.FechaHoraFin, sinFecha.FechaHoraInicio, sinFecha.FechaHoraFin})
     End Sub
 
-    ' J36: only a mail or message with this preparation's id and the tag "PREPARACION_EXAMEN" counts.
+    ' Only a mail or message with this preparation's id and the tag "PREPARACION_EXAMEN" counts.
     <Fact>
     Public Sub FaltaCorreoYMensajeDeCadaAlumno()
         Dim id As Integer

@@ -1,4 +1,4 @@
-' J10 the display values of facturas and J11 recibos.AñoMesPago.
+' The display values of facturas and recibos.AñoMesPago.
 Public Class FacturasTests
 
     <Fact>

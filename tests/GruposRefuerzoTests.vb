@@ -1,6 +1,6 @@
 Public Class GruposRefuerzoTests
 
-    ' J39: the 20 days start today (Monday when today is Sunday) and skip Sundays. The group has
+    ' The 20 days start today (Monday when today is Sunday) and skip Sundays. The group has
     ' two March sessions, two on day 0 and one at N:00 on each day N from 1 to 19, and two
     ' students, one withdrawn.
     <Fact>
@@ -42,7 +42,7 @@ Public Class GruposRefuerzoTests
         Assert.Equal({"0", "", ""}, {g.NumeroClasesRefuerzo.ToString, g.FechaUltimoRefuerzo.ToString, g.ClaseRefuerzoDia0})
     End Sub
 
-    ' J40: the mail and the message both carry the tag "CLASE_REFUERZO" and this session's id.
+    ' The mail and the message both carry the tag "CLASE_REFUERZO" and this session's id.
     <Fact>
     Public Sub CorreoYMensajeDeLaClaseDeRefuerzo()
         Dim id As Integer

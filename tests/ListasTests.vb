@@ -1,4 +1,4 @@
-' J7 poblaciones.ObtieneListaPoblaciones and J8 enumeraciones.ObtieneResultadosTrinity: lists read
+' poblaciones.ObtieneListaPoblaciones and enumeraciones.ObtieneResultadosTrinity: lists read
 ' once and kept for the whole process.
 Public Class ListasTests
 

@@ -25,7 +25,7 @@ Public Class MovimientosTests
         Assert.Throws(Of Exception)(Function() Movimientos.ObtieneDescripcionTipoMovimiento(CType(9, Utilidades.TipoMovimiento)))
     End Sub
 
-    ' J12: a closing read back from the database, with a receipt, a refund and a manual entry.
+    ' A closing read back from the database, with a receipt, a refund and a manual entry.
     <Fact>
     Public Sub CierreLeidoListaSusMovimientosPorFechaYElCierreAlFinal()
         Dim tag = Unico()
@@ -129,7 +129,7 @@ Public Class MovimientosTests
         Assert.Throws(Of InvalidOperationException)(Function() cierre.MovimientosDelCierre)
     End Sub
 
-    ' J13: the open balance of a till read back from the database.
+    ' The open balance of a till read back from the database.
     <Fact>
     Public Sub SaldoActualDeUnaCajaLeida()
         Dim tag = Unico()

@@ -1,6 +1,6 @@
 Public Class ProductosTests
 
-    ' J41: movements 50 and 20, 15 invoiced; a stocks row of 100 + id for every fixed centre but
+    ' Movements 50 and 20, 15 invoiced; a stocks row of 100 + id for every fixed centre but
     ' Los Palacios (1), in the order of the Stocks_ properties.
     <Fact>
     Public Sub UnidadesStocksPorCentroYCantidadInvertida()
@@ -30,7 +30,7 @@ Public Class ProductosTests
         End Using
     End Sub
 
-    ' J42: +30 at centre A and +20 at B, 12 invoiced on an invoice of A.
+    ' +30 at centre A and +20 at B, 12 invoiced on an invoice of A.
     <Fact>
     Public Sub ActualizaProductoGuardaElTotalYElStockDeCadaCentro()
         Dim id As Integer

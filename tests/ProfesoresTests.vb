@@ -2,10 +2,10 @@ Public Class ProfesoresTests
 
     <Fact>
     Public Sub HorasTrabajadasDelMesYDeLaSemana()
-        Dim p As New profesores With {.Nombre = "J30"}
-        p.clases.Add(LunesYMiercoles(Curso("CURSO J30", 2024), New Date(2024, 9, 1)))
-        Dim q As New profesores With {.Nombre = "J30b"}
-        q.clases.Add(LunesYMiercoles(Curso("CURSO J30", 2024, 2099), New Date(2099, 1, 1)))
+        Dim p As New profesores With {.Nombre = "Rosa"}
+        p.clases.Add(LunesYMiercoles(Curso("CURSO INGLES", 2024), New Date(2024, 9, 1)))
+        Dim q As New profesores With {.Nombre = "Sara"}
+        q.clases.Add(LunesYMiercoles(Curso("CURSO INGLES", 2024, 2099), New Date(2099, 1, 1)))
         Dim mesAnterior = Today.AddDays(1 - Today.Day).AddMonths(-1)
         q.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = Today, .HoraInicio = New TimeSpan(9, 0, 0), .HoraFin = New TimeSpan(10, 30, 0)})
         q.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = mesAnterior, .HoraInicio = New TimeSpan(9, 0, 0), .HoraFin = New TimeSpan(9, 45, 0)})
@@ -20,11 +20,11 @@ Public Class ProfesoresTests
 
     <Fact>
     Public Sub HorasTrabajadasDesdeElAltaYElInicioDeCadaClase()
-        Dim p As New profesores With {.Nombre = "J30c", .FechaAlta = New Date(2024, 10, 15)}
-        p.clases.Add(LunesYMiercoles(Curso("CURSO J30", 2024), New Date(2024, 9, 1)))
-        p.clases.Add(New clases With {.cursos = Curso("CURSO J30", 2024), .FechaInicioClase = New Date(2024, 10, 20),
+        Dim p As New profesores With {.Nombre = "Teresa", .FechaAlta = New Date(2024, 10, 15)}
+        p.clases.Add(LunesYMiercoles(Curso("CURSO INGLES", 2024), New Date(2024, 9, 1)))
+        p.clases.Add(New clases With {.cursos = Curso("CURSO INGLES", 2024), .FechaInicioClase = New Date(2024, 10, 20),
             .HoraInicioViernes = New TimeSpan(10, 0, 0), .HoraFinViernes = New TimeSpan(11, 0, 0)})
-        p.clases.Add(New clases With {.cursos = Curso("CURSO J30", 2023), .FechaInicioClase = New Date(2023, 9, 1),
+        p.clases.Add(New clases With {.cursos = Curso("CURSO INGLES", 2023), .FechaInicioClase = New Date(2023, 9, 1),
             .HoraInicioMartes = New TimeSpan(9, 0, 0), .HoraFinMartes = New TimeSpan(10, 0, 0)})
         For Each dia In {10, 19}
             p.clasesrefuerzo.Add(New clasesrefuerzo With {.Fecha = New Date(2024, 10, dia), .HoraInicio = New TimeSpan(10, 0, 0), .HoraFin = New TimeSpan(11, 0, 0)})
@@ -39,11 +39,11 @@ Public Class ProfesoresTests
     <Fact>
     Public Sub ClasesYAlumnosActuales()
         Dim p As New profesores With {.Nombre = "Ana", .Apellidos = "López"}
-        Dim c1 As New clases With {.Descripcion = "C1", .cursos = Curso("CURSO J31", 2024, 2099), .FechaInicioClase = Today, .profesores = p}
+        Dim c1 As New clases With {.Descripcion = "C1", .cursos = Curso("CURSO INGLES", 2024, 2099), .FechaInicioClase = Today, .profesores = p}
         For Each escolar In {"3A", "4B", "3A"}
             Matricula(c1, escolar)
         Next
-        Dim c2 As New clases With {.Descripcion = "C2", .cursos = Curso("CURSO J31", 2022), .FechaInicioClase = Today, .profesores = p}
+        Dim c2 As New clases With {.Descripcion = "C2", .cursos = Curso("CURSO INGLES", 2022), .FechaInicioClase = Today, .profesores = p}
         Matricula(c2, "2A")
         Using bd = Conexion()
             Dim leido As profesores = Relee(bd, p)
@@ -59,8 +59,8 @@ Public Class ProfesoresTests
 
     <Fact>
     Public Sub ActualesSinBajasNiCursosSinFinNiRepetidosYEmpateAlfabetico()
-        Dim p As New profesores With {.Nombre = "J31b"}
-        Dim d As New clases With {.cursos = Curso("CURSO J31", 2024, 2099), .FechaInicioClase = Today, .profesores = p}
+        Dim p As New profesores With {.Nombre = "Víctor"}
+        Dim d As New clases With {.cursos = Curso("CURSO INGLES", 2024, 2099), .FechaInicioClase = Today, .profesores = p}
         Dim repetida = Matricula(d, "B")
         For Each escolar In {"B", "A", "A"}
             Matricula(d, escolar)

@@ -1,6 +1,6 @@
 Public Class TransportesTests
 
-    ' J43: a run at 07:45 from Plaza Mayor on Monday and Thursday with no route (Monday: three
+    ' A run at 07:45 from Plaza Mayor on Monday and Thursday with no route (Monday: three
     ' drop-offs, one withdrawn, and two pick-ups, one in an ended course; Thursday: one drop-off),
     ' and a Monday and Wednesday route with stops B (08:50) and A (08:30).
     <Fact>

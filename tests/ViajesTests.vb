@@ -1,6 +1,6 @@
 Public Class ViajesTests
 
-    ' J44: monitor m and student a1 in subgroup "A", student a2 in "B"; a1 has an invoice with one
+    ' Monitor m and student a1 in subgroup "A", student a2 in "B"; a1 has an invoice with one
     ' receipt, a2 none. Agenda and teaching plan are saved out of date order.
     <Fact>
     Public Sub MonitoresAlumnosYAtajosDelGrupo()
