@@ -150,8 +150,8 @@ Partial Public Class movimientoscaja
             '-----------------------------------------(=)
             'Movimientos directos en la caja (movimientoscaja): sólo los que no son cierres y siguen abiertos
             '----------------------------------------------------------------------------------------------------------------
-            Dim movimientosDirectos = Me.cajas.movimientoscaja.Where(Function(mv) mv.Tipo <> 3 And mv.idMovimientoCierre Is Nothing)
-            ' Closings (Tipo 3) are left out, so a closing's own amounts never add to the balance.
+            Dim movimientosDirectos = Me.cajas.movimientoscaja.Where(Function(mv) mv.Tipo <> Utilidades.TipoMovimiento.CIERRE And mv.idMovimientoCierre Is Nothing)
+            ' Closings are left out, so a closing's own amounts never add to the balance.
             ' Sum skips Nothing and gives 0 on an empty set.
             Dim entradasVarias = movimientosDirectos.Sum(Function(mv) mv.ImporteEntrada)
             Dim salidasVarias = movimientosDirectos.Sum(Function(mv) mv.ImporteSalida)
