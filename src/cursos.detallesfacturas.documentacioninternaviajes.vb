@@ -269,11 +269,9 @@ Public Class cursos
 
     Public ReadOnly Property Facturado() As Nullable(Of Double)
         Get
-            _Facturado = If((Me.matriculas.SelectMany(Function(x) x.facturas).Count) > 0, Me.matriculas.SelectMany(Function(x) x.facturas).Sum(Function(X) X.Importe), 0)
-            Return _Facturado
+            Return If((Me.matriculas.SelectMany(Function(x) x.facturas).Count) > 0, Me.matriculas.SelectMany(Function(x) x.facturas).Sum(Function(X) X.Importe), 0)
         End Get
     End Property
-    Private _Facturado As Nullable(Of Double)
 
     Public ReadOnly Property Pendiente() As Nullable(Of Double)
         Get
