@@ -1328,8 +1328,8 @@ Public Class profesores
                 i += 1
 
                 ' In a class whose Descripcion contains "ONLINE", every student without FechaBaja
-                ' is listed. Otherwise only rows flagged Online are listed.
-                Dim Alumnos = c.alumnosclases.Where(Function(x) (Not x.FechaBaja.HasValue And c.Descripcion.Contains("ONLINE")) Or x.Online).ToList.Select(
+                ' is listed. Otherwise only rows flagged Online and without FechaBaja are listed.
+                Dim Alumnos = c.alumnosclases.Where(Function(x) Not x.FechaBaja.HasValue And (c.Descripcion.Contains("ONLINE") Or x.Online)).ToList.Select(
                     Function(x) New AlumnoEmail With {.Name = x.alumnos.NombreCompleto, .Email = x.alumnos.EmailAlumno, .Reinforcement = x.ComoRefuerzo}).ToList
                 ' The sheet names and the lists in ll are parallel: entry N of ListaNombresHojas
                 ' names the sheet built from entry N of ll.

@@ -25,10 +25,10 @@ Public Class CorreoClaseOnlineTests
     End Sub
 
     ' Sheets follow today's start time; a class without "ONLINE" lists only its online students;
-    ' withdrawn students are left out, and a class with none active gets no sheet.
+    ' withdrawn students, online or not, are left out, and a class with none active gets no sheet.
     <Fact>
     Public Sub HojasPorHoraSoloAlumnosOnlineYActivos()
-        Dim correo = GeneraCorreo(Clase("B2", 18, Alumno("Presencial"), Alumno("Remoto", True)),
+        Dim correo = GeneraCorreo(Clase("B2", 18, Alumno("Presencial"), Alumno("Remoto", True), Alumno("RemotoBaja", True, baja:=True)),
                                   Clase("C1 ONLINE", 16, Alumno("Activo"), Alumno("Baja", baja:=True)),
                                   Clase("A2 ONLINE", 10, Alumno("Antiguo", baja:=True)))
         If FinDeSemana() Then
